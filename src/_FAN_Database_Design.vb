@@ -1,0 +1,1261 @@
+Imports System.Data.OleDb
+
+Module _FAN_Database_Design
+    Public SAVE_DESIGN_DB_BOOL As Boolean
+
+    Public Function GET_TABLE_SEQ_NO(ByVal TABLE_NAME As String, ByVal KEY_NAME As String) As String
+        Dim mREADER As OleDbDataReader
+        Dim MAX_NO As String
+        Dim SQL_STR As String
+        Dim MCOM As OleDbCommand
+        Dim INT_MAX_NO As Double
+
+        MAX_NO = Format(Today.Year Mod 100, "00") & Format(Today.Month, "00") & "001"
+
+        On Error GoTo GET_TABLE_SEQ_NO_Error
+
+        SQL_STR = "SELECT  " & KEY_NAME & " FROM " & TABLE_NAME & " where  " & KEY_NAME & " > '" & Format(Today.Year Mod 100, "00") & Format(Today.Month, "00") & "%' order by " & KEY_NAME & " desc "
+
+        If TABLE_NAME = TABLE_FAN_DESIGN_T Then
+            MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        Else
+            MCOM = New OleDbCommand(SQL_STR, SQL_CON())
+        End If
+        mREADER = MCOM.ExecuteReader
+
+        If mREADER.Read Then
+            DATA_READ_DB(mREADER, KEY_NAME, INT_MAX_NO)
+            INT_MAX_NO = INT_MAX_NO + 1
+            MAX_NO = Format(INT_MAX_NO, "0000000")
+        Else
+            MAX_NO = Format(Today.Year Mod 100, "00") & Format(Today.Month, "00") & Format(Today.Day, "00") & "0001"
+        End If
+        mREADER.Close()
+
+GET_TABLE_SEQ_NO_Error:
+        If Err.Number <> 0 Then
+        End If
+        Return MAX_NO
+
+    End Function
+
+    Public Sub DELETE_DESIGN_DB(ByVal PRJ_NO As String)
+        Dim sqlstr As String
+        Dim MCOM As OleDbCommand
+
+        Dim DS_GET() As String
+        DS_GET = {TABLE_FAN_DESIGN_T, TABLE_FAN_PRJ_SEARCH_DATA_T, TABLE_FAN_PRJ_SEARCH_DATA_CURVE_T}
+
+        Dim I As Integer
+
+        sqlstr = "DELETE FROM " & TABLE_FAN_DESIGN_T & " WHERE PRJ_NO = ?"
+
+        For I = 0 To DS_GET.GetUpperBound(0)
+            sqlstr = "DELETE FROM " & DS_GET(I) & " WHERE PRJ_NO = ?"
+
+            If USER_REC.USER_GUBUN <> _사용자구분.태일 Then
+                sqlstr = sqlstr & " AND  USER_ID = ?"
+            End If
+
+            MCOM = New OleDbCommand(sqlstr, PJ_Cconnection())
+            MCOM.Parameters.AddWithValue("@PRJ_NO", If(PRJ_NO, ""))
+            If USER_REC.USER_GUBUN <> _사용자구분.태일 Then
+                MCOM.Parameters.AddWithValue("@USER_ID", If(USER_REC.USER_ID, ""))
+            End If
+            MCOM.ExecuteNonQuery()
+        Next I
+
+    End Sub
+
+    Public Sub OPEN_DESIGN_DB(ByVal PRJ_NO As String)
+        On Error GoTo DB_OPEN_Error
+        Dim mREADER As OleDbDataReader
+        Dim SQL_STR As String
+        Dim MCOM As OleDbCommand
+
+        SQL_STR = "SELECT * FROM " & TABLE_FAN_DESIGN_T & " WHERE PRJ_NO = ?"
+
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        MCOM.Parameters.AddWithValue("@PRJ_NO", If(PRJ_NO, ""))
+        mREADER = MCOM.ExecuteReader
+        If mREADER.Read Then
+            DATA_READ_DB(mREADER, "PRJ_NO", _MAIN_FORM_TABLE_T_REC.PRJ_NO)
+            DATA_READ_DB(mREADER, "PRJ_OWNER", _MAIN_FORM_TABLE_T_REC.PRJ_OWNER)
+            DATA_READ_DB(mREADER, "PRJ_CUSTOMER", _MAIN_FORM_TABLE_T_REC.PRJ_CUSTOMER)
+            DATA_READ_DB(mREADER, "PRJ_PROJECT_NAME", _MAIN_FORM_TABLE_T_REC.PRJ_PROJECT_NAME)
+            DATA_READ_DB(mREADER, "PRJ_EQUIP_NAME", _MAIN_FORM_TABLE_T_REC.PRJ_EQUIP_NAME)
+
+            USER_LOGIN_HST("프로젝트 OPEN", "PRJ_OWNER:" & _MAIN_FORM_TABLE_T_REC.PRJ_OWNER & ",PRJ_CUSTOMER:" & _MAIN_FORM_TABLE_T_REC.PRJ_CUSTOMER _
+                                            & ",PRJ_PROJECT_NAME:" & _MAIN_FORM_TABLE_T_REC.PRJ_PROJECT_NAME & ",PRJ_EQUIP_NAME:" & _MAIN_FORM_TABLE_T_REC.PRJ_EQUIP_NAME)
+
+            '지점/대리점 출력을 위한 수정
+            DATA_READ_DB(mREADER, "PRJ_EQUIP_NO", _MAIN_FORM_TABLE_T_REC.PRJ_EQUIP_NO)
+            DATA_READ_DB(mREADER, "PRJ_SITE", _MAIN_FORM_TABLE_T_REC.PRJ_SITE)
+            DATA_READ_DB(mREADER, "PRJ_SERVICE_AREA", _MAIN_FORM_TABLE_T_REC.PRJ_SERVICE_AREA)
+            DATA_READ_DB(mREADER, "PRJ_QTY_OPERRATE", _MAIN_FORM_TABLE_T_REC.PRJ_QTY_OPERRATE)
+            DATA_READ_DB(mREADER, "PRJ_QTY_STANBY", _MAIN_FORM_TABLE_T_REC.PRJ_QTY_STANBY)
+            DATA_READ_DB(mREADER, "PRJ_DATE", _MAIN_FORM_TABLE_T_REC.PRJ_DATE)
+            DATA_READ_DB(mREADER, "PRJ_PER_CREATION", _MAIN_FORM_TABLE_T_REC.PRJ_PER_CREATION)
+            DATA_READ_DB(mREADER, "PRJ_PER_CHECKED", _MAIN_FORM_TABLE_T_REC.PRJ_PER_CHECKED)
+            DATA_READ_DB(mREADER, "PRJ_PER_APPROVAL", _MAIN_FORM_TABLE_T_REC.PRJ_PER_APPROVAL)
+            DATA_READ_DB(mREADER, "PRJ_PER_CUSTOMER", _MAIN_FORM_TABLE_T_REC.PRJ_PER_CUSTOMER)
+            DATA_READ_DB(mREADER, "PRJ_PER_USER", _MAIN_FORM_TABLE_T_REC.PRJ_PER_USER)
+            DATA_READ_DB(mREADER, "PRJ_REMARK", _MAIN_FORM_TABLE_T_REC.PRJ_REMARK)
+            DATA_READ_DB(mREADER, "PRJ_REFERENCE", _MAIN_FORM_TABLE_T_REC.PRJ_REFERENCE)
+            DATA_READ_DB(mREADER, "APPROVAL_LINE_PRINT", _MAIN_FORM_TABLE_T_REC.APPROVAL_LINE_PRINT)
+
+            DATA_READ_DB(mREADER, "FAN_TYPE", _MAIN_FORM_TABLE_T_REC.FAN_TYPE)
+            DATA_READ_DB(mREADER, "FAN_TYPE_DETAIL", _MAIN_FORM_TABLE_T_REC.FAN_TYPE_DETAIL)
+            DATA_READ_DB(mREADER, "FAN_MOTOR", _MAIN_FORM_TABLE_T_REC.FAN_MOTOR)
+            DATA_READ_DB(mREADER, "FAN_MOTOR_DESC", _MAIN_FORM_TABLE_T_REC.FAN_MOTOR_DESC)
+            DATA_READ_DB(mREADER, "FAN_DIRECTION", _MAIN_FORM_TABLE_T_REC.FAN_DIRECTION)
+            DATA_READ_DB(mREADER, "FAN_MOTOR_DIR", _MAIN_FORM_TABLE_T_REC.FAN_MOTOR_DIR)
+
+            DATA_READ_DB(mREADER, "DESIGN_OPER_PURPOSE", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_PURPOSE)
+            DATA_READ_DB(mREADER, "DESIGN_OPER_TEMP_AT_MAX", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_TEMP_AT_MAX)
+            DATA_READ_DB(mREADER, "DESIGN_OPER_TEMP", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_TEMP)
+            DATA_READ_DB(mREADER, "DESIGN_OPER_TEMP_OPERATION", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_TEMP_OPERATION)
+            DATA_READ_DB(mREADER, "DESIGN_OPER_REL_HUMIDYTY", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_REL_HUMIDYTY)
+            DATA_READ_DB(mREADER, "DESIGN_OPER_SPEC_WEIGHT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_SPEC_WEIGHT)
+            DATA_READ_DB(mREADER, "DESIGN_OPER_INSTALL", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_INSTALL)
+            DATA_READ_DB(mREADER, "DESIGN_OPER_AIR_CMM_INPUT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_CMM_INPUT)
+            DATA_READ_DB(mREADER, "DESIGN_OPER_AIR_CMM_UNIT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_CMM_UNIT)
+            DATA_READ_DB(mREADER, "DESIGN_OPER_AIR_CMM", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_CMM)
+            DATA_READ_DB(mREADER, "DESIGN_OPER_AIR_PRESS_INPUT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_PRESS_INPUT)
+            DATA_READ_DB(mREADER, "DESIGN_OPER_AIR_PRESS_IN_INPUT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_PRESS_IN_INPUT)
+            DATA_READ_DB(mREADER, "DESIGN_OPER_AIR_PRESS_MMAQ", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_PRESS_MMAQ)
+            DATA_READ_DB(mREADER, "DESIGN_OPER_AIR_PRESS_UNIT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_PRESS_UNIT)
+            DATA_READ_DB(mREADER, "DESIGN_OPER_AIR_TOT_PRESS", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_TOT_PRESS)
+            DATA_READ_DB(mREADER, "DESIGN_OPER_AIR_VANE", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_VANE)
+            DATA_READ_DB(mREADER, "DESIGN_OPER_AIR_FLOW_RATE_IGNORE", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_FLOW_RATE_IGNORE)
+
+            DATA_READ_DB(mREADER, "MOTOR_KW", _MAIN_FORM_TABLE_T_REC.MOTOR_KW)
+            DATA_READ_DB(mREADER, "MOTOR_HP", _MAIN_FORM_TABLE_T_REC.MOTOR_HP)
+            DATA_READ_DB(mREADER, "MOTOR_POLE", _MAIN_FORM_TABLE_T_REC.MOTOR_POLE)
+            DATA_READ_DB(mREADER, "MOTOR_PHASE", _MAIN_FORM_TABLE_T_REC.MOTOR_PHASE)
+            DATA_READ_DB(mREADER, "MOTOR_FREQUENCY", _MAIN_FORM_TABLE_T_REC.MOTOR_FREQUENCY)
+            DATA_READ_DB(mREADER, "MOTOR_VOLT", _MAIN_FORM_TABLE_T_REC.MOTOR_VOLT)
+            DATA_READ_DB(mREADER, "MOTOR_VOLT1", _MAIN_FORM_TABLE_T_REC.MOTOR_VOLT1)
+
+            DATA_READ_DB(mREADER, "MOTOR_LOCATION", _MAIN_FORM_TABLE_T_REC.MOTOR_LOCATION)
+            DATA_READ_DB(mREADER, "MOTOR_ENCLOSURE_COOLING", _MAIN_FORM_TABLE_T_REC.MOTOR_ENCLOSURE_COOLING)
+            DATA_READ_DB(mREADER, "MOTOR_PROTECTION_GRADE", _MAIN_FORM_TABLE_T_REC.MOTOR_PROTECTION_GRADE)
+            DATA_READ_DB(mREADER, "MOTOR_SERVICE_FACTOR", _MAIN_FORM_TABLE_T_REC.MOTOR_SERVICE_FACTOR)
+            DATA_READ_DB(mREADER, "POWER_FACTOR_CHECK", _MAIN_FORM_TABLE_T_REC.POWER_FACTOR_CHECK)
+            DATA_READ_DB(mREADER, "POWER_FACTOR", _MAIN_FORM_TABLE_T_REC.POWER_FACTOR)
+            DATA_READ_DB(mREADER, "MOTOR_STARTING", _MAIN_FORM_TABLE_T_REC.MOTOR_STARTING)
+            DATA_READ_DB(mREADER, "MOTOR_ROTOR_TYPE", _MAIN_FORM_TABLE_T_REC.MOTOR_ROTOR_TYPE)
+            DATA_READ_DB(mREADER, "MOTOR_AMBIENT_TEMP", _MAIN_FORM_TABLE_T_REC.MOTOR_AMBIENT_TEMP)
+            DATA_READ_DB(mREADER, "MOTOR_ALTITUDE", _MAIN_FORM_TABLE_T_REC.MOTOR_ALTITUDE)
+            DATA_READ_DB(mREADER, "MOTOR_AREA_CLASS", _MAIN_FORM_TABLE_T_REC.MOTOR_AREA_CLASS)
+            DATA_READ_DB(mREADER, "MOTOR_STARTING_CURRENT", _MAIN_FORM_TABLE_T_REC.MOTOR_STARTING_CURRENT)
+            DATA_READ_DB(mREADER, "MOTOR_MANUFACTURE", _MAIN_FORM_TABLE_T_REC.MOTOR_MANUFACTURE)
+            DATA_READ_DB(mREADER, "MOTOR_PERMI_COLD", _MAIN_FORM_TABLE_T_REC.MOTOR_PERMI_COLD)
+            DATA_READ_DB(mREADER, "MOTOR_PERMI_HOT", _MAIN_FORM_TABLE_T_REC.MOTOR_PERMI_HOT)
+            DATA_READ_DB(mREADER, "MOTOR_PAINT", _MAIN_FORM_TABLE_T_REC.MOTOR_PAINT)
+            DATA_READ_DB(mREADER, "MOTOR_EFFICIENCY_GRADE", _MAIN_FORM_TABLE_T_REC.MOTOR_EFFICIENCY_GRADE)
+            DATA_READ_DB(mREADER, "MOTOR_APPLICATION_STD", _MAIN_FORM_TABLE_T_REC.MOTOR_APPLICATION_STD)
+
+            DATA_READ_DB(mREADER, "CONST_INLET_TYPE", _MAIN_FORM_TABLE_T_REC.CONST_INLET_TYPE)
+            DATA_READ_DB(mREADER, "CONST_FAN_MODEL_NAME", _MAIN_FORM_TABLE_T_REC.CONST_FAN_MODEL_NAME)
+            DATA_READ_DB(mREADER, "CONST_IMPPELLER_DIA", _MAIN_FORM_TABLE_T_REC.CONST_IMPPELLER_DIA)
+            DATA_READ_DB(mREADER, "CONST_IMPPELLER_TIP_SPEED", _MAIN_FORM_TABLE_T_REC.CONST_IMPPELLER_TIP_SPEED)
+            DATA_READ_DB(mREADER, "CONST_SIZE_INLET", _MAIN_FORM_TABLE_T_REC.CONST_SIZE_INLET)
+            DATA_READ_DB(mREADER, "CONST_SIZE_OUTLET", _MAIN_FORM_TABLE_T_REC.CONST_SIZE_OUTLET)
+            DATA_READ_DB(mREADER, "CONST_CASING_SPLIT", _MAIN_FORM_TABLE_T_REC.CONST_CASING_SPLIT)
+            DATA_READ_DB(mREADER, "CONST_NO_OF_STAGE", _MAIN_FORM_TABLE_T_REC.CONST_NO_OF_STAGE)
+            DATA_READ_DB(mREADER, "CONST_BEARING_POWER_SIDE", _MAIN_FORM_TABLE_T_REC.CONST_BEARING_POWER_SIDE)
+            DATA_READ_DB(mREADER, "CONST_BEARING_POWER_SIDE_UN", _MAIN_FORM_TABLE_T_REC.CONST_BEARING_POWER_SIDE_UN)
+            DATA_READ_DB(mREADER, "CONST_COOLING_METHOD", _MAIN_FORM_TABLE_T_REC.CONST_COOLING_METHOD)
+            DATA_READ_DB(mREADER, "CONST_COOLING_WATER_LPM", _MAIN_FORM_TABLE_T_REC.CONST_COOLING_WATER_LPM)
+            DATA_READ_DB(mREADER, "CONST_LUBRICANT_TYPE", _MAIN_FORM_TABLE_T_REC.CONST_LUBRICANT_TYPE)
+            DATA_READ_DB(mREADER, "CONST_SHAFT_SEAL", _MAIN_FORM_TABLE_T_REC.CONST_SHAFT_SEAL)
+
+            DATA_READ_DB(mREADER, "ACCESSORY_VIVRATION_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_VIVRATION_YESNO)
+            DATA_READ_DB(mREADER, "ACCESSORY_VIVRATION_TYPE", _MAIN_FORM_TABLE_T_REC.ACCESSORY_VIVRATION_TYPE)
+            DATA_READ_DB(mREADER, "ACCESSORY_VIVRATION_BASE_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_VIVRATION_BASE_YESNO)
+            DATA_READ_DB(mREADER, "ACCESSORY_SILENCER", _MAIN_FORM_TABLE_T_REC.ACCESSORY_SILENCER)
+            DATA_READ_DB(mREADER, "ACCESSORY_FILTER", _MAIN_FORM_TABLE_T_REC.ACCESSORY_FILTER)
+            DATA_READ_DB(mREADER, "ACCESSORY_BIRD_SCREEN", _MAIN_FORM_TABLE_T_REC.ACCESSORY_BIRD_SCREEN)
+            DATA_READ_DB(mREADER, "ACCESSORY_ACCESS_DOOR", _MAIN_FORM_TABLE_T_REC.ACCESSORY_ACCESS_DOOR)
+            DATA_READ_DB(mREADER, "ACCESSORY_JOINT_POSITION", _MAIN_FORM_TABLE_T_REC.ACCESSORY_JOINT_POSITION)
+            DATA_READ_DB(mREADER, "ACCESSORY_JOINT_TYPE", _MAIN_FORM_TABLE_T_REC.ACCESSORY_JOINT_TYPE)
+
+            DATA_READ_DB(mREADER, "ACCESSORY_DAMPER_INLET_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_DAMPER_INLET_YESNO)
+            DATA_READ_DB(mREADER, "ACCESSORY_DAMPER_INLET_TYPE", _MAIN_FORM_TABLE_T_REC.ACCESSORY_DAMPER_INLET_TYPE)
+            DATA_READ_DB(mREADER, "ACCESSORY_DAMPER_OUTLET_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_DAMPER_OUTLET_YESNO)
+            DATA_READ_DB(mREADER, "ACCESSORY_DAMPER_OUTLET_TYPE", _MAIN_FORM_TABLE_T_REC.ACCESSORY_DAMPER_OUTLET_TYPE)
+            DATA_READ_DB(mREADER, "ACCESSORY_DISCONNECTION_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_DISCONNECTION_YESNO)
+            DATA_READ_DB(mREADER, "ACCESSORY_LOCAL_OPERATING_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_LOCAL_OPERATING_YESNO)
+            DATA_READ_DB(mREADER, "ACCESSORY_SET_ANCHOR_BOLTNUT_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_SET_ANCHOR_BOLTNUT_YESNO)
+            DATA_READ_DB(mREADER, "ACCESSORY_LOUVER_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_LOUVER_YESNO)
+            DATA_READ_DB(mREADER, "ACCESSORY_COUNTER_FLANGE_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_COUNTER_FLANGE_YESNO)
+            DATA_READ_DB(mREADER, "ACCESSORY_FAN_CASING_DRAIN_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_FAN_CASING_DRAIN_YESNO)
+            DATA_READ_DB(mREADER, "ACCESSORY_SPARE_PART_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_SPARE_PART_YESNO)
+            DATA_READ_DB(mREADER, "ACCESSORY_BELTCOVER_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_BELTCOVER_YESNO)
+
+            DATA_READ_DB(mREADER, "MATERIAL_CASING", _MAIN_FORM_TABLE_T_REC.MATERIAL_CASING)
+            DATA_READ_DB(mREADER, "MATERIAL_BOSS", _MAIN_FORM_TABLE_T_REC.MATERIAL_BOSS)
+            DATA_READ_DB(mREADER, "MATERIAL_DAMPER", _MAIN_FORM_TABLE_T_REC.MATERIAL_DAMPER)
+            DATA_READ_DB(mREADER, "MATERIAL_FANBASE", _MAIN_FORM_TABLE_T_REC.MATERIAL_FANBASE)
+            DATA_READ_DB(mREADER, "MATERIAL_IMPELLER", _MAIN_FORM_TABLE_T_REC.MATERIAL_IMPELLER)
+            DATA_READ_DB(mREADER, "MATERIAL_SHAFT", _MAIN_FORM_TABLE_T_REC.MATERIAL_SHAFT)
+            DATA_READ_DB(mREADER, "MATERIAL_JOINT", _MAIN_FORM_TABLE_T_REC.MATERIAL_JOINT)
+            DATA_READ_DB(mREADER, "MATERIAL_ISOLATOR_BASE", _MAIN_FORM_TABLE_T_REC.MATERIAL_ISOLATOR_BASE)
+            DATA_READ_DB(mREADER, "LOADING_WEIGHT_FAN", _MAIN_FORM_TABLE_T_REC.LOADING_WEIGHT_FAN)
+            DATA_READ_DB(mREADER, "LOADING_WEIGHT_DRIVER", _MAIN_FORM_TABLE_T_REC.LOADING_WEIGHT_DRIVER)
+            DATA_READ_DB(mREADER, "LOADING_WEIGHT_ETC", _MAIN_FORM_TABLE_T_REC.LOADING_WEIGHT_ETC)
+            DATA_READ_DB(mREADER, "LOADING_WEIGHT_TOTAL", _MAIN_FORM_TABLE_T_REC.LOADING_WEIGHT_TOTAL)
+
+            DATA_READ_DB(mREADER, "PAINTING_PRIMER", _MAIN_FORM_TABLE_T_REC.PAINTING_PRIMER)
+            DATA_READ_DB(mREADER, "PAINTING_PRIMER_1ST", _MAIN_FORM_TABLE_T_REC.PAINTING_PRIMER_1ST)
+            DATA_READ_DB(mREADER, "PAINTING_PRIMER_2ND", _MAIN_FORM_TABLE_T_REC.PAINTING_PRIMER_2ND)
+            DATA_READ_DB(mREADER, "PAINTING_PRIMER_FINAL", _MAIN_FORM_TABLE_T_REC.PAINTING_PRIMER_FINAL)
+            DATA_READ_DB(mREADER, "PAINTING_TYPE", _MAIN_FORM_TABLE_T_REC.PAINTING_TYPE)
+
+            DATA_READ_DB(mREADER, "SELECT_NO", _MAIN_FORM_TABLE_T_REC.SelectedModelIndex)
+            SelectedModelIndex = _MAIN_FORM_TABLE_T_REC.SelectedModelIndex
+        End If
+        mREADER.Close()
+
+        Call OPEN_SUB_ISOL() '방진탄성체 선정
+
+        Call OPEN_SUB_VIVLATION() '진동방음
+
+        '------------------------------------------------------------------------------------------------
+        '------------------------------------------------------------------------------------------------
+        '견적서 자동 리스트 및 GRAPH 배열 정의
+        '------------------------------------------------------------------------------------------------
+        '------------------------------------------------------------------------------------------------
+
+        SQL_STR = "SELECT count(*) as cnt FROM " & TABLE_FAN_PRJ_SEARCH_DATA_T & " WHERE PRJ_NO = ?"
+
+        Dim SEARCH_CNT As Integer
+
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        MCOM.Parameters.AddWithValue("@PRJ_NO", If(PRJ_NO, ""))
+        mREADER = MCOM.ExecuteReader
+        If mREADER.Read Then
+            DATA_READ_DB(mREADER, "cnt", SEARCH_CNT)
+        End If
+
+        mREADER.Close()
+
+        If SEARCH_CNT <= 0 Then 'SearchData
+            SearchData = Nothing
+            Exit Sub
+        Else
+            ReDim SearchData(SEARCH_CNT - 1)
+        End If
+
+        SQL_STR = "SELECT * FROM " & TABLE_FAN_PRJ_SEARCH_DATA_T & " WHERE PRJ_NO = ?"
+
+        Dim K As Integer
+
+        K = 0
+
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        MCOM.Parameters.AddWithValue("@PRJ_NO", If(PRJ_NO, ""))
+        mREADER = MCOM.ExecuteReader
+        Do While mREADER.Read
+            '-----------------------------------------------------------------------------------
+            DATA_READ_DB(mREADER, "FAN_TYPE_NO", SearchData(K).FAN_TYPE_NO)
+            DATA_READ_DB(mREADER, "FAN_SIZE", SearchData(K).FAN_SIZE)
+            DATA_READ_DB(mREADER, "FAN_ANGLE", SearchData(K).FAN_ANGLE)
+            DATA_READ_DB(mREADER, "MODEL_NAME", SearchData(K).MODEL_NAME)
+            'FAN_DEFINE_REC 작성
+            Call READ_FAN_DEFINE_REC(Nothing, SearchData(K).FAN_DEFINE_REC, SearchData(K).FAN_TYPE_NO, CInt(SearchData(K).FAN_SIZE), CInt(SearchData(K).FAN_ANGLE))
+            SearchData(K).FAN_DEFINE_REC.MODEL_NAME = SearchData(K).MODEL_NAME
+
+            DATA_READ_DB(mREADER, "풍량", SearchData(K).풍량)
+            DATA_READ_DB(mREADER, "정압", SearchData(K).정압)
+            DATA_READ_DB(mREADER, "전압", SearchData(K).전압)
+            DATA_READ_DB(mREADER, "동압", SearchData(K).동압)
+
+            DATA_READ_DB(mREADER, "VaneDamperPress", SearchData(K).VaneDamperPress)  '2021-10-05
+
+            DATA_READ_DB(mREADER, "MAX_BKW", SearchData(K).MAX_BKW)
+            DATA_READ_DB(mREADER, "MAX_RPM", SearchData(K).MAX_RPM)
+
+            DATA_READ_DB(mREADER, "정압효율", SearchData(K).정압효율)
+            DATA_READ_DB(mREADER, "전압효율", SearchData(K).전압효율)
+            DATA_READ_DB(mREADER, "축동력", SearchData(K).축동력)
+            DATA_READ_DB(mREADER, "소음", SearchData(K).소음)
+            DATA_READ_DB(mREADER, "회전수", SearchData(K).회전수)
+            DATA_READ_DB(mREADER, "출구유속", SearchData(K).출구유속)
+            DATA_READ_DB(mREADER, "모터HP", SearchData(K).모터HP)
+            DATA_READ_DB(mREADER, "모터KW", SearchData(K).모터KW)
+            DATA_READ_DB(mREADER, "X", SearchData(K).X)
+            DATA_READ_DB(mREADER, "Y", SearchData(K).Y)
+            DATA_READ_DB(mREADER, "방진갯수", SearchData(K).방진갯수)
+            DATA_READ_DB(mREADER, "AMCA_성능", SearchData(K).AMCA_성능)
+            DATA_READ_DB(mREADER, "AMCA_소음", SearchData(K).AMCA_소음)
+            DATA_READ_DB(mREADER, "LWA", SearchData(K).LWA)
+
+            DATA_READ_DB(mREADER, "STD_DWG_NAME", SearchData(K).STD_DWG_NAME)
+
+
+            Call OPEN_FAN_PRJ_SEARCH_DATA_CURVE_T(PRJ_NO, K)
+            '-----------------------------------------------------------------------------------
+
+            K = K + 1
+        Loop
+        mREADER.Close()
+
+        Exit Sub
+
+DB_OPEN_Error:
+        If Err.Number <> 0 Then
+
+            MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", " OPEN_DESIGN_DB")
+            SAVE_DESIGN_DB_BOOL = False
+        End If
+    End Sub
+
+    Public Sub OPEN_SUB_ISOL()
+
+        '방진 및 탄성체
+        On Error GoTo OPEN_SUB_ISOL_Error
+        Dim MCOM As OleDbCommand
+        Dim SQL_STR As String
+        Dim mREADER As OleDbDataReader
+
+        SQL_STR = "SELECT * FROM " & TABLE_FAN_PRJ_SUB_ISOL_T & " WHERE PRJ_NO = ?"
+
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        MCOM.Parameters.AddWithValue("@PRJ_NO", If(_MAIN_FORM_TABLE_T_REC.PRJ_NO, ""))
+        mREADER = MCOM.ExecuteReader
+
+        If mREADER.Read = True Then
+            DATA_READ_DB(mREADER, "SAVE_", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.SAVE_)
+            DATA_READ_DB(mREADER, "CBO_MAKER", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.CBO_MAKER)
+            DATA_READ_DB(mREADER, "CBO_MODEL", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.CBO_MODEL)
+            DATA_READ_DB(mREADER, "CBO_DELTA1", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.CBO_DELTA1)
+            DATA_READ_DB(mREADER, "CBO_DELTA2", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.CBO_DELTA2)
+            DATA_READ_DB(mREADER, "ISOL_QTY", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.ISOL_QTY)
+            DATA_READ_DB(mREADER, "WEIGHT_BASE", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.WEIGHT_BASE)
+            DATA_READ_DB(mREADER, "WEIGHT_BKT", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.WEIGHT_BKT)
+            DATA_READ_DB(mREADER, "WEIGHT_CONCRET", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.WEIGHT_CONCRET)
+            DATA_READ_DB(mREADER, "SIZE_1", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.SIZE_1)
+            DATA_READ_DB(mREADER, "SIZE_2", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.SIZE_2)
+            DATA_READ_DB(mREADER, "FAN_CODE", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.FAN_CODE)
+        Else
+            _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.SAVE_ = False
+        End If
+
+        mREADER.Close()
+
+        Exit Sub
+
+OPEN_SUB_ISOL_Error:
+        If Err.Number <> 0 Then
+
+            MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", " OPEN_DESIGN_DB")
+            SAVE_DESIGN_DB_BOOL = False
+        End If
+    End Sub
+
+
+    Public Sub OPEN_SUB_VIVLATION()
+
+        '진동방음반
+        On Error GoTo OPEN_SUB_ISOL_Error
+
+        Dim MCOM As OleDbCommand
+        Dim SQL_STR As String
+        Dim mREADER As OleDbDataReader
+
+        SQL_STR = "SELECT * FROM " & TABLE_FAN_PRJ_SUB_VIVLATION_T & " WHERE PRJ_NO = ?"
+
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        MCOM.Parameters.AddWithValue("@PRJ_NO", If(_MAIN_FORM_TABLE_T_REC.PRJ_NO, ""))
+        mREADER = MCOM.ExecuteReader
+
+        If mREADER.Read = True Then
+            DATA_READ_DB(mREADER, "SAVE_", _MAIN_SUB_PRJ_SUB_VIVLATION_T.SAVE_)
+            DATA_READ_DB(mREADER, "AHU_LENGTH", _MAIN_SUB_PRJ_SUB_VIVLATION_T.AHU_LENGTH)
+            DATA_READ_DB(mREADER, "AHU_WIDTH", _MAIN_SUB_PRJ_SUB_VIVLATION_T.AHU_WIDTH)
+            DATA_READ_DB(mREADER, "AHU_HEIGHT", _MAIN_SUB_PRJ_SUB_VIVLATION_T.AHU_HEIGHT)
+
+
+            DATA_READ_DB(mREADER, "AHU_CASING_THICK", _MAIN_SUB_PRJ_SUB_VIVLATION_T.AHU_CASING_THICK)
+            DATA_READ_DB(mREADER, "AHU_CASING_ANTI_MATERIAL", _MAIN_SUB_PRJ_SUB_VIVLATION_T.AHU_CASING_ANTI_MATERIAL)
+            DATA_READ_DB(mREADER, "AHU_CASING_MATERIAL", _MAIN_SUB_PRJ_SUB_VIVLATION_T.AHU_CASING_MATERIAL)
+
+            DATA_READ_DB(mREADER, "AHU_DAMPER_X", _MAIN_SUB_PRJ_SUB_VIVLATION_T.AHU_DAMPER_X)
+            DATA_READ_DB(mREADER, "AHU_DAMPER_Y", _MAIN_SUB_PRJ_SUB_VIVLATION_T.AHU_DAMPER_Y)
+
+            DATA_READ_DB(mREADER, "SOUND1", _MAIN_SUB_PRJ_SUB_VIVLATION_T.SOUND1)
+            DATA_READ_DB(mREADER, "SOUND2", _MAIN_SUB_PRJ_SUB_VIVLATION_T.SOUND2)
+
+        Else
+            _MAIN_SUB_PRJ_SUB_VIVLATION_T.SAVE_ = False
+        End If
+
+        mREADER.Close()
+
+        Exit Sub
+
+OPEN_SUB_ISOL_Error:
+        If Err.Number <> 0 Then
+
+            MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", " OPEN_DESIGN_DB")
+            SAVE_DESIGN_DB_BOOL = False
+        End If
+
+    End Sub
+
+    ''' <summary>
+    '''DB에서 곡선 데이터를 읽음(SEQ_NO번째 모델)
+    ''' </summary>
+    Public Sub OPEN_FAN_PRJ_SEARCH_DATA_CURVE_T(ByVal PRJ_NO As String, ByVal SEQ_NO As Integer)
+
+        On Error GoTo OPEN_DESIGN_DB_Error
+
+        Dim mREADER As OleDbDataReader
+        Dim SQL_STR As String = ""
+        Dim MCOM As OleDbCommand
+        Dim CNT As Integer
+
+
+        '-----------------------------------------------------------------------------------------------
+        SQL_STR = "SELECT count(*) as cnt FROM " & TABLE_FAN_PRJ_SEARCH_DATA_CURVE_T & " WHERE PRJ_NO = ? and SEQ_NO = " & SEQ_NO
+
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        MCOM.Parameters.AddWithValue("@PRJ_NO", If(PRJ_NO, ""))
+        mREADER = MCOM.ExecuteReader
+        If mREADER.Read Then
+            DATA_READ_DB(mREADER, "cnt", CNT)
+        End If
+        mREADER.Close()
+
+        If CNT <= 0 Then
+            SearchData(SEQ_NO).VSplineData = Nothing
+            Exit Sub
+        Else
+            ReDim SearchData(SEQ_NO).VSplineData(CNT - 1)
+        End If
+        '-----------------------------------------------------------------------------------------------
+
+        SQL_STR = "SELECT * FROM " & TABLE_FAN_PRJ_SEARCH_DATA_CURVE_T & " WHERE PRJ_NO = ? and SEQ_NO = " & SEQ_NO
+
+        Dim K As Integer
+        K = 0
+
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        MCOM.Parameters.AddWithValue("@PRJ_NO", If(PRJ_NO, ""))
+        mREADER = MCOM.ExecuteReader
+        Do While mREADER.Read
+
+            DATA_READ_DB(mREADER, "풍량", SearchData(SEQ_NO).VSplineData(K).풍량)
+            DATA_READ_DB(mREADER, "정압", SearchData(SEQ_NO).VSplineData(K).정압)
+            DATA_READ_DB(mREADER, "전압", SearchData(SEQ_NO).VSplineData(K).전압)
+            DATA_READ_DB(mREADER, "축동력", SearchData(SEQ_NO).VSplineData(K).축동력)
+
+            K = K + 1
+        Loop
+        mREADER.Close()
+
+        Exit Sub
+
+OPEN_DESIGN_DB_Error:
+        If Err.Number <> 0 Then
+
+            MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", " OPEN_FAN_PRJ_SEARCH_DATA_CURVE_T")
+            SAVE_DESIGN_DB_BOOL = False
+
+        End If
+
+    End Sub
+
+    '''<summary>
+    ''' AUTO_SEARCH_DATA : 수주리스트에서 파일을 불러온경우만 데이타를 따로 처리하고, Save 메시지를 보여주지않는다 .
+    '''</summary>
+    Public Sub SAVE_DESIGN_DB(Optional ByVal AUTO_SEARCH_DATA As Boolean = False)
+        '중복체크후 autoselect Reload
+        On Error GoTo SAVE_DESIGN_DB_Error
+
+        If _MAIN_FORM_TABLE_T_REC.PRJ_OWNER = "" Or _MAIN_FORM_TABLE_T_REC.PRJ_CUSTOMER = "" Or _MAIN_FORM_TABLE_T_REC.PRJ_EQUIP_NO = "" Then
+            MsgBox("거래처, 현장명,장비번호는 반드시 입력 바랍니다.")
+            Exit Sub
+        End If
+
+
+        Dim RESULT_PRJ_NO As String = ""
+
+        Dim SQL_STR As String
+        Dim MCOM As OleDbCommand
+        Dim mREADER As OleDbDataReader
+
+
+        SQL_STR = "SELECT PRJ_NO FROM " & TABLE_FAN_DESIGN_T & " WHERE PRJ_OWNER = '" & _MAIN_FORM_TABLE_T_REC.PRJ_OWNER.Replace("'", "''") & "' AND  PRJ_CUSTOMER = '" & _MAIN_FORM_TABLE_T_REC.PRJ_CUSTOMER.Replace("'", "''") & "' AND  PRJ_PROJECT_NAME = '" & _MAIN_FORM_TABLE_T_REC.PRJ_PROJECT_NAME.Replace("'", "''") & "' AND  PRJ_EQUIP_NO = '" & _MAIN_FORM_TABLE_T_REC.PRJ_EQUIP_NO.Replace("'", "''") & "'  "
+
+        If USER_REC.USER_GUBUN = _사용자구분.elvelin Then
+            SQL_STR = SQL_STR & " AND  USER_ID = ?"
+        End If
+
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        If USER_REC.USER_GUBUN = _사용자구분.elvelin Then
+            MCOM.Parameters.AddWithValue("@USER_ID", If(USER_REC.USER_ID, ""))
+        End If
+        mREADER = MCOM.ExecuteReader
+        Dim I As Integer = 1
+        If mREADER.Read Then
+            DATA_READ_DB(mREADER, "PRJ_NO", RESULT_PRJ_NO)
+        End If
+        mREADER.Close()
+        SAVE_DESIGN_DB_BOOL = True
+
+        Dim RESULT As MsgBoxResult
+        If RESULT_PRJ_NO <> "" And AUTO_SEARCH_DATA = False Then '프로젝트 중복체크--------------------------------------------------
+            RESULT = MsgBox("저장하려는 프로젝트데이타(Owner,Customer,Project Name, Equip No)가 이미 있습니다." + vbCrLf + "신규등록은 (Yes) " + vbCrLf + "수정등록은 (No) " + vbCrLf + "저장취소는 (Cancel) 를 서택하세요.", MsgBoxStyle.YesNoCancel)
+
+            If RESULT = MsgBoxResult.Cancel Then  '취소
+                Exit Sub
+            ElseIf RESULT = MsgBoxResult.Yes Then  '신규등록(모든 마스터 파일 신규등록)
+                _MAIN_FORM_TABLE_T_REC.PRJ_NO = GET_TABLE_SEQ_NO(TABLE_FAN_DESIGN_T, "PRJ_NO")
+                SAVE_DESIGN_DB_MAIN_FORM(True)
+            Else  '수정등록
+                _MAIN_FORM_TABLE_T_REC.PRJ_NO = RESULT_PRJ_NO
+                SAVE_DESIGN_DB_MAIN_FORM()
+            End If
+        Else 'Insert
+            _MAIN_FORM_TABLE_T_REC.PRJ_NO = GET_TABLE_SEQ_NO(TABLE_FAN_DESIGN_T, "PRJ_NO")
+            SAVE_DESIGN_DB_MAIN_FORM(True)
+        End If
+
+        If AUTO_SEARCH_DATA = False Then 'Save 메시지를 보여주거나 select하는 경우
+            If SAVE_DESIGN_DB_BOOL = False Then
+                MsgBox("데이타 저장에 실패하였습니다." + vbCrLf + "재시도 바랍니다.")
+            Else
+                MsgBox("데이타를 저장하였습니다.")
+
+                '--------------------------------------------------------------------------------------
+                '태일인 경우 재선정 가능하도록 해당 프로젝트번호 업데이트------------------------------
+                '--------------------------------------------------------------------------------------
+
+                If USER_REC.USER_GUBUN = _사용자구분.태일 Then
+                    SQL_STR = "SELECT * FROM " & TABLE_SALE_ESTIMATE_AUTO_T & " where PRJ_NO = ?"
+                    MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+                    MCOM.Parameters.AddWithValue("@PRJ_NO", If(_MAIN_FORM_TABLE_T_REC.PRJ_NO, ""))
+                    mREADER = MCOM.ExecuteReader
+                    If mREADER.Read Then
+                        DATA_READ_DB(mREADER, "PRJ_NO", RESULT_PRJ_NO)
+                        SAVE__ESTIMATE_AUTO_SEARCH_REC_UPDATE()
+                    End If
+                    mREADER.Close()
+                    '--------------------------------------------------------------------------------------
+                End If
+            End If
+        End If
+        Exit Sub
+
+SAVE_DESIGN_DB_Error:
+        If Err.Number <> 0 Then
+
+            MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", " Error")
+        End If
+    End Sub
+
+    Public Sub SAVE_DESIGN_DB_MAIN_FORM(Optional ByVal INSERT As Boolean = False)
+        '-----------------------------------------------------------------------------------------------
+        '작성자요구사항설정
+        '-----------------------------------------------------------------------------------------------
+        On Error GoTo SAVE_DESIGN_DB_DESIGN__Error
+        Dim SQL_STR As String = ""
+        Dim MCOM As OleDbCommand
+        Dim 필드명 As String = ""
+
+        _MAIN_FORM_TABLE_T_REC.SelectedModelIndex = Mod_Curve_CALCULATION.SelectedModelIndex
+        If INSERT = True Then
+            SQL_STR = "INSERT INTO " & TABLE_FAN_DESIGN_T & " (  "
+
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_NO", _MAIN_FORM_TABLE_T_REC.PRJ_NO)
+            INSERT_MAKE(SQL_STR, 필드명, "USER_ID", USER_REC.USER_ID)
+
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_OWNER", _MAIN_FORM_TABLE_T_REC.PRJ_OWNER)
+
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_CUSTOMER", _MAIN_FORM_TABLE_T_REC.PRJ_CUSTOMER)
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_PROJECT_NAME", _MAIN_FORM_TABLE_T_REC.PRJ_PROJECT_NAME)
+
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_EQUIP_NAME", _MAIN_FORM_TABLE_T_REC.PRJ_EQUIP_NAME)
+
+            '지점/대리점 출력을 위한 수정
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_EQUIP_NO", _MAIN_FORM_TABLE_T_REC.PRJ_EQUIP_NO)
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_SITE", _MAIN_FORM_TABLE_T_REC.PRJ_SITE)
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_SERVICE_AREA", _MAIN_FORM_TABLE_T_REC.PRJ_SERVICE_AREA)
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_QTY_OPERRATE", _MAIN_FORM_TABLE_T_REC.PRJ_QTY_OPERRATE)
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_QTY_STANBY", _MAIN_FORM_TABLE_T_REC.PRJ_QTY_STANBY)
+
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_DATE", _MAIN_FORM_TABLE_T_REC.PRJ_DATE)
+
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_PER_CREATION", _MAIN_FORM_TABLE_T_REC.PRJ_PER_CREATION)
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_PER_CHECKED", _MAIN_FORM_TABLE_T_REC.PRJ_PER_CHECKED)
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_PER_APPROVAL", _MAIN_FORM_TABLE_T_REC.PRJ_PER_APPROVAL)
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_PER_CUSTOMER", _MAIN_FORM_TABLE_T_REC.PRJ_PER_CUSTOMER)
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_PER_USER", _MAIN_FORM_TABLE_T_REC.PRJ_PER_USER)
+
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_REMARK", _MAIN_FORM_TABLE_T_REC.PRJ_REMARK)
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_REFERENCE", _MAIN_FORM_TABLE_T_REC.PRJ_REFERENCE)
+            INSERT_MAKE(SQL_STR, 필드명, "APPROVAL_LINE_PRINT", _MAIN_FORM_TABLE_T_REC.APPROVAL_LINE_PRINT)
+
+            INSERT_MAKE(SQL_STR, 필드명, "FAN_TYPE", _MAIN_FORM_TABLE_T_REC.FAN_TYPE)
+            INSERT_MAKE(SQL_STR, 필드명, "FAN_TYPE_DETAIL", _MAIN_FORM_TABLE_T_REC.FAN_TYPE_DETAIL)
+            INSERT_MAKE(SQL_STR, 필드명, "FAN_MOTOR", _MAIN_FORM_TABLE_T_REC.FAN_MOTOR)
+            INSERT_MAKE(SQL_STR, 필드명, "FAN_MOTOR_DESC", _MAIN_FORM_TABLE_T_REC.FAN_MOTOR_DESC)
+            INSERT_MAKE(SQL_STR, 필드명, "FAN_DIRECTION", _MAIN_FORM_TABLE_T_REC.FAN_DIRECTION)
+            INSERT_MAKE(SQL_STR, 필드명, "FAN_MOTOR_DIR", _MAIN_FORM_TABLE_T_REC.FAN_MOTOR_DIR)
+
+
+            ' Design Operating Condition
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_PURPOSE", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_PURPOSE)
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_TEMP_AT_MAX", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_TEMP_AT_MAX)
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_TEMP", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_TEMP)
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_TEMP_OPERATION", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_TEMP_OPERATION)
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_REL_HUMIDYTY", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_REL_HUMIDYTY)
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_SPEC_WEIGHT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_SPEC_WEIGHT)
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_INSTALL", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_INSTALL)
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_AIR_CMM_INPUT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_CMM_INPUT)
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_AIR_CMM_UNIT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_CMM_UNIT)
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_AIR_CMM", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_CMM)
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_AIR_PRESS_INPUT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_PRESS_INPUT)
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_AIR_PRESS_IN_INPUT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_PRESS_IN_INPUT)
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_AIR_PRESS_SUM", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_PRESS_SUM)
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_AIR_PRESS_UNIT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_PRESS_UNIT)
+
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_AIR_PRESS_MMAQ", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_PRESS_MMAQ)
+
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_AIR_TOT_PRESS", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_TOT_PRESS)
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_AIR_VANE", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_VANE)
+            INSERT_MAKE(SQL_STR, 필드명, "DESIGN_OPER_AIR_FLOW_RATE_IGNORE", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_FLOW_RATE_IGNORE)
+
+            ' Motor Condition
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_KW", _MAIN_FORM_TABLE_T_REC.MOTOR_KW)
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_HP", _MAIN_FORM_TABLE_T_REC.MOTOR_HP)
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_POLE", _MAIN_FORM_TABLE_T_REC.MOTOR_POLE)
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_PHASE", _MAIN_FORM_TABLE_T_REC.MOTOR_PHASE)
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_FREQUENCY", _MAIN_FORM_TABLE_T_REC.MOTOR_FREQUENCY)
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_VOLT", _MAIN_FORM_TABLE_T_REC.MOTOR_VOLT)
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_VOLT1", _MAIN_FORM_TABLE_T_REC.MOTOR_VOLT1)
+
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_LOCATION", _MAIN_FORM_TABLE_T_REC.MOTOR_LOCATION)
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_ENCLOSURE_COOLING", _MAIN_FORM_TABLE_T_REC.MOTOR_ENCLOSURE_COOLING)
+
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_PROTECTION_GRADE", _MAIN_FORM_TABLE_T_REC.MOTOR_PROTECTION_GRADE)
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_SERVICE_FACTOR", _MAIN_FORM_TABLE_T_REC.MOTOR_SERVICE_FACTOR)
+
+            INSERT_MAKE(SQL_STR, 필드명, "POWER_FACTOR_CHECK", _MAIN_FORM_TABLE_T_REC.POWER_FACTOR_CHECK)
+            INSERT_MAKE(SQL_STR, 필드명, "POWER_FACTOR", _MAIN_FORM_TABLE_T_REC.POWER_FACTOR)
+
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_STARTING", _MAIN_FORM_TABLE_T_REC.MOTOR_STARTING)
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_ROTOR_TYPE", _MAIN_FORM_TABLE_T_REC.MOTOR_ROTOR_TYPE)
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_AMBIENT_TEMP", _MAIN_FORM_TABLE_T_REC.MOTOR_AMBIENT_TEMP)
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_ALTITUDE", _MAIN_FORM_TABLE_T_REC.MOTOR_ALTITUDE)
+
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_AREA_CLASS", _MAIN_FORM_TABLE_T_REC.MOTOR_AREA_CLASS)
+
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_STARTING_CURRENT", _MAIN_FORM_TABLE_T_REC.MOTOR_STARTING_CURRENT)
+
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_MANUFACTURE", _MAIN_FORM_TABLE_T_REC.MOTOR_MANUFACTURE)
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_PERMI_COLD", _MAIN_FORM_TABLE_T_REC.MOTOR_PERMI_COLD)
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_PERMI_HOT", _MAIN_FORM_TABLE_T_REC.MOTOR_PERMI_HOT)
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_PAINT", _MAIN_FORM_TABLE_T_REC.MOTOR_PAINT)
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_EFFICIENCY_GRADE", _MAIN_FORM_TABLE_T_REC.MOTOR_EFFICIENCY_GRADE)
+            INSERT_MAKE(SQL_STR, 필드명, "MOTOR_APPLICATION_STD", _MAIN_FORM_TABLE_T_REC.MOTOR_APPLICATION_STD)
+
+            ' Fan Construction
+            INSERT_MAKE(SQL_STR, 필드명, "CONST_INLET_TYPE", _MAIN_FORM_TABLE_T_REC.CONST_INLET_TYPE)
+            INSERT_MAKE(SQL_STR, 필드명, "CONST_FAN_MODEL_NAME", _MAIN_FORM_TABLE_T_REC.CONST_FAN_MODEL_NAME)
+            INSERT_MAKE(SQL_STR, 필드명, "CONST_IMPPELLER_DIA", _MAIN_FORM_TABLE_T_REC.CONST_IMPPELLER_DIA)
+            INSERT_MAKE(SQL_STR, 필드명, "CONST_IMPPELLER_TIP_SPEED", _MAIN_FORM_TABLE_T_REC.CONST_IMPPELLER_TIP_SPEED)
+            INSERT_MAKE(SQL_STR, 필드명, "CONST_SIZE_INLET", _MAIN_FORM_TABLE_T_REC.CONST_SIZE_INLET)
+            INSERT_MAKE(SQL_STR, 필드명, "CONST_SIZE_OUTLET", _MAIN_FORM_TABLE_T_REC.CONST_SIZE_OUTLET)
+            INSERT_MAKE(SQL_STR, 필드명, "CONST_CASING_SPLIT", _MAIN_FORM_TABLE_T_REC.CONST_CASING_SPLIT)
+            INSERT_MAKE(SQL_STR, 필드명, "CONST_NO_OF_STAGE", _MAIN_FORM_TABLE_T_REC.CONST_NO_OF_STAGE)
+
+            INSERT_MAKE(SQL_STR, 필드명, "CONST_BEARING_POWER_SIDE", _MAIN_FORM_TABLE_T_REC.CONST_BEARING_POWER_SIDE)
+            INSERT_MAKE(SQL_STR, 필드명, "CONST_BEARING_POWER_SIDE_UN", _MAIN_FORM_TABLE_T_REC.CONST_BEARING_POWER_SIDE_UN)
+
+
+            INSERT_MAKE(SQL_STR, 필드명, "CONST_COOLING_METHOD", _MAIN_FORM_TABLE_T_REC.CONST_COOLING_METHOD)
+            INSERT_MAKE(SQL_STR, 필드명, "CONST_COOLING_WATER_LPM", _MAIN_FORM_TABLE_T_REC.CONST_COOLING_WATER_LPM)
+
+            INSERT_MAKE(SQL_STR, 필드명, "CONST_LUBRICANT_TYPE", _MAIN_FORM_TABLE_T_REC.CONST_LUBRICANT_TYPE)
+            INSERT_MAKE(SQL_STR, 필드명, "CONST_SHAFT_SEAL", _MAIN_FORM_TABLE_T_REC.CONST_SHAFT_SEAL)
+
+            ' Accessreis
+
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_VIVRATION_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_VIVRATION_YESNO)
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_VIVRATION_TYPE", _MAIN_FORM_TABLE_T_REC.ACCESSORY_VIVRATION_TYPE)
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_VIVRATION_BASE_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_VIVRATION_BASE_YESNO)
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_SILENCER", _MAIN_FORM_TABLE_T_REC.ACCESSORY_SILENCER)
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_FILTER", _MAIN_FORM_TABLE_T_REC.ACCESSORY_FILTER)
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_BIRD_SCREEN", _MAIN_FORM_TABLE_T_REC.ACCESSORY_BIRD_SCREEN)
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_ACCESS_DOOR", _MAIN_FORM_TABLE_T_REC.ACCESSORY_ACCESS_DOOR)
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_JOINT_POSITION", _MAIN_FORM_TABLE_T_REC.ACCESSORY_JOINT_POSITION)
+
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_JOINT_TYPE", _MAIN_FORM_TABLE_T_REC.ACCESSORY_JOINT_TYPE)
+
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_DAMPER_INLET_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_DAMPER_INLET_YESNO)
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_DAMPER_INLET_TYPE", _MAIN_FORM_TABLE_T_REC.ACCESSORY_DAMPER_INLET_TYPE)
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_DAMPER_OUTLET_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_DAMPER_OUTLET_YESNO)
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_DAMPER_OUTLET_TYPE", _MAIN_FORM_TABLE_T_REC.ACCESSORY_DAMPER_OUTLET_TYPE)
+
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_DISCONNECTION_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_DISCONNECTION_YESNO)
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_LOCAL_OPERATING_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_LOCAL_OPERATING_YESNO)
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_SET_ANCHOR_BOLTNUT_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_SET_ANCHOR_BOLTNUT_YESNO)
+
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_LOUVER_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_LOUVER_YESNO)
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_COUNTER_FLANGE_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_COUNTER_FLANGE_YESNO)
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_FAN_CASING_DRAIN_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_FAN_CASING_DRAIN_YESNO)
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_SPARE_PART_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_SPARE_PART_YESNO)
+            INSERT_MAKE(SQL_STR, 필드명, "ACCESSORY_BELTCOVER_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_BELTCOVER_YESNO)
+
+            'Material of Construction
+            INSERT_MAKE(SQL_STR, 필드명, "MATERIAL_CASING", _MAIN_FORM_TABLE_T_REC.MATERIAL_CASING)
+            INSERT_MAKE(SQL_STR, 필드명, "MATERIAL_BOSS", _MAIN_FORM_TABLE_T_REC.MATERIAL_BOSS)
+            INSERT_MAKE(SQL_STR, 필드명, "MATERIAL_DAMPER", _MAIN_FORM_TABLE_T_REC.MATERIAL_DAMPER)
+            INSERT_MAKE(SQL_STR, 필드명, "MATERIAL_FANBASE", _MAIN_FORM_TABLE_T_REC.MATERIAL_FANBASE)
+            INSERT_MAKE(SQL_STR, 필드명, "MATERIAL_IMPELLER", _MAIN_FORM_TABLE_T_REC.MATERIAL_IMPELLER)
+            INSERT_MAKE(SQL_STR, 필드명, "MATERIAL_SHAFT", _MAIN_FORM_TABLE_T_REC.MATERIAL_SHAFT)
+            INSERT_MAKE(SQL_STR, 필드명, "MATERIAL_JOINT", _MAIN_FORM_TABLE_T_REC.MATERIAL_JOINT)
+            INSERT_MAKE(SQL_STR, 필드명, "MATERIAL_ISOLATOR_BASE", _MAIN_FORM_TABLE_T_REC.MATERIAL_ISOLATOR_BASE)
+
+            INSERT_MAKE(SQL_STR, 필드명, "LOADING_WEIGHT_FAN", _MAIN_FORM_TABLE_T_REC.LOADING_WEIGHT_FAN)
+            INSERT_MAKE(SQL_STR, 필드명, "LOADING_WEIGHT_DRIVER", _MAIN_FORM_TABLE_T_REC.LOADING_WEIGHT_DRIVER)
+            INSERT_MAKE(SQL_STR, 필드명, "LOADING_WEIGHT_ETC", _MAIN_FORM_TABLE_T_REC.LOADING_WEIGHT_ETC)
+            INSERT_MAKE(SQL_STR, 필드명, "LOADING_WEIGHT_TOTAL", _MAIN_FORM_TABLE_T_REC.LOADING_WEIGHT_TOTAL)
+
+            ''PAINTING
+            INSERT_MAKE(SQL_STR, 필드명, "PAINTING_PRIMER", _MAIN_FORM_TABLE_T_REC.PAINTING_PRIMER)
+            INSERT_MAKE(SQL_STR, 필드명, "PAINTING_PRIMER_1ST", _MAIN_FORM_TABLE_T_REC.PAINTING_PRIMER_1ST)
+            INSERT_MAKE(SQL_STR, 필드명, "PAINTING_PRIMER_2ND", _MAIN_FORM_TABLE_T_REC.PAINTING_PRIMER_2ND)
+            INSERT_MAKE(SQL_STR, 필드명, "PAINTING_PRIMER_FINAL", _MAIN_FORM_TABLE_T_REC.PAINTING_PRIMER_FINAL)
+            INSERT_MAKE(SQL_STR, 필드명, "PAINTING_TYPE", _MAIN_FORM_TABLE_T_REC.PAINTING_TYPE)
+
+            ''SELECT_NO
+            INSERT_MAKE(SQL_STR, 필드명, "SELECT_NO", _MAIN_FORM_TABLE_T_REC.SelectedModelIndex, True)
+
+            SQL_STR = SQL_STR & 필드명
+
+
+        Else
+            SQL_STR = " UPDATE " & TABLE_FAN_DESIGN_T & " SET "
+
+            UPDATE_MAKE(SQL_STR, "PRJ_NO", _MAIN_FORM_TABLE_T_REC.PRJ_NO)
+            UPDATE_MAKE(SQL_STR, "USER_ID", USER_REC.USER_ID)
+            UPDATE_MAKE(SQL_STR, "PRJ_OWNER", _MAIN_FORM_TABLE_T_REC.PRJ_OWNER)
+            UPDATE_MAKE(SQL_STR, "PRJ_CUSTOMER", _MAIN_FORM_TABLE_T_REC.PRJ_CUSTOMER)
+            UPDATE_MAKE(SQL_STR, "PRJ_PROJECT_NAME", _MAIN_FORM_TABLE_T_REC.PRJ_PROJECT_NAME)
+            UPDATE_MAKE(SQL_STR, "PRJ_EQUIP_NAME", _MAIN_FORM_TABLE_T_REC.PRJ_EQUIP_NAME)
+
+            '지점/대리점 출력을 위한 수정
+            UPDATE_MAKE(SQL_STR, "PRJ_EQUIP_NO", _MAIN_FORM_TABLE_T_REC.PRJ_EQUIP_NO)
+            UPDATE_MAKE(SQL_STR, "PRJ_SITE", _MAIN_FORM_TABLE_T_REC.PRJ_SITE)
+            UPDATE_MAKE(SQL_STR, "PRJ_SERVICE_AREA", _MAIN_FORM_TABLE_T_REC.PRJ_SERVICE_AREA)
+            UPDATE_MAKE(SQL_STR, "PRJ_QTY_OPERRATE", _MAIN_FORM_TABLE_T_REC.PRJ_QTY_OPERRATE)
+            UPDATE_MAKE(SQL_STR, "PRJ_QTY_STANBY", _MAIN_FORM_TABLE_T_REC.PRJ_QTY_STANBY)
+
+            UPDATE_MAKE(SQL_STR, "PRJ_DATE", _MAIN_FORM_TABLE_T_REC.PRJ_DATE)
+
+            UPDATE_MAKE(SQL_STR, "PRJ_PER_CREATION", _MAIN_FORM_TABLE_T_REC.PRJ_PER_CREATION)
+            UPDATE_MAKE(SQL_STR, "PRJ_PER_CHECKED", _MAIN_FORM_TABLE_T_REC.PRJ_PER_CHECKED)
+            UPDATE_MAKE(SQL_STR, "PRJ_PER_APPROVAL", _MAIN_FORM_TABLE_T_REC.PRJ_PER_APPROVAL)
+            UPDATE_MAKE(SQL_STR, "PRJ_PER_CUSTOMER", _MAIN_FORM_TABLE_T_REC.PRJ_PER_CUSTOMER)
+            UPDATE_MAKE(SQL_STR, "PRJ_PER_USER", _MAIN_FORM_TABLE_T_REC.PRJ_PER_USER)
+
+            UPDATE_MAKE(SQL_STR, "PRJ_REMARK", _MAIN_FORM_TABLE_T_REC.PRJ_REMARK)
+            UPDATE_MAKE(SQL_STR, "PRJ_REFERENCE", _MAIN_FORM_TABLE_T_REC.PRJ_REFERENCE)
+
+            UPDATE_MAKE(SQL_STR, "APPROVAL_LINE_PRINT", _MAIN_FORM_TABLE_T_REC.APPROVAL_LINE_PRINT)
+
+            UPDATE_MAKE(SQL_STR, "FAN_TYPE", _MAIN_FORM_TABLE_T_REC.FAN_TYPE)
+            UPDATE_MAKE(SQL_STR, "FAN_TYPE_DETAIL", _MAIN_FORM_TABLE_T_REC.FAN_TYPE_DETAIL)
+            UPDATE_MAKE(SQL_STR, "FAN_MOTOR", _MAIN_FORM_TABLE_T_REC.FAN_MOTOR)
+            UPDATE_MAKE(SQL_STR, "FAN_MOTOR_DESC", _MAIN_FORM_TABLE_T_REC.FAN_MOTOR_DESC)
+            UPDATE_MAKE(SQL_STR, "FAN_DIRECTION", _MAIN_FORM_TABLE_T_REC.FAN_DIRECTION)
+            UPDATE_MAKE(SQL_STR, "FAN_MOTOR_DIR", _MAIN_FORM_TABLE_T_REC.FAN_MOTOR_DIR)
+
+
+            ' Design Operating Condition
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_PURPOSE", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_PURPOSE)
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_TEMP_AT_MAX", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_TEMP_AT_MAX)
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_TEMP", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_TEMP)
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_TEMP_OPERATION", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_TEMP_OPERATION)
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_REL_HUMIDYTY", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_REL_HUMIDYTY)
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_SPEC_WEIGHT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_SPEC_WEIGHT)
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_INSTALL", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_INSTALL)
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_AIR_CMM_INPUT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_CMM_INPUT)
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_AIR_CMM_UNIT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_CMM_UNIT)
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_AIR_CMM", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_CMM)
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_AIR_PRESS_INPUT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_PRESS_INPUT)
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_AIR_PRESS_IN_INPUT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_PRESS_IN_INPUT)
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_AIR_PRESS_SUM", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_PRESS_SUM)
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_AIR_PRESS_MMAQ", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_PRESS_MMAQ)
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_AIR_PRESS_UNIT", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_PRESS_UNIT)
+
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_AIR_TOT_PRESS", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_TOT_PRESS)
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_AIR_VANE", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_VANE)
+            UPDATE_MAKE(SQL_STR, "DESIGN_OPER_AIR_FLOW_RATE_IGNORE", _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_FLOW_RATE_IGNORE)
+
+            ' Motor Condition
+            UPDATE_MAKE(SQL_STR, "MOTOR_KW", _MAIN_FORM_TABLE_T_REC.MOTOR_KW)
+            UPDATE_MAKE(SQL_STR, "MOTOR_HP", _MAIN_FORM_TABLE_T_REC.MOTOR_HP)
+            UPDATE_MAKE(SQL_STR, "MOTOR_POLE", _MAIN_FORM_TABLE_T_REC.MOTOR_POLE)
+            UPDATE_MAKE(SQL_STR, "MOTOR_PHASE", _MAIN_FORM_TABLE_T_REC.MOTOR_PHASE)
+            UPDATE_MAKE(SQL_STR, "MOTOR_FREQUENCY", _MAIN_FORM_TABLE_T_REC.MOTOR_FREQUENCY)
+            UPDATE_MAKE(SQL_STR, "MOTOR_VOLT", _MAIN_FORM_TABLE_T_REC.MOTOR_VOLT)
+            UPDATE_MAKE(SQL_STR, "MOTOR_VOLT1", _MAIN_FORM_TABLE_T_REC.MOTOR_VOLT1)
+
+            UPDATE_MAKE(SQL_STR, "MOTOR_LOCATION", _MAIN_FORM_TABLE_T_REC.MOTOR_LOCATION)
+            UPDATE_MAKE(SQL_STR, "MOTOR_ENCLOSURE_COOLING", _MAIN_FORM_TABLE_T_REC.MOTOR_ENCLOSURE_COOLING)
+            UPDATE_MAKE(SQL_STR, "MOTOR_PROTECTION_GRADE", _MAIN_FORM_TABLE_T_REC.MOTOR_PROTECTION_GRADE)
+            UPDATE_MAKE(SQL_STR, "MOTOR_SERVICE_FACTOR", _MAIN_FORM_TABLE_T_REC.MOTOR_SERVICE_FACTOR)
+            UPDATE_MAKE(SQL_STR, "POWER_FACTOR_CHECK", _MAIN_FORM_TABLE_T_REC.POWER_FACTOR_CHECK)
+            UPDATE_MAKE(SQL_STR, "POWER_FACTOR", _MAIN_FORM_TABLE_T_REC.POWER_FACTOR)
+            UPDATE_MAKE(SQL_STR, "MOTOR_STARTING", _MAIN_FORM_TABLE_T_REC.MOTOR_STARTING)
+            UPDATE_MAKE(SQL_STR, "MOTOR_ROTOR_TYPE", _MAIN_FORM_TABLE_T_REC.MOTOR_ROTOR_TYPE)
+            UPDATE_MAKE(SQL_STR, "MOTOR_AMBIENT_TEMP", _MAIN_FORM_TABLE_T_REC.MOTOR_AMBIENT_TEMP)
+            UPDATE_MAKE(SQL_STR, "MOTOR_ALTITUDE", _MAIN_FORM_TABLE_T_REC.MOTOR_ALTITUDE)
+            UPDATE_MAKE(SQL_STR, "MOTOR_AREA_CLASS", _MAIN_FORM_TABLE_T_REC.MOTOR_AREA_CLASS)
+
+            UPDATE_MAKE(SQL_STR, "MOTOR_STARTING_CURRENT", _MAIN_FORM_TABLE_T_REC.MOTOR_STARTING_CURRENT)
+
+            UPDATE_MAKE(SQL_STR, "MOTOR_MANUFACTURE", _MAIN_FORM_TABLE_T_REC.MOTOR_MANUFACTURE)
+            UPDATE_MAKE(SQL_STR, "MOTOR_PERMI_COLD", _MAIN_FORM_TABLE_T_REC.MOTOR_PERMI_COLD)
+            UPDATE_MAKE(SQL_STR, "MOTOR_PERMI_HOT", _MAIN_FORM_TABLE_T_REC.MOTOR_PERMI_HOT)
+            UPDATE_MAKE(SQL_STR, "MOTOR_PAINT", _MAIN_FORM_TABLE_T_REC.MOTOR_PAINT)
+            UPDATE_MAKE(SQL_STR, "MOTOR_EFFICIENCY_GRADE", _MAIN_FORM_TABLE_T_REC.MOTOR_EFFICIENCY_GRADE)
+            UPDATE_MAKE(SQL_STR, "MOTOR_APPLICATION_STD", _MAIN_FORM_TABLE_T_REC.MOTOR_APPLICATION_STD)
+
+            ' Fan Construction
+            UPDATE_MAKE(SQL_STR, "CONST_INLET_TYPE", _MAIN_FORM_TABLE_T_REC.CONST_INLET_TYPE)
+            UPDATE_MAKE(SQL_STR, "CONST_FAN_MODEL_NAME", _MAIN_FORM_TABLE_T_REC.CONST_FAN_MODEL_NAME)
+            UPDATE_MAKE(SQL_STR, "CONST_IMPPELLER_DIA", _MAIN_FORM_TABLE_T_REC.CONST_IMPPELLER_DIA)
+            UPDATE_MAKE(SQL_STR, "CONST_IMPPELLER_TIP_SPEED", _MAIN_FORM_TABLE_T_REC.CONST_IMPPELLER_TIP_SPEED)
+            UPDATE_MAKE(SQL_STR, "CONST_SIZE_INLET", _MAIN_FORM_TABLE_T_REC.CONST_SIZE_INLET)
+            UPDATE_MAKE(SQL_STR, "CONST_SIZE_OUTLET", _MAIN_FORM_TABLE_T_REC.CONST_SIZE_OUTLET)
+            UPDATE_MAKE(SQL_STR, "CONST_CASING_SPLIT", _MAIN_FORM_TABLE_T_REC.CONST_CASING_SPLIT)
+            UPDATE_MAKE(SQL_STR, "CONST_NO_OF_STAGE", _MAIN_FORM_TABLE_T_REC.CONST_NO_OF_STAGE)
+
+            UPDATE_MAKE(SQL_STR, "CONST_BEARING_POWER_SIDE", _MAIN_FORM_TABLE_T_REC.CONST_BEARING_POWER_SIDE)
+            UPDATE_MAKE(SQL_STR, "CONST_BEARING_POWER_SIDE_UN", _MAIN_FORM_TABLE_T_REC.CONST_BEARING_POWER_SIDE_UN)
+
+            UPDATE_MAKE(SQL_STR, "CONST_COOLING_METHOD", _MAIN_FORM_TABLE_T_REC.CONST_COOLING_METHOD)
+            UPDATE_MAKE(SQL_STR, "CONST_COOLING_WATER_LPM", _MAIN_FORM_TABLE_T_REC.CONST_COOLING_WATER_LPM)
+
+            UPDATE_MAKE(SQL_STR, "CONST_LUBRICANT_TYPE", _MAIN_FORM_TABLE_T_REC.CONST_LUBRICANT_TYPE)
+            UPDATE_MAKE(SQL_STR, "CONST_SHAFT_SEAL", _MAIN_FORM_TABLE_T_REC.CONST_SHAFT_SEAL)
+
+            ' Accessreis
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_VIVRATION_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_VIVRATION_YESNO)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_VIVRATION_TYPE", _MAIN_FORM_TABLE_T_REC.ACCESSORY_VIVRATION_TYPE)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_VIVRATION_BASE_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_VIVRATION_BASE_YESNO)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_SILENCER", _MAIN_FORM_TABLE_T_REC.ACCESSORY_SILENCER)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_FILTER", _MAIN_FORM_TABLE_T_REC.ACCESSORY_FILTER)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_BIRD_SCREEN", _MAIN_FORM_TABLE_T_REC.ACCESSORY_BIRD_SCREEN)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_ACCESS_DOOR", _MAIN_FORM_TABLE_T_REC.ACCESSORY_ACCESS_DOOR)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_JOINT_POSITION", _MAIN_FORM_TABLE_T_REC.ACCESSORY_JOINT_POSITION)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_JOINT_TYPE", _MAIN_FORM_TABLE_T_REC.ACCESSORY_JOINT_TYPE)
+
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_DAMPER_INLET_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_DAMPER_INLET_YESNO)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_DAMPER_INLET_TYPE", _MAIN_FORM_TABLE_T_REC.ACCESSORY_DAMPER_INLET_TYPE)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_DAMPER_OUTLET_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_DAMPER_OUTLET_YESNO)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_DAMPER_OUTLET_TYPE", _MAIN_FORM_TABLE_T_REC.ACCESSORY_DAMPER_OUTLET_TYPE)
+
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_DISCONNECTION_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_DISCONNECTION_YESNO)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_LOCAL_OPERATING_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_LOCAL_OPERATING_YESNO)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_SET_ANCHOR_BOLTNUT_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_SET_ANCHOR_BOLTNUT_YESNO)
+
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_LOUVER_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_LOUVER_YESNO)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_COUNTER_FLANGE_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_COUNTER_FLANGE_YESNO)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_FAN_CASING_DRAIN_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_FAN_CASING_DRAIN_YESNO)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_SPARE_PART_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_SPARE_PART_YESNO)
+            UPDATE_MAKE(SQL_STR, "ACCESSORY_BELTCOVER_YESNO", _MAIN_FORM_TABLE_T_REC.ACCESSORY_BELTCOVER_YESNO)
+
+            'Material of Construction
+            UPDATE_MAKE(SQL_STR, "MATERIAL_CASING", _MAIN_FORM_TABLE_T_REC.MATERIAL_CASING)
+            UPDATE_MAKE(SQL_STR, "MATERIAL_BOSS", _MAIN_FORM_TABLE_T_REC.MATERIAL_BOSS)
+            UPDATE_MAKE(SQL_STR, "MATERIAL_DAMPER", _MAIN_FORM_TABLE_T_REC.MATERIAL_DAMPER)
+            UPDATE_MAKE(SQL_STR, "MATERIAL_FANBASE", _MAIN_FORM_TABLE_T_REC.MATERIAL_FANBASE)
+            UPDATE_MAKE(SQL_STR, "MATERIAL_IMPELLER", _MAIN_FORM_TABLE_T_REC.MATERIAL_IMPELLER)
+            UPDATE_MAKE(SQL_STR, "MATERIAL_SHAFT", _MAIN_FORM_TABLE_T_REC.MATERIAL_SHAFT)
+            UPDATE_MAKE(SQL_STR, "MATERIAL_JOINT", _MAIN_FORM_TABLE_T_REC.MATERIAL_JOINT)
+            UPDATE_MAKE(SQL_STR, "MATERIAL_ISOLATOR_BASE", _MAIN_FORM_TABLE_T_REC.MATERIAL_ISOLATOR_BASE)
+
+            UPDATE_MAKE(SQL_STR, "LOADING_WEIGHT_FAN", _MAIN_FORM_TABLE_T_REC.LOADING_WEIGHT_FAN)
+            UPDATE_MAKE(SQL_STR, "LOADING_WEIGHT_DRIVER", _MAIN_FORM_TABLE_T_REC.LOADING_WEIGHT_DRIVER)
+            UPDATE_MAKE(SQL_STR, "LOADING_WEIGHT_ETC", _MAIN_FORM_TABLE_T_REC.LOADING_WEIGHT_ETC)
+            UPDATE_MAKE(SQL_STR, "LOADING_WEIGHT_TOTAL", _MAIN_FORM_TABLE_T_REC.LOADING_WEIGHT_TOTAL)
+
+
+            ''PAINTING
+            UPDATE_MAKE(SQL_STR, "PAINTING_PRIMER", _MAIN_FORM_TABLE_T_REC.PAINTING_PRIMER)
+            UPDATE_MAKE(SQL_STR, "PAINTING_PRIMER_1ST", _MAIN_FORM_TABLE_T_REC.PAINTING_PRIMER_1ST)
+            UPDATE_MAKE(SQL_STR, "PAINTING_PRIMER_2ND", _MAIN_FORM_TABLE_T_REC.PAINTING_PRIMER_2ND)
+            UPDATE_MAKE(SQL_STR, "PAINTING_PRIMER_FINAL", _MAIN_FORM_TABLE_T_REC.PAINTING_PRIMER_FINAL)
+            UPDATE_MAKE(SQL_STR, "PAINTING_TYPE", _MAIN_FORM_TABLE_T_REC.PAINTING_TYPE)
+
+            ''SELECT_NO
+            UPDATE_MAKE(SQL_STR, "SELECT_NO", _MAIN_FORM_TABLE_T_REC.SelectedModelIndex, True)
+
+
+            ''-----------------------------------------------------------------------------------------------
+
+
+
+            SQL_STR = SQL_STR & " WHERE PRJ_NO = '" & _MAIN_FORM_TABLE_T_REC.PRJ_NO & "'  "
+        End If
+
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        MCOM.ExecuteNonQuery()
+        ''-----------------------------------------------------------------------------------------------
+
+        Call SAVE_SUB_ISOL() '방진탄성체 선정
+
+        Call SAVE_SUB_VIVLATION() '진동방음
+
+        Call SAVE_FAN_PRJ_SEARCH_DATA_T() '성능곡선--------------------------------------------------------------------
+
+        Exit Sub
+
+SAVE_DESIGN_DB_DESIGN__Error:
+        If Err.Number <> 0 Then
+
+            MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", " Error")
+            SAVE_DESIGN_DB_BOOL = False
+        End If
+    End Sub
+
+    Public Sub SAVE_SUB_ISOL()
+        '방진 및 탄성체
+
+        On Error GoTo SAVE_SUB_ISOL_Error
+
+        Dim SQL_STR As String
+        Dim MCOM As OleDbCommand
+        Dim 필드명 As String = ""
+
+        SQL_STR = "DELETE FROM  " & TABLE_FAN_PRJ_SUB_ISOL_T & " WHERE PRJ_NO = ?  "
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        MCOM.Parameters.AddWithValue("@PRJ_NO", If(_MAIN_FORM_TABLE_T_REC.PRJ_NO, ""))
+        MCOM.ExecuteNonQuery()
+
+        '한 필드에서 정보추출
+        필드명 = ""
+
+        SQL_STR = "INSERT INTO " & TABLE_FAN_PRJ_SUB_ISOL_T & " (  "
+        INSERT_MAKE(SQL_STR, 필드명, "PRJ_NO", _MAIN_FORM_TABLE_T_REC.PRJ_NO)
+
+        INSERT_MAKE(SQL_STR, 필드명, "SAVE_", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.SAVE_)
+        INSERT_MAKE(SQL_STR, 필드명, "CBO_MAKER", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.CBO_MAKER)
+        INSERT_MAKE(SQL_STR, 필드명, "CBO_MODEL", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.CBO_MODEL)
+        INSERT_MAKE(SQL_STR, 필드명, "CBO_DELTA1", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.CBO_DELTA1)
+        INSERT_MAKE(SQL_STR, 필드명, "CBO_DELTA2", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.CBO_DELTA2)
+        INSERT_MAKE(SQL_STR, 필드명, "ISOL_QTY", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.ISOL_QTY)
+        INSERT_MAKE(SQL_STR, 필드명, "WEIGHT_BASE", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.WEIGHT_BASE)
+        INSERT_MAKE(SQL_STR, 필드명, "WEIGHT_BKT", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.WEIGHT_BKT)
+        INSERT_MAKE(SQL_STR, 필드명, "WEIGHT_CONCRET", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.WEIGHT_CONCRET)
+        INSERT_MAKE(SQL_STR, 필드명, "SIZE_1", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.SIZE_1)
+        INSERT_MAKE(SQL_STR, 필드명, "SIZE_2", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.SIZE_2)
+        INSERT_MAKE(SQL_STR, 필드명, "FAN_CODE", _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.FAN_CODE, True)
+
+        SQL_STR = SQL_STR & 필드명
+
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        MCOM.ExecuteNonQuery()
+
+        Exit Sub
+
+SAVE_SUB_ISOL_Error:
+        If Err.Number <> 0 Then
+
+            MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", " OPEN_DESIGN_DB")
+            SAVE_DESIGN_DB_BOOL = False
+        End If
+    End Sub
+
+    Public Sub SAVE_SUB_VIVLATION()
+
+
+        On Error GoTo SAVE_SUB_VIVLATION_Error
+
+        Dim SQL_STR As String
+        Dim MCOM As OleDbCommand
+        Dim 필드명 As String = ""
+
+        SQL_STR = "DELETE FROM  " & TABLE_FAN_PRJ_SUB_VIVLATION_T & " WHERE PRJ_NO = ?  "
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        MCOM.Parameters.AddWithValue("@PRJ_NO", If(_MAIN_FORM_TABLE_T_REC.PRJ_NO, ""))
+        MCOM.ExecuteNonQuery()
+
+        '한 필드에서 정보추출
+        필드명 = ""
+
+        SQL_STR = "INSERT INTO " & TABLE_FAN_PRJ_SUB_VIVLATION_T & " (  "
+        INSERT_MAKE(SQL_STR, 필드명, "PRJ_NO", _MAIN_FORM_TABLE_T_REC.PRJ_NO)
+
+        INSERT_MAKE(SQL_STR, 필드명, "SAVE_", _MAIN_SUB_PRJ_SUB_VIVLATION_T.SAVE_)
+        INSERT_MAKE(SQL_STR, 필드명, "AHU_LENGTH", _MAIN_SUB_PRJ_SUB_VIVLATION_T.AHU_LENGTH)
+        INSERT_MAKE(SQL_STR, 필드명, "AHU_WIDTH", _MAIN_SUB_PRJ_SUB_VIVLATION_T.AHU_WIDTH)
+        INSERT_MAKE(SQL_STR, 필드명, "AHU_HEIGHT", _MAIN_SUB_PRJ_SUB_VIVLATION_T.AHU_HEIGHT)
+
+        INSERT_MAKE(SQL_STR, 필드명, "AHU_CASING_THICK", _MAIN_SUB_PRJ_SUB_VIVLATION_T.AHU_CASING_THICK)
+        INSERT_MAKE(SQL_STR, 필드명, "AHU_CASING_ANTI_MATERIAL", _MAIN_SUB_PRJ_SUB_VIVLATION_T.AHU_CASING_ANTI_MATERIAL)
+        INSERT_MAKE(SQL_STR, 필드명, "AHU_CASING_MATERIAL", _MAIN_SUB_PRJ_SUB_VIVLATION_T.AHU_CASING_MATERIAL)
+
+        INSERT_MAKE(SQL_STR, 필드명, "AHU_DAMPER_X", _MAIN_SUB_PRJ_SUB_VIVLATION_T.AHU_DAMPER_X)
+        INSERT_MAKE(SQL_STR, 필드명, "AHU_DAMPER_Y", _MAIN_SUB_PRJ_SUB_VIVLATION_T.AHU_DAMPER_Y)
+
+        INSERT_MAKE(SQL_STR, 필드명, "SOUND1", _MAIN_SUB_PRJ_SUB_VIVLATION_T.SOUND1)
+        INSERT_MAKE(SQL_STR, 필드명, "SOUND2", _MAIN_SUB_PRJ_SUB_VIVLATION_T.SOUND2, True)
+
+        SQL_STR = SQL_STR & 필드명
+
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        MCOM.ExecuteNonQuery()
+
+        Exit Sub
+
+SAVE_SUB_VIVLATION_Error:
+        If Err.Number <> 0 Then
+
+            MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", " OPEN_DESIGN_DB")
+            SAVE_DESIGN_DB_BOOL = False
+        End If
+    End Sub
+
+
+    Public Sub SAVE_FAN_PRJ_SEARCH_DATA_T()
+
+        On Error GoTo SAVE_FAN_PRJ_SEARCH_DATA_T_Error
+        Dim SQL_STR As String
+        Dim MCOM As OleDbCommand
+        Dim 필드명 As String = ""
+
+        SQL_STR = "DELETE FROM  " & TABLE_FAN_PRJ_SEARCH_DATA_T & " WHERE PRJ_NO = ?  "
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        MCOM.Parameters.AddWithValue("@PRJ_NO", If(_MAIN_FORM_TABLE_T_REC.PRJ_NO, ""))
+        MCOM.ExecuteNonQuery()
+
+
+        SQL_STR = "DELETE FROM  " & TABLE_FAN_PRJ_SEARCH_DATA_CURVE_T & " WHERE PRJ_NO = ?  "
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        MCOM.Parameters.AddWithValue("@PRJ_NO", If(_MAIN_FORM_TABLE_T_REC.PRJ_NO, ""))
+        MCOM.ExecuteNonQuery()
+
+        Dim I As Integer
+
+        For I = 0 To SearchData.GetUpperBound(0)
+
+            필드명 = ""
+            SQL_STR = "INSERT INTO " & TABLE_FAN_PRJ_SEARCH_DATA_T & " (  "
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_NO", _MAIN_FORM_TABLE_T_REC.PRJ_NO)
+            INSERT_MAKE(SQL_STR, 필드명, "SEQ_NO", I)
+            INSERT_MAKE(SQL_STR, 필드명, "FAN_TYPE_NO", SearchData(I).FAN_TYPE_NO)
+            INSERT_MAKE(SQL_STR, 필드명, "FAN_SIZE", SearchData(I).FAN_SIZE)
+            INSERT_MAKE(SQL_STR, 필드명, "FAN_ANGLE", SearchData(I).FAN_ANGLE)
+            INSERT_MAKE(SQL_STR, 필드명, "MODEL_NAME", SearchData(I).MODEL_NAME)
+
+            INSERT_MAKE(SQL_STR, 필드명, "풍량", SearchData(I).풍량)
+            INSERT_MAKE(SQL_STR, 필드명, "정압", SearchData(I).정압)
+            INSERT_MAKE(SQL_STR, 필드명, "전압", SearchData(I).전압)
+            INSERT_MAKE(SQL_STR, 필드명, "동압", SearchData(I).동압)
+
+            INSERT_MAKE(SQL_STR, 필드명, "VaneDamperPress", SearchData(I).VaneDamperPress)    '2021-10-05
+
+            INSERT_MAKE(SQL_STR, 필드명, "MAX_BKW", SearchData(I).MAX_BKW)
+            INSERT_MAKE(SQL_STR, 필드명, "MAX_RPM", SearchData(I).MAX_RPM)
+
+            INSERT_MAKE(SQL_STR, 필드명, "정압효율", SearchData(I).정압효율)
+            INSERT_MAKE(SQL_STR, 필드명, "전압효율", SearchData(I).전압효율)
+            INSERT_MAKE(SQL_STR, 필드명, "축동력", SearchData(I).축동력)
+            INSERT_MAKE(SQL_STR, 필드명, "소음", SearchData(I).소음)
+            INSERT_MAKE(SQL_STR, 필드명, "회전수", SearchData(I).회전수)
+            INSERT_MAKE(SQL_STR, 필드명, "출구유속", SearchData(I).출구유속)
+            INSERT_MAKE(SQL_STR, 필드명, "모터HP", SearchData(I).모터HP)
+            INSERT_MAKE(SQL_STR, 필드명, "모터KW", SearchData(I).모터KW)
+            INSERT_MAKE(SQL_STR, 필드명, "X", SearchData(I).X)
+            INSERT_MAKE(SQL_STR, 필드명, "Y", SearchData(I).Y)
+            INSERT_MAKE(SQL_STR, 필드명, "방진갯수", SearchData(I).방진갯수)
+            INSERT_MAKE(SQL_STR, 필드명, "AMCA_성능", SearchData(I).AMCA_성능)
+            INSERT_MAKE(SQL_STR, 필드명, "AMCA_소음", SearchData(I).AMCA_소음)
+            INSERT_MAKE(SQL_STR, 필드명, "LWA", SearchData(I).LWA)
+
+            INSERT_MAKE(SQL_STR, 필드명, "STD_DWG_NAME", SearchData(I).STD_DWG_NAME, True)
+
+            SQL_STR = SQL_STR & 필드명
+
+            MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+            MCOM.ExecuteNonQuery()
+
+            SAVE_FAN_PRJ_SEARCH_DATA_CURVE_T(_MAIN_FORM_TABLE_T_REC.PRJ_NO, I)
+        Next I
+
+        Exit Sub
+
+SAVE_FAN_PRJ_SEARCH_DATA_T_Error:
+        If Err.Number <> 0 Then
+            MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", " SAVE_FAN_PRJ_SEARCH_DATA_T")
+            SAVE_DESIGN_DB_BOOL = False
+        End If
+    End Sub
+
+    Public Sub SAVE_FAN_PRJ_SEARCH_DATA_CURVE_T(ByVal PRJ_NO As String, ByVal SEQ_NO As Integer)
+        '2021-11-18
+        On Error GoTo SAVE_FAN_PRJ_SEARCH_DATA_CURVE_T_Error
+
+        Dim SQL_STR As String
+        Dim MCOM As OleDbCommand
+        Dim 필드명 As String = ""
+        Dim K As Integer
+
+        For K = 0 To SearchData(SEQ_NO).VSplineData.GetUpperBound(0)
+
+            필드명 = ""
+            SQL_STR = "INSERT INTO " & TABLE_FAN_PRJ_SEARCH_DATA_CURVE_T & " (  "
+
+            INSERT_MAKE(SQL_STR, 필드명, "PRJ_NO", PRJ_NO)
+            INSERT_MAKE(SQL_STR, 필드명, "SEQ_NO", SEQ_NO)
+            INSERT_MAKE(SQL_STR, 필드명, "SEQ_NO_CURVE", K)
+
+            INSERT_MAKE(SQL_STR, 필드명, "풍량", SearchData(SEQ_NO).VSplineData(K).풍량)
+            INSERT_MAKE(SQL_STR, 필드명, "정압", SearchData(SEQ_NO).VSplineData(K).정압)
+            INSERT_MAKE(SQL_STR, 필드명, "전압", SearchData(SEQ_NO).VSplineData(K).전압)
+
+            INSERT_MAKE(SQL_STR, 필드명, "축동력", SearchData(SEQ_NO).VSplineData(K).축동력, True)
+
+            SQL_STR = SQL_STR & 필드명
+
+            MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+            MCOM.ExecuteNonQuery()
+        Next K
+
+        Exit Sub
+
+SAVE_FAN_PRJ_SEARCH_DATA_CURVE_T_Error:
+        If Err.Number <> 0 Then
+
+            MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", " SAVE_FAN_PRJ_SEARCH_DATA_CURVE_T")
+            SAVE_DESIGN_DB_BOOL = False
+        End If
+    End Sub
+
+    Public Sub SAVE__ESTIMATE_AUTO_SEARCH_REC_UPDATE()
+        Dim MCOM As OleDbCommand
+        Dim SQL_STR As String = ""
+
+        '수주 DB 업데이트----------------------------------------------------------------------------------
+        SQL_STR = " UPDATE " & TABLE_SALE_ESTIMATE_AUTO_T & " SET "
+
+        UPDATE_MAKE(SQL_STR, "PRJ_NO", _MAIN_FORM_TABLE_T_REC.PRJ_NO)
+        UPDATE_MAKE(SQL_STR, "FAN_TYPE", _MAIN_FORM_TABLE_T_REC.FAN_TYPE)
+        UPDATE_MAKE(SQL_STR, "FAN_TYPE_DETAIL", _MAIN_FORM_TABLE_T_REC.FAN_TYPE_DETAIL)
+        UPDATE_MAKE(SQL_STR, "FAN_MOTOR", _MAIN_FORM_TABLE_T_REC.FAN_MOTOR)
+        UPDATE_MAKE(SQL_STR, "FAN_DIRECTION", _MAIN_FORM_TABLE_T_REC.FAN_DIRECTION)
+        UPDATE_MAKE(SQL_STR, "FAN_MOTOR_DIR", _MAIN_FORM_TABLE_T_REC.FAN_MOTOR_DIR)
+        UPDATE_MAKE(SQL_STR, "FANINITIAL", _MAIN_FORM_TABLE_T_REC.FANINITIAL)
+
+        UPDATE_MAKE(SQL_STR, "FAN_SIZE", SearchData(SelectedModelIndex).FAN_SIZE)
+
+        UPDATE_MAKE(SQL_STR, "MOTOR_KW", _MAIN_FORM_TABLE_T_REC.MOTOR_KW)
+        UPDATE_MAKE(SQL_STR, "MOTOR_MAKER", _MAIN_FORM_TABLE_T_REC.MOTOR_MANUFACTURE)
+        UPDATE_MAKE(SQL_STR, "MOTOR_HZ", _MAIN_FORM_TABLE_T_REC.MOTOR_FREQUENCY)
+        UPDATE_MAKE(SQL_STR, "MOTOR_POLE", _MAIN_FORM_TABLE_T_REC.MOTOR_POLE)
+        UPDATE_MAKE(SQL_STR, "MOTOR_VOLT", _MAIN_FORM_TABLE_T_REC.MOTOR_VOLT)
+        UPDATE_MAKE(SQL_STR, "MOTOR_PHASE", _MAIN_FORM_TABLE_T_REC.MOTOR_PHASE)
+
+        UPDATE_MAKE(SQL_STR, "STD_DWG_NAME", _MAIN_FORM_TABLE_T_REC.STD_DWG_NAME)
+
+        If _MAIN_FORM_TABLE_T_REC.STD_DWG_EXIST = True Then
+            UPDATE_MAKE(SQL_STR, "STD_DWG_NAME_EXIST", 1)
+        Else
+            UPDATE_MAKE(SQL_STR, "STD_DWG_NAME_EXIST", 0)
+        End If
+
+        UPDATE_MAKE(SQL_STR, "U_DATE", Date.Now.ToString("yyyyMMdd"))
+
+        UPDATE_MAKE(SQL_STR, "MOTOR_PROTECTION", _MAIN_FORM_TABLE_T_REC.MOTOR_PROTECTION_GRADE, True)
+
+        SQL_STR = SQL_STR & " WHERE PRJ_NO = '" & _MAIN_FORM_TABLE_T_REC.PRJ_NO & "'  "
+
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        MCOM.ExecuteNonQuery()
+        '--------------------------------------------------------------------------------------------------
+    End Sub
+
+    Public Function SAVE__ESTIMATE_AUTO_SEARCH_REC(ByVal i As Integer) As Boolean
+
+        On Error GoTo SAVE__ESTIMATE_AUTO_SEARCH_REC_Error
+        '-------------------------------------------------------------------------
+        If _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_MAKER = "" Then
+            _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_MAKER = _MAIN_FORM_TABLE_T_REC.MOTOR_MANUFACTURE
+        End If
+
+        If _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_VOLT = "" Then
+            _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_VOLT = CStr(_MAIN_FORM_TABLE_T_REC.MOTOR_VOLT)
+            If _MAIN_FORM_TABLE_T_REC.MOTOR_VOLT1 <> "" Then
+                _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_VOLT = CStr(_MAIN_FORM_TABLE_T_REC.MOTOR_VOLT) & "/" & _MAIN_FORM_TABLE_T_REC.MOTOR_VOLT1
+            End If
+        End If
+
+        If _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_PHASE = "" Then
+            _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_PHASE = CStr(_MAIN_FORM_TABLE_T_REC.MOTOR_PHASE)
+        End If
+
+        If _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_PROTECTION = "" Then
+            _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_PROTECTION = _MAIN_FORM_TABLE_T_REC.MOTOR_PROTECTION_GRADE
+        End If
+
+
+        Dim SQL_STR As String
+        Dim MCOM As OleDbCommand
+        Dim 필드명 As String = ""
+
+        SQL_STR = "INSERT INTO " & TABLE_SALE_ESTIMATE_AUTO_T & " (  "
+
+        INSERT_MAKE(SQL_STR, 필드명, "PRJ_NO", _ESTIMATE_AUTO_SEARCH_REC(i).PRJ_NO)
+        INSERT_MAKE(SQL_STR, 필드명, "EST_NO", _ESTIMATE_AUTO_SEARCH_REC(i).EST_NO)
+        INSERT_MAKE(SQL_STR, 필드명, "EST_REV_NO", _ESTIMATE_AUTO_SEARCH_REC(i).EST_REV_NO)
+        INSERT_MAKE(SQL_STR, 필드명, "LINE_NO", _ESTIMATE_AUTO_SEARCH_REC(i).LINE_NO)
+        INSERT_MAKE(SQL_STR, 필드명, "FAN_TYPE", _ESTIMATE_AUTO_SEARCH_REC(i).FAN_TYPE)
+        INSERT_MAKE(SQL_STR, 필드명, "FAN_TYPE_DETAIL", _ESTIMATE_AUTO_SEARCH_REC(i).FAN_TYPE_DETAIL)
+        INSERT_MAKE(SQL_STR, 필드명, "FAN_MOTOR", _ESTIMATE_AUTO_SEARCH_REC(i).FAN_MOTOR)
+
+        INSERT_MAKE(SQL_STR, 필드명, "FAN_DIRECTION", _ESTIMATE_AUTO_SEARCH_REC(i).FAN_DIRECTION)
+        INSERT_MAKE(SQL_STR, 필드명, "FAN_MOTOR_DIR", _ESTIMATE_AUTO_SEARCH_REC(i).FAN_MOTOR_DIR)
+        INSERT_MAKE(SQL_STR, 필드명, "FANINITIAL", _ESTIMATE_AUTO_SEARCH_REC(i).FANINITIAL)
+
+        INSERT_MAKE(SQL_STR, 필드명, "FAN_SIZE", _ESTIMATE_AUTO_SEARCH_REC(i).FAN_SIZE)
+        INSERT_MAKE(SQL_STR, 필드명, "MOTOR_BUY_TYPE", _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_BUY_TYPE)
+
+        INSERT_MAKE(SQL_STR, 필드명, "MOTOR_KW", _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_KW)
+        INSERT_MAKE(SQL_STR, 필드명, "MOTOR_MAKER", _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_MAKER)
+        INSERT_MAKE(SQL_STR, 필드명, "MOTOR_HZ", _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_HZ)
+        INSERT_MAKE(SQL_STR, 필드명, "MOTOR_POLE", _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_POLE)
+        INSERT_MAKE(SQL_STR, 필드명, "MOTOR_VOLT", _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_VOLT)
+        INSERT_MAKE(SQL_STR, 필드명, "MOTOR_PHASE", _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_PHASE)
+
+        INSERT_MAKE(SQL_STR, 필드명, "STD_DWG_NAME", _ESTIMATE_AUTO_SEARCH_REC(i).STD_DWG_NAME)
+        INSERT_MAKE(SQL_STR, 필드명, "STD_DWG_NAME_EXIST", _ESTIMATE_AUTO_SEARCH_REC(i).STD_DWG_NAME_EXIST)
+
+        INSERT_MAKE(SQL_STR, 필드명, "C_DATE", Date.Now.ToString("yyyyMMdd"))
+        INSERT_MAKE(SQL_STR, 필드명, "U_DATE", Date.Now.ToString("yyyyMMdd"))
+
+        INSERT_MAKE(SQL_STR, 필드명, "MOTOR_PROTECTION", _ESTIMATE_AUTO_SEARCH_REC(i).MOTOR_PROTECTION, True)
+
+        SQL_STR = SQL_STR & 필드명
+
+        MCOM = New OleDbCommand(SQL_STR, PJ_Cconnection())
+        MCOM.ExecuteNonQuery()
+
+SAVE__ESTIMATE_AUTO_SEARCH_REC_Error:
+        If Err.Number <> 0 Then
+
+            MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", " SAVE__ESTIMATE_AUTO_SEARCH_REC")
+            Return False
+        End If
+        Return True
+    End Function
+
+End Module
