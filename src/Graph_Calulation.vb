@@ -593,6 +593,10 @@ EXIT_HAN:
         End If
     End Function
 
+    Function StrConvert(Str As Double, Length As Integer, Optional CENTER As Boolean = False) As String
+        StrConvert = StrConvert(CStr(Str), Length, CENTER)
+    End Function
+
     ''' <summary>
     ''' Formats VALUE with Format_str, then right-aligns it to Length.
     ''' </summary>
@@ -699,8 +703,8 @@ EXIT_HAN:
         ' The mark image is centred in the plot area right of GX and above the 38-pixel bottom
         ' band, scaled by MARK_Biyool. Example: 26 × 7.5 by 27 × 7.5 gives 195 × 202.5.
         If PRTMode Then
-            graphic.DrawImage(IMAGE_MARKTEXT, (pbGraph_Width - GX) / 2 - 26 * MARK_Biyool / 2 + X_SHIFT + GX,
-                              (pbGraph_Height - 38) / 2 - 27 * MARK_Biyool / 2 + Y_SHIFT, 26 * MARK_Biyool, 27 * MARK_Biyool)
+            graphic.DrawImage(IMAGE_MARKTEXT, CSng((pbGraph_Width - GX) / 2 - 26 * MARK_Biyool / 2 + X_SHIFT + GX),
+                              CSng((pbGraph_Height - 38) / 2 - 27 * MARK_Biyool / 2 + Y_SHIFT), CSng(26 * MARK_Biyool), CSng(27 * MARK_Biyool))
         End If
 
         ' Horizontal grid every 10 units of ScaleY above the baseline GY, 16 lines; the pressure

@@ -515,9 +515,9 @@ Module Mod_Common
             ' DrawImage works in graphics units, not in lines and columns, so both are scaled by
             ' the measured sample text. The mark is drawn at half its pixel size, and with
             ' LINE_HEIGHT_SCALE 1.5 it sits one line higher.
-            Graphic.DrawImage(DORRERIX_MARK_IMAGE, InitCol * PRINT_UNIT_MEASURE.Width / 10, (InitLine - 3) * PRINT_UNIT_MEASURE.Height, DORRERIX_MARK_IMAGE.Width / 2, DORRERIX_MARK_IMAGE.Height / 2)
+            Graphic.DrawImage(DORRERIX_MARK_IMAGE, CSng(InitCol * PRINT_UNIT_MEASURE.Width / 10), CSng((InitLine - 3) * PRINT_UNIT_MEASURE.Height), CSng(DORRERIX_MARK_IMAGE.Width / 2), CSng(DORRERIX_MARK_IMAGE.Height / 2))
         Else
-            Graphic.DrawImage(DORRERIX_MARK_IMAGE, InitCol * PRINT_UNIT_MEASURE.Width / 10, (InitLine - 2) * PRINT_UNIT_MEASURE.Height, DORRERIX_MARK_IMAGE.Width / 2, DORRERIX_MARK_IMAGE.Height / 2)
+            Graphic.DrawImage(DORRERIX_MARK_IMAGE, CSng(InitCol * PRINT_UNIT_MEASURE.Width / 10), CSng((InitLine - 2) * PRINT_UNIT_MEASURE.Height), CSng(DORRERIX_MARK_IMAGE.Width / 2), CSng(DORRERIX_MARK_IMAGE.Height / 2))
         End If
         '---- 결제란 출력
         '----------------------------

@@ -3,15 +3,6 @@ Imports System.Drawing.Printing
 Partial Public Class frm_MA_방진계산서
     Inherits System.Windows.Forms.Form
 
-    Public Structure _IsoDATA
-        Public Model As String
-        Public ModelResult As String
-        Public 사용하중 As Double
-        Public 변위량 As Double
-        Public 스프링정수 As Double
-        Public HeightType As Boolean
-        Public 높이그룹 As Double
-    End Structure
 
     '인쇄 미리보기?
 

@@ -2,41 +2,6 @@ Imports SergeUtils
 Partial Public Class frm_QA_AMCA_TEST_Data
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents AMCA_TEST_MASTER_T As System.Windows.Forms.DataGridView
-    Friend WithEvents AMCA_TEST_PERFORMANCE_T As System.Windows.Forms.DataGridView
-    Friend WithEvents TBPb As System.Windows.Forms.TextBox
-    Friend WithEvents AMCA_TEST_SOUND_T As System.Windows.Forms.DataGridView
-    Friend WithEvents TBInletArea_dia_inch As System.Windows.Forms.TextBox
-    Friend WithEvents TBSHR As System.Windows.Forms.TextBox
-    Friend WithEvents TBInletArea_dia_mm As System.Windows.Forms.TextBox
-    Friend WithEvents TBAMCA_NO As System.Windows.Forms.TextBox
-    Friend WithEvents pbGraph As System.Windows.Forms.PictureBox
-    Friend WithEvents pbGraph_Total As System.Windows.Forms.PictureBox
-    Friend WithEvents 암카단위기준 As System.Windows.Forms.ComboBox
-
-#Region "변수정의"
-    Private _SupportPoints As List(Of DrawPoint)
-    Public CURVE_전압 As List(Of Polygon)
-    Public CURVE_축동력 As List(Of Polygon)
-
-    Private WithEvents _Pointer As DrawPoint
-    Private _HighlightIndex As Integer
-    Private _ToInterpolate As Polygon
-
-    Private ptSEARCH As PointF()
-
-    Private ScaleX As Double 'X축 비율
-    Private GVar As _FAN__Record_Define.GraphControlVar
-    Private SQL$
-    ''' <summary>
-    ''' These arrays run in parallel: tbBOX_NAME(i) is the column for tbBOX_(i), and
-    ''' tbBOX_DEFAULT(i) is its default.
-    ''' </summary>
-    Dim tbBOX_NAME As String()
-    Dim tbBOX_ As TextBox()
-    Dim tbBOX_DEFAULT As String()
-    Dim AMCA_NO As Integer
-#End Region
 #Region "버 튼 클 릭 이 벤 트"
     ''' <summary>
     ''' The master row, performance rows and sound rows are written by separate commands. An error

@@ -126,7 +126,7 @@ Public Class frm_SA_BIDDING_Manager_Clander
                 ' Entries whose work type contains "입찰" use FORE_COLOR(0), red, and all others use
                 ' FORE_COLOR(1), blue. These match the legend labels.
                 If CStr(DataGridView.Item(DataGridView.Columns("업무구분").Index, i).Value).Contains("입찰") = True Then
-                    MyCalendar.set_DATA_Schedule(CStr(DataGridView.Item(DataGridView.Columns("날짜").Index, i).Value), _
+                    MyCalendar.DATA_Schedule(CStr(DataGridView.Item(DataGridView.Columns("날짜").Index, i).Value), _
                                                  CStr(DataGridView.Item(DataGridView.Columns("담당자").Index, i).Value & " - " _
                                                       & DataGridView.Item(DataGridView.Columns("시간").Index, i).Value & "시" & vbCrLf _
                                                       & DataGridView.Item(DataGridView.Columns("거래처").Index, i).Value & vbCrLf _
@@ -136,10 +136,9 @@ Public Class frm_SA_BIDDING_Manager_Clander
                                                       & DataGridView.Item(DataGridView.Columns("필요서류").Index, i).Value _
                                                       & DataGridView.Item(DataGridView.Columns("업무내용").Index, i).Value), _
                                                  FORE_COLOR(0).ToArgb, _
-                                                 CStr(DataGridView.Item(DataGridView.Columns("업무구분").Index, i).Value & "을 확인하세요"), _
-                                                 CStr(DataGridView.Item(DataGridView.Columns("거래처").Index, i).Value))
+                                                 CStr(DataGridView.Item(DataGridView.Columns("업무구분").Index, i).Value & "을 확인하세요")) = CStr(DataGridView.Item(DataGridView.Columns("거래처").Index, i).Value)
                 Else
-                    MyCalendar.set_DATA_Schedule(CStr(DataGridView.Item(DataGridView.Columns("날짜").Index, i).Value), _
+                    MyCalendar.DATA_Schedule(CStr(DataGridView.Item(DataGridView.Columns("날짜").Index, i).Value), _
                                                  CStr(DataGridView.Item(DataGridView.Columns("담당자").Index, i).Value & " - " _
                                                       & DataGridView.Item(DataGridView.Columns("시간").Index, i).Value & "시" & vbCrLf _
                                                       & DataGridView.Item(DataGridView.Columns("거래처").Index, i).Value & vbCrLf _
@@ -148,8 +147,7 @@ Public Class frm_SA_BIDDING_Manager_Clander
                                                       & DataGridView.Item(DataGridView.Columns("필요서류").Index, i).Value & vbCrLf _
                                                       & DataGridView.Item(DataGridView.Columns("업무내용").Index, i).Value), _
                                                  FORE_COLOR(1).ToArgb, _
-                                                 CStr(DataGridView.Item(DataGridView.Columns("업무구분").Index, i).Value & "을 확인하세요"), _
-                                                 CStr(DataGridView.Item(DataGridView.Columns("거래처").Index, i).Value))
+                                                 CStr(DataGridView.Item(DataGridView.Columns("업무구분").Index, i).Value & "을 확인하세요")) = CStr(DataGridView.Item(DataGridView.Columns("거래처").Index, i).Value)
                 End If
 
             Next

@@ -214,15 +214,14 @@ ERROR_:
                 ' The 단가 column is what gets summed as the customer amount.
                 temp총고객금액 = DataGridView(DataGridView.Columns("단가").Index, i).Value
                 If strTableName = "납기일자" Then
-                    MyCalendar.set_DATA_Schedule(NOW_일자, STR_TEXT, FORE_COLOR(0).ToArgb, "납기를 확인하세요", NOW_거래처명 & "-" & 프로젝트)
+                    MyCalendar.DATA_Schedule(NOW_일자, STR_TEXT, FORE_COLOR(0).ToArgb, "납기를 확인하세요") = NOW_거래처명 & "-" & 프로젝트
 
                     If INDEX <= 총계금액.GetUpperBound(0) Then
                         계약수량(INDEX_, INDEX) += NOW_출고수량 : 계약금액(INDEX_, INDEX) = 계약금액(INDEX_, INDEX) + Val(temp총고객금액)
                     End If
                 ElseIf strTableName = "출고일자" Then
-                    MyCalendar.set_DATA_Schedule(NOW_일자, STR_TEXT, FORE_COLOR(1).ToArgb, "제품이 출고되었습니다." & vbCrLf &
-                                                 "계약을 확인하세요.",
-                                                 NOW_거래처명 & "-" & 프로젝트)
+                    MyCalendar.DATA_Schedule(NOW_일자, STR_TEXT, FORE_COLOR(1).ToArgb, "제품이 출고되었습니다." & vbCrLf &
+                                                 "계약을 확인하세요.") = NOW_거래처명 & "-" & 프로젝트
                     If INDEX <= 총계금액.GetUpperBound(0) Then
                         계약수량(INDEX_수주금액, INDEX) += NOW_출고수량 : 계약금액(INDEX_수주금액, INDEX) = 계약금액(INDEX_수주금액, INDEX) + Val(temp총고객금액)
                     End If
@@ -248,13 +247,13 @@ ERROR_:
                 If 총계금액(i) <= 0 And 총계금액(i) <= 0 Then
                     ' Clears the text and tooltip so totals from the previous range do not stay on
                     ' an empty day.
-                    MyCalendar.set_DAY_COMMENT_SET(i, "")
+                    MyCalendar.DAY_COMMENT_SET(i) = ""
                     MyCalendar.ToolTip2.SetToolTip(MyCalendar.Label_Day_COMMENT(i), "")
                 Else
                     ' Amount in thousands, then quantity: 1,234,567 with 12 units shows "1,235
                     ' 12".
                     NOW_총고객금액 = Format(총계금액(i) / 1000, "###,##0") & " " & 총계수량(i)
-                    MyCalendar.set_DAY_COMMENT_SET(i, NOW_총고객금액)
+                    MyCalendar.DAY_COMMENT_SET(i) = NOW_총고객금액
                     STR_TEXT = "일일  총 금액(수량) = " & Format(총계금액(i), "#,###,###,###,##0") & "(" & 총계수량(i) & ")" & vbCrLf
                     If 계약금액(INDEX_, i) > 0 Or 계약수량(INDEX_, i) > 0 Then
                         STR_TEXT = STR_TEXT & vbCrLf & "납기일자 금액(수량) = " & Format(계약금액(INDEX_, i), "#,###,###,###,##0") & "(" & 계약수량(INDEX_, i) & ")"

@@ -157,7 +157,7 @@ Public Class frm_ScheduleManager
                 B_COLOR = SELECT_WINDOWS_COLOR_(COLOR_CHECK(REC.JOB_GUBUN))
                 FORE_COLOR = Color.FromArgb(B_COLOR.R, B_COLOR.G, B_COLOR.B)
 
-                MyCalendar.set_DATA_Schedule(종료날짜, 스케쥴, FORE_COLOR.ToArgb, "일정을 확인하세요", REC.JOB_GUBUN & "-" & REC.CUSTOMER & "-" & REC.PROJECT_NAME)
+                MyCalendar.DATA_Schedule(종료날짜, 스케쥴, FORE_COLOR.ToArgb, "일정을 확인하세요") = REC.JOB_GUBUN & "-" & REC.CUSTOMER & "-" & REC.PROJECT_NAME
 
                 ' E_DATE is compared as a string, so it must use the same zero-padded 8-digit
                 ' format to end the span.

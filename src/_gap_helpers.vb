@@ -1,0 +1,3 @@
+' TEMPORARY declaration skeleton (shared helpers area); replaced by the real classes.
+Public Class clsFTP
+End Class
