@@ -90,7 +90,7 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
         Next
         Dim CurvePen2 As New Pen(Color.White)
         _BezierSpline = New Mod_Spline
-        _BezierSpline.Control.Pen = CurvePen2
+        _BezierSpline.Control.Pen(CurvePen2)
         Dim 기존효율Polygon As New List(Of Polygon)
         기존효율Polygon.Add(_BezierSpline)
         Dim Curve_PT As List(Of DrawPoint)
