@@ -1400,6 +1400,64 @@ EXIT_HAN:
         Next
 
     End Sub
+
+    ''' <summary>
+    ''' The grid line of an axis whose largest value is MAX_VALUE: the first table row covering it,
+    ''' as 눈금자동계산 takes it; with none, ten lines of a step rounded up to one significant digit.
+    ''' </summary>
+    Function GRID_LINE_FIND(ByVal TABLE() As GRID_LINE_RECORD, ByVal MAX_VALUE As Double) As GRID_LINE_RECORD
+        If TABLE IsNot Nothing Then
+            For I As Integer = 0 To TABLE.GetUpperBound(0)
+                If MAX_VALUE <= TABLE(I).MAX_VALUE Then Return TABLE(I)
+            Next
+        End If
+        Dim STEP_ As Double = IIf(MAX_VALUE > 0, MAX_VALUE / 10, 1)
+        Dim UNIT As Double = 10 ^ Math.Floor(Math.Log10(STEP_))
+        GRID_LINE_FIND.LINE_VALUE = Math.Ceiling(STEP_ / UNIT) * UNIT
+        GRID_LINE_FIND.LINE_CNT = 10
+        GRID_LINE_FIND.MAX_VALUE = GRID_LINE_FIND.LINE_VALUE * 10
+    End Function
+
+    ''' <summary>
+    ''' Fits the settings grid of GVar (steps and line counts set) into the plot right of GX and
+    ''' above GY, 10 px short of the top: sets 정압배율 and 축동력배율 in pixels per unit and returns
+    ''' ScaleX, pixels per unit of flow.
+    ''' </summary>
+    Function GRID_SETTING_SCALE(ByRef GVar As GraphControlVar, ByVal Width As Integer, ByVal GX As Single, ByVal GY As Single) As Double
+        GVar.SETTING = True
+        GVar.정압배율 = (GY - 10) / (GVar.정압표시 * GVar.정압_눈금갯수)
+        GVar.축동력배율 = (GY - 10) / (GVar.축동력표시 * GVar.축동력_눈금갯수)
+        Return (Width - GX) / (GVar.풍량표시 * GVar.풍량_눈금갯수)
+    End Function
+
+    ''' <summary>
+    ''' The first COUNT records as offsets in pixels from the graph origin, as DrawCurve takes them:
+    ''' flow × ScaleX across and VALUE(record) × SCALE up.
+    ''' </summary>
+    Function CURVE_POINTS(ByVal DATA() As 베지어스플라인정보, ByVal COUNT As Integer, ByVal ScaleX As Double, ByVal SCALE As Double,
+                          ByVal VALUE As Func(Of 베지어스플라인정보, Double)) As PointF()
+        Dim PTS(COUNT - 1) As PointF
+        For I As Integer = 0 To COUNT - 1
+            PTS(I) = New PointF(DATA(I).풍량 * ScaleX, VALUE(DATA(I)) * SCALE)
+        Next
+        Return PTS
+    End Function
+
+    ''' <summary>
+    ''' Replaces the support points by new ones on Target at PIXELS, drawn as a click adds them
+    ''' (black pen, radius 5), each holding its value in data units as LogicalPT.
+    ''' </summary>
+    Sub SUPPORT_POINTS_SET(ByVal Points As List(Of DrawPoint), ByVal Target As Control, ByVal PIXELS() As PointF, ByVal LOGICAL() As PointF)
+        Disposer.DisposeAll(Points)
+        Points.Clear()
+        For I As Integer = 0 To PIXELS.GetUpperBound(0)
+            Dim DP As New DrawPoint
+            DP.Control(Target).CreatePen(Color.Black, 2)
+            DP.Radius(5).Location(PIXELS(I)).Visible = True
+            DP.LogicalPT = LOGICAL(I)
+            Points.Add(DP)
+        Next
+    End Sub
     ''' <summary>
     ''' Scales catalog points to NEWRPM by the fan laws: flow by the speed ratio, pressure by its
     ''' square, power by its cube. Unless both speeds are positive the ratio is 1. Example: 1200

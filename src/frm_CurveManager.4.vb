@@ -475,5 +475,143 @@ PROC_ERR:
         MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
     End Sub
 
+    ''' <summary>
+    ''' Draws the compared curves of _CURVE_MANAGER_REC, each in its colour and numbered at its end:
+    ''' the quantities the CB_ boxes check and, with CB_Tolerance, their tolerance lines (dotted),
+    ''' on axes ScalePreset steps from the largest values, 120 px from the left and 40 px above
+    ''' the bottom as DrawCursor reads them. Print draws into pbGraph_PRINT.BackgroundImage
+    ''' (850 × 600 on white, black labels) for the Excel sheet and then redraws the screen, which
+    ''' keeps the screen's scales for the graph click.
+    ''' </summary>
+    Public Sub DrawGraph_ALL(ByVal Print As Boolean)
+        If _CURVE_MANAGER_REC Is Nothing Then Exit Sub
+        Dim M As Integer
+        Dim W As Integer = IIf(Print, 850, pbGraph.Width)
+        Dim H As Integer = IIf(Print, 600, pbGraph.Height)
 
+        MAX풍량 = 0 : MAX정압 = 0 : MAX축동력 = 0
+        For M = 0 To _CURVE_MANAGER_REC.GetUpperBound(0)
+            If _CURVE_MANAGER_REC(M).CURVE Is Nothing Then Continue For
+            MAX풍량 = Math.Max(MAX풍량, _CURVE_MANAGER_REC(M).Q0)
+            For Each P As 베지어스플라인정보 In _CURVE_MANAGER_REC(M).CURVE
+                MAX풍량 = Math.Max(MAX풍량, P.풍량)
+                MAX정압 = Math.Max(MAX정압, Math.Max(P.정압, P.전압))
+                MAX축동력 = Math.Max(MAX축동력, P.축동력)
+            Next
+        Next
+        ' Room for the upper tolerance lines: flow × (1 + t), pressure × (1 + t)², power × 1.05.
+        If CB_Tolerance.Checked Then MAX풍량 *= 1.1 : MAX정압 *= 1.2 : MAX축동력 *= 1.05
+        If MAX풍량 <= 0 Or MAX정압 <= 0 Or MAX축동력 <= 0 Or H <= 50 Then Exit Sub
+
+        ScalePreset(MAX풍량, MAX정압, MAX축동력)
+        GVar.풍량_눈금갯수 = Math.Ceiling(MAX풍량 / GVar.풍량표시)
+        GVar.정압_눈금갯수 = Math.Ceiling(MAX정압 / GVar.정압표시)
+        GVar.축동력_눈금갯수 = Math.Ceiling(MAX축동력 / GVar.축동력표시)
+        GX = 120
+        GY = H - 40
+        ScaleX = GRID_SETTING_SCALE(GVar, W, GX, GY)
+        ScaleY = 1
+        Print_Mode = Print
+
+        Dim BMP As New Bitmap(W, H)
+        graphic = Graphics.FromImage(BMP)
+        If Print Then graphic.Clear(Color.White)
+        DRAWCURVEGRID_SETTING(graphic, Print, H, W, GVar, ScaleX, GVar.정압배율, OrgX, GX, GY)
+        ' The grid puts 0 to 100 % efficiency over the whole height.
+        Dim 효율배율 As Double = GY / 100
+        For M = 0 To _CURVE_MANAGER_REC.GetUpperBound(0)
+            With _CURVE_MANAGER_REC(M)
+                If .CURVE Is Nothing OrElse .CURVE.Length < 2 Then Continue For
+                Dim C As Color = Color.FromName(.COLOR)
+                If Not C.IsKnownColor Then C = Color.Black
+                .aPen = New Pen(C, 2)
+                .tPen = New Pen(C, 1)
+                Dim N As Integer = .CURVE.Length
+                If CB_PS.Checked Then DRAW_CURVE_LINE(CURVE_POINTS(.CURVE, N, ScaleX, GVar.정압배율, Function(R) R.정압), .aPen, 0, M, C)
+                If CB_PT.Checked Then DRAW_CURVE_LINE(CURVE_POINTS(.CURVE, N, ScaleX, GVar.정압배율, Function(R) R.전압), .aPen, 0, M, C)
+                If CB_H.Checked Then DRAW_CURVE_LINE(CURVE_POINTS(.CURVE, N, ScaleX, GVar.축동력배율, Function(R) R.축동력), .aPen, 0, M, C)
+                If CB_ET.Checked Then DRAW_CURVE_LINE(CURVE_POINTS(.CURVE, N, ScaleX, 효율배율, Function(R) R.전압효율), .aPen, 0, M, C)
+                If CB_ES.Checked Then DRAW_CURVE_LINE(CURVE_POINTS(.CURVE, N, ScaleX, 효율배율, Function(R) R.정압효율), .aPen, 0, M, C)
+                If CB_Tolerance.Checked And .CURVE_CMM IsNot Nothing Then
+                    If CB_PS.Checked Then
+                        DRAW_CURVE_LINE(BAND_POINTS(.CURVE_CMM, Function(R) R.정압_TOLL_UPPER), .tPen, 1, M, C)
+                        DRAW_CURVE_LINE(BAND_POINTS(.CURVE_CMM, Function(R) R.정압_TOLL_DOWN), .tPen, 1, M, C)
+                    End If
+                    If CB_PT.Checked Then
+                        DRAW_CURVE_LINE(BAND_POINTS(.CURVE_CMM, Function(R) R.전압_TOLL_UPPER), .tPen, 1, M, C)
+                        DRAW_CURVE_LINE(BAND_POINTS(.CURVE_CMM, Function(R) R.전압_TOLL_DOWN), .tPen, 1, M, C)
+                    End If
+                    If CB_H.Checked Then DRAW_CURVE_LINE(CURVE_POINTS(.CURVE, N, ScaleX, GVar.축동력배율, Function(R) R.축동력_톨러런스), .tPen, 1, M, C)
+                    If CB_ET.Checked Then DRAW_CURVE_LINE(CURVE_POINTS(.CURVE, N, ScaleX, 효율배율, Function(R) R.전압효율_톨러런스), .tPen, 1, M, C)
+                    If CB_ES.Checked Then DRAW_CURVE_LINE(CURVE_POINTS(.CURVE, N, ScaleX, 효율배율, Function(R) R.정압효율_톨러런스), .tPen, 1, M, C)
+                End If
+            End With
+        Next
+        graphic.Dispose()
+
+        If Print Then
+            pbGraph_PRINT.BackgroundImage = BMP
+            DrawGraph_ALL(False)
+        Else
+            pbGraph.BackgroundImage = BMP
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' One line of DrawGraph_ALL; a solid line (LineType 0) gets the curve's number at its end.
+    ''' </summary>
+    Private Sub DRAW_CURVE_LINE(ByVal PTS() As PointF, ByVal P As Pen, ByVal LineType As Integer, ByVal NO As Integer, ByVal C As Color)
+        DrawCurve(PTS, P, graphic, Print_Mode, GX, GY, OrgX, -1, LineType)
+        If LineType = 0 Then DrawText(graphic, PTS(PTS.GetUpperBound(0)), CStr(NO + 1), C)
+    End Sub
+
+    ''' <summary>
+    ''' A tolerance line of CURVE_CMM, (flow, pressure) pairs, as pixel offsets on the pressure axis.
+    ''' </summary>
+    Private Function BAND_POINTS(ByVal CMM() As 베지어스플라인정보, ByVal BAND As Func(Of 베지어스플라인정보, Double())) As PointF()
+        Dim PTS(CMM.GetUpperBound(0)) As PointF
+        For I As Integer = 0 To CMM.GetUpperBound(0)
+            PTS(I) = New PointF(BAND(CMM(I))(0) * ScaleX, BAND(CMM(I))(1) * GVar.정압배율)
+        Next
+        Return PTS
+    End Function
+
+    ''' <summary>
+    ''' Lists the points of curve NO in DataCurve in its column order Pt, Pv, Ps, Q, H, ηt, ηs, as
+    ''' the Excel sheet writes them. Curves are computed by Curve Drawing; before it the list is
+    ''' empty.
+    ''' </summary>
+    Sub DISP_GRID_CURVE(ByVal NO As Integer)
+        DataCurve.Items.Clear()
+        If _CURVE_MANAGER_REC(NO).CURVE Is Nothing Then Exit Sub
+        For Each P As 베지어스플라인정보 In _CURVE_MANAGER_REC(NO).CURVE
+            DataCurve.Items.Add(New ListViewItem(New String() {Format(P.전압, "0.0"), Format(P.동압, "0.0"), Format(P.정압, "0.0"),
+                                Format(P.풍량, "0.0"), Format(P.축동력, "0.000"), Format(P.전압효율, "0.0"), Format(P.정압효율, "0.0")}))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A click on the graph puts the values of every drawn curve at the clicked flow into the
+    ''' tooltip, and DrawCursor's crosshair on the selected curve.
+    ''' </summary>
+    Private Sub pbGraph_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbGraph.MouseClick
+        If _CURVE_MANAGER_REC Is Nothing Or pbGraph.BackgroundImage Is Nothing Then Exit Sub
+        Dim LV_Str As String = ""
+        For M As Integer = 0 To _CURVE_MANAGER_REC.GetUpperBound(0)
+            With _CURVE_MANAGER_REC(M)
+                If .CURVE Is Nothing Then Continue For
+                DinamicData = DrawCursor(pbGraph, e.X, .CURVE.Length, .RPM_EDIT, ScaleX, ScaleY, OrgX, .CURVE, GVar, False)
+                If LV_Str = "" Then LV_Str = "풍량  : " & Format(DinamicData.풍량, "#,##0.##")
+                LV_Str = LV_Str & vbCrLf & (M + 1) & " " & CURVE_TYPE___NAME(.CURVE_TYPE) & " 정압:" & Format(DinamicData.정압, "0.0#") & " 전압:" & Format(DinamicData.전압, "0.0#") &
+                         " 축동력:" & Format(DinamicData.축동력, "0.0##") & " 전압%:" & Format(DinamicData.전압효율, "0.0") & " 정압%:" & Format(DinamicData.정압효율, "0.0")
+            End With
+        Next
+        If LV_Str = "" Then Exit Sub
+        If SelectCurve <= _CURVE_MANAGER_REC.GetUpperBound(0) AndAlso _CURVE_MANAGER_REC(SelectCurve).CURVE IsNot Nothing Then
+            With _CURVE_MANAGER_REC(SelectCurve)
+                DrawCursor(pbGraph, e.X, .CURVE.Length, .RPM_EDIT, ScaleX, ScaleY, OrgX, .CURVE, GVar, True, CB_PT.Checked)
+            End With
+        End If
+        ToolTip1.SetToolTip(pbGraph, LV_Str)
+    End Sub
 End Class

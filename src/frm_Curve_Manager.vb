@@ -658,4 +658,63 @@ LOC_UPDATEALL:
 
         DrawGraph_ALL()
     End Sub
+
+    ''' <summary>
+    ''' Draws the grid of the unit boxes (step and line count per axis) and the pressure and shaft
+    ''' power curves of the grid rows into pbGraph.BackgroundImage, 120 px from the left and 40 px
+    ''' above the bottom as POINT_DISP reads them. The rows of the curve CB커브선택 chooses become the
+    ''' support points, to be dragged and written back with 미세조정적용; with fewer than two rows
+    ''' the traced points stay.
+    ''' </summary>
+    Public Sub DrawGraph_ALL()
+        Data_Make()
+        GX = 120
+        GY = pbGraph.Height - 40
+        GVar.풍량표시 = Val(CMM_UNIT.Text) : GVar.풍량_눈금갯수 = Val(CMM_UNIT_CNT.Text)
+        GVar.정압표시 = Val(MMAQ_UNIT.Text) : GVar.정압_눈금갯수 = Val(MMAQ_UNIT_CNT.Text)
+        GVar.축동력표시 = Val(BKW_UNIT.Text) : GVar.축동력_눈금갯수 = Val(BKW_UNIT_CNT.Text)
+        If GY <= 10 Or GVar.풍량표시 * GVar.풍량_눈금갯수 * GVar.정압표시 * GVar.정압_눈금갯수 * GVar.축동력표시 * GVar.축동력_눈금갯수 <= 0 Then Exit Sub
+        ScaleX = GRID_SETTING_SCALE(GVar, pbGraph.Width, GX, GY)
+
+        ptPress = CURVE_POINTS(SplineData, MAX_PT, ScaleX, GVar.정압배율, Function(R) R.정압)
+        ptShaft = CURVE_POINTS(SplineData, MAX_PT, ScaleX, GVar.축동력배율, Function(R) R.축동력)
+
+        Dim BMP As New Bitmap(pbGraph.Width, pbGraph.Height)
+        graphic = Graphics.FromImage(BMP)
+        DRAWCURVEGRID_SETTING(graphic, False, pbGraph.Height, pbGraph.Width, GVar, ScaleX, GVar.정압배율, 0, GX, GY)
+        If MAX_PT > 1 Then
+            DrawCurve(ptPress, New Pen(Color.Blue, 2), graphic, False, GX, GY, 0, 31)
+            DrawCurve(ptShaft, New Pen(Color.Red, 2), graphic, False, GX, GY, 0, 34)
+        End If
+        graphic.Dispose()
+        pbGraph.BackgroundImage = BMP
+
+        If MAX_PT < 2 Then Exit Sub
+        Dim PIXELS(MAX_PT - 1), LOGICAL(MAX_PT - 1) As PointF
+        For I As Integer = 0 To MAX_PT - 1
+            If CB커브선택.SelectedIndex = 0 Then
+                PIXELS(I) = New PointF(GX + ptPress(I).X, GY - ptPress(I).Y)
+                LOGICAL(I) = New PointF(SplineData(I).풍량, SplineData(I).정압)
+            Else
+                PIXELS(I) = New PointF(GX + ptShaft(I).X, GY - ptShaft(I).Y)
+                LOGICAL(I) = New PointF(SplineData(I).풍량, SplineData(I).축동력)
+            End If
+        Next
+        SUPPORT_POINTS_SET(_SupportPoints, pbGraph, PIXELS, LOGICAL)
+        _HighlightIndex = -1
+        UpdateAll(_Pointer.Location.X)
+    End Sub
+
+    ''' <summary>
+    ''' Shows LOCATION as POINT_DISP does and gives the highlighted point the flow and the pressure
+    ''' (or shaft power, as CB커브선택 chooses) of its own position as LogicalPT.
+    ''' </summary>
+    Public Sub POINT_DISP_UPDATE(ByVal LOCATION As PointF)
+        POINT_DISP(LOCATION)
+        If _HighlightIndex < 0 Then Exit Sub
+        With _SupportPoints(_HighlightIndex)
+            .LogicalPT = New PointF((.Location.X - GX) / ScaleX,
+                                    (GY - .Location.Y) / IIf(CB커브선택.SelectedIndex = 0, GVar.정압배율, GVar.축동력배율))
+        End With
+    End Sub
 End Class

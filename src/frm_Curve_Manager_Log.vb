@@ -615,4 +615,89 @@ L0:
       CB_PA.Text = "mmAq"
     End If
   End Sub
+
+  ''' <summary>
+  ''' Draws the log-log grid from CMM_START..CMM_END and MMAQ_START..MMAQ_END (lines at 1..9 of
+  ''' each decade, labels at the CMM_GRID and MMAQ_GRID values) and the pressure curve of the grid
+  ''' rows into pbGraph.BackgroundImage, by the scale POINT_DISP reads back. The rows become the
+  ''' support points; with fewer than two rows the traced points stay.
+  ''' </summary>
+  Public Sub DrawGraph_ALL()
+    Dim CMM_S As Double = Val(CMM_START.Text), CMM_E As Double = Val(CMM_END.Text)
+    Dim MMAQ_S As Double = Val(MMAQ_START.Text), MMAQ_E As Double = Val(MMAQ_END.Text)
+    If NOW_DRAWING Or CMM_S <= 0 Or MMAQ_S <= 0 Or CMM_E <= CMM_S Or MMAQ_E <= MMAQ_S Or pbGraph.Height <= 80 Then Exit Sub
+    NOW_DRAWING = True
+    Data_Make()
+    GX = 60 : EX = pbGraph.Width - 20
+    GY = pbGraph.Height - 40 : EY = 20
+    ScaleX = (EX - GX) / (Math.Log10(CMM_E) - Math.Log10(CMM_S))
+    ScaleY = (GY - EY) / (Math.Log10(MMAQ_E) - Math.Log10(MMAQ_S))
+
+    Dim BMP As New Bitmap(pbGraph.Width, pbGraph.Height)
+    graphic = Graphics.FromImage(BMP)
+    LOG_GRID(CMM_S, CMM_E, CMM_GRID, True)
+    LOG_GRID(MMAQ_S, MMAQ_E, MMAQ_GRID, False)
+    graphic.DrawRectangle(Pens.Black, GX, EY, EX - GX, GY - EY)
+
+    ' Offsets from (GX, GY) as DrawCurve takes them; a row needs a flow and a pressure above 0.
+    Dim PTS As New List(Of PointF), LOGICAL As New List(Of PointF)
+    For R = 0 To MAX_PT - 1
+      If SplineData(R).풍량 > 0 And SplineData(R).정압 > 0 Then
+        PTS.Add(New PointF((Math.Log10(SplineData(R).풍량) - Math.Log10(CMM_S)) * ScaleX, (Math.Log10(SplineData(R).정압) - Math.Log10(MMAQ_S)) * ScaleY))
+        LOGICAL.Add(New PointF(SplineData(R).풍량, SplineData(R).정압))
+      End If
+    Next
+    ptPress = PTS.ToArray()
+    If PTS.Count > 1 Then DrawCurve(ptPress, New Pen(Color.Blue, 2), graphic, False, GX, GY, 0, 31)
+    graphic.Dispose()
+    pbGraph.BackgroundImage = BMP
+
+    If PTS.Count > 1 Then
+      Dim PIXELS(PTS.Count - 1) As PointF
+      For R = 0 To PTS.Count - 1
+        PIXELS(R) = New PointF(GX + PTS(R).X, GY - PTS(R).Y)
+      Next
+      SUPPORT_POINTS_SET(_SupportPoints, pbGraph, PIXELS, LOGICAL.ToArray())
+      _HighlightIndex = -1
+      UpdateAll(_Pointer.Location.X)
+    End If
+    NOW_DRAWING = False
+  End Sub
+
+  ''' <summary>
+  ''' Grid lines of one log axis at 1..9 × 10^k between S and E, labelled at the LABELS values.
+  ''' </summary>
+  Private Sub LOG_GRID(S As Double, E As Double, LABELS() As Double, X_AXIS As Boolean)
+    Dim GridPen As New Pen(Color.Black) With {.DashStyle = DashStyle.Dot}
+    Dim Pfont As New Font("바탕체", 9)
+    For K = Math.Floor(Math.Log10(S)) To Math.Ceiling(Math.Log10(E))
+      For M = 1 To 9
+        Dim V As Double = M * 10 ^ K
+        If V < S Or V > E Then Continue For
+        If X_AXIS Then
+          Dim X As Single = GX + (Math.Log10(V) - Math.Log10(S)) * ScaleX
+          graphic.DrawLine(GridPen, X, EY, X, GY)
+          If Array.IndexOf(LABELS, V) >= 0 Then graphic.DrawString(CStr(V), Pfont, Brushes.Black, X - graphic.MeasureString(CStr(V), Pfont).Width / 2, GY + 4)
+        Else
+          Dim Y As Single = GY - (Math.Log10(V) - Math.Log10(S)) * ScaleY
+          graphic.DrawLine(GridPen, GX, Y, EX, Y)
+          If Array.IndexOf(LABELS, V) >= 0 Then graphic.DrawString(CStr(V), Pfont, Brushes.Black, GX - graphic.MeasureString(CStr(V), Pfont).Width - 2, Y - Pfont.Height / 2)
+        End If
+      Next
+    Next
+    GridPen.Dispose()
+  End Sub
+
+  ''' <summary>
+  ''' Shows LOCATION as POINT_DISP does and gives the highlighted point the flow and pressure of
+  ''' its own position, by the same log scale, as LogicalPT.
+  ''' </summary>
+  Public Sub POINT_DISP_UPDATE(LOCATION As PointF)
+    POINT_DISP(LOCATION)
+    If _HighlightIndex < 0 Then Exit Sub
+    With _SupportPoints(_HighlightIndex)
+      .LogicalPT = New PointF(10 ^ ((.Location.X - GX) / ScaleX + Math.Log10(Val(CMM_START.Text))),
+                              10 ^ ((pbGraph.Height - 40 - .Location.Y) / ScaleY + Math.Log10(Val(MMAQ_START.Text))))
+    End With
+  End Sub
 End Class

@@ -727,7 +727,7 @@ ERR_RTN:
 
                 TEMP_X = Selected.Location.X
 
-                If _SupportPoints.Count < _HighlightIndex + 1 Then
+                If _SupportPoints.Count > _HighlightIndex + 1 AndAlso TEMP_X > _SupportPoints(_HighlightIndex + 1).Location.X Then
 
                     If _HighlightIndex < _SupportPoints.Count - 1 And TEMP_X > _SupportPoints(_HighlightIndex + 1).Location.X Then
                         CollectionX.Swap(_SupportPoints, _HighlightIndex, _HighlightIndex + 1)
@@ -1225,5 +1225,113 @@ PR As Double
             End If
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Reads the curve (Data_Make: the grid when CURVE_FIRST, at TB_RPMTEST for the RPM graph,
+    ''' else the support points), and when CURVE_FIRST sets the axes from its maxima by the
+    ''' GRAPH_GRID_LINE_DEFINE_T rows. Draws the grid and the pressure, shaft power and
+    ''' efficiency curves into pbGraph.BackgroundImage, 120 px from the left and 40 px above the
+    ''' bottom as POINT_DISP reads them, and puts the support points on the pressure curve, each
+    ''' with its pressure (LogicalPT) and shaft power (SHAFT_PT). The shaft curve is kept in
+    ''' _ToInterpolate_SHF for the points moved later.
+    ''' </summary>
+    Public Sub DrawGraph_ALL()
+        Dim I As Integer
+        Call Data_Make()
+        GX = 120
+        GY = pbGraph.Height - 40
+        If GY <= 10 Or MAX_PT < 2 Then Exit Sub
+
+        If CURVE_FIRST Or GVar.풍량_눈금갯수 = 0 Then
+            ' Loads the tables and rounds the maxima up to their rows.
+            GRAPH_MAX_VALUE(MAX풍량, MAX정압, MAX축동력)
+            Dim LINE As GRID_LINE_RECORD = GRID_LINE_FIND(GRID_LINE_풍량, MAX풍량)
+            GVar.풍량표시 = LINE.LINE_VALUE : GVar.풍량_눈금갯수 = LINE.LINE_CNT
+            LINE = GRID_LINE_FIND(GRID_LINE_정압, MAX정압)
+            GVar.정압표시 = LINE.LINE_VALUE : GVar.정압_눈금갯수 = LINE.LINE_CNT
+            LINE = GRID_LINE_FIND(GRID_LINE_축동력, MAX축동력)
+            GVar.축동력표시 = LINE.LINE_VALUE : GVar.축동력_눈금갯수 = LINE.LINE_CNT
+        End If
+        ScaleX = GRID_SETTING_SCALE(GVar, pbGraph.Width, GX, GY)
+
+        ptPress = CURVE_POINTS(SplineData, MAX_PT, ScaleX, GVar.정압배율, Function(R) R.정압)
+        ptShaft = CURVE_POINTS(SplineData, MAX_PT, ScaleX, GVar.축동력배율, Function(R) R.축동력)
+        ' The grid puts 0 to 100 % over the whole height.
+        ptPressEff = CURVE_POINTS(SplineData, MAX_PT, ScaleX, GY / 100, Function(R) R.정압효율)
+
+        Dim BMP As New Bitmap(pbGraph.Width, pbGraph.Height)
+        graphic = Graphics.FromImage(BMP)
+        DRAWCURVEGRID_SETTING(graphic, False, pbGraph.Height, pbGraph.Width, GVar, ScaleX, GVar.정압배율, OrgX, GX, GY)
+        DrawCurve(ptPress, New Pen(Color.Blue, 2), graphic, False, GX, GY, OrgX, 31)
+        DrawCurve(ptShaft, New Pen(Color.Red, 2), graphic, False, GX, GY, OrgX, 34)
+        DrawCurve(ptPressEff, New Pen(Color.Green, 2), graphic, False, GX, GY, OrgX, 33)
+        graphic.Dispose()
+        pbGraph.BackgroundImage = BMP
+
+        Dim PIXELS(MAX_PT - 1), LOGICAL(MAX_PT - 1), SHAFT(MAX_PT - 1) As PointF
+        For I = 0 To MAX_PT - 1
+            PIXELS(I) = New PointF(GX + ptPress(I).X, GY - ptPress(I).Y)
+            LOGICAL(I) = New PointF(SplineData(I).풍량, SplineData(I).정압)
+            SHAFT(I) = New PointF(GX + ptShaft(I).X, GY - ptShaft(I).Y)
+        Next
+        SUPPORT_POINTS_SET(_SupportPoints, pbGraph, PIXELS, LOGICAL)
+        For I = 0 To MAX_PT - 1
+            _SupportPoints(I).SHAFT_PT = New PointF(SplineData(I).풍량, SplineData(I).축동력)
+        Next
+        _ToInterpolate_SHF = New CubicSpline
+        _ToInterpolate_SHF.UpdatePath(SHAFT)
+        _HighlightIndex = -1
+        UpdateAll(_Pointer.Location.X)
+    End Sub
+
+    ''' <summary>
+    ''' Gives the highlighted point the flow and pressure of its position (LogicalPT) and the shaft
+    ''' power of the shaft curve at that flow (SHAFT_PT); past either end of the shaft curve it
+    ''' takes that end's value.
+    ''' </summary>
+    Public Sub POINT_DISP_UPDATE(ByVal LOCATION As PointF)
+        If _HighlightIndex < 0 Then Exit Sub
+        With _SupportPoints(_HighlightIndex)
+            .LogicalPT = New PointF((.Location.X - GX) / ScaleX, (GY - .Location.Y) / GVar.정압배율)
+            If _ToInterpolate_SHF Is Nothing Then Exit Sub
+            Dim X As Single = Math.Max(GX + ptShaft(0).X, Math.Min(.Location.X, GX + ptShaft(ptShaft.GetUpperBound(0)).X))
+            Dim SHAFT As PointF? = _ToInterpolate_SHF.GetPointOnCurve(X)
+            If SHAFT.HasValue Then .SHAFT_PT = New PointF(.LogicalPT.X, (GY - SHAFT.Value.Y) / GVar.축동력배율)
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' As on 외부커브 복사하기: a left click on empty space adds a point in X order, on a highlighted
+    ''' point starts its drag; a right click deletes the highlighted point. The drag waits for the
+    ''' clock's next second, and the release redraws from the points.
+    ''' </summary>
+    Private Sub frmInterpolVB8_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        MOUSE_DOWN_SEC = Now.Second
+        MOUSE_MOVE_TRUE = True
+        Select Case e.Button
+            Case Windows.Forms.MouseButtons.Left
+                Dim DP As DrawPoint
+                If _HighlightIndex < 0 Then
+                    DP = New DrawPoint()
+                    DP.Control(pbGraph).CreatePen(Color.Black, 2)
+                    DP.Radius(5).HighLight(True).Location(e.Location).Visible = True
+                    _HighlightIndex = _SupportPoints.BinarySearch(DP, IComparableX.ToComparer(Of DrawPoint)(AddressOf DrawPointXComparison))
+                    If _HighlightIndex < 0 Then _HighlightIndex = _HighlightIndex Xor -1
+                    _SupportPoints.Insert(_HighlightIndex, DP)
+                Else
+                    DP = _SupportPoints(_HighlightIndex)
+                End If
+                _DragGrabOffset = e.Location - New Size(Point.Round(DP.Location))
+                Call POINT_DISP_UPDATE(DP.Location)
+                Call UpdateAll(DP.Location.X)
+
+            Case Windows.Forms.MouseButtons.Right
+                If _HighlightIndex < 0 Then Exit Sub
+                _SupportPoints(_HighlightIndex).Dispose()
+                _SupportPoints.RemoveAt(_HighlightIndex)
+                _HighlightIndex = -1
+                Call UpdateAll(_Pointer.Location.X)
+        End Select
     End Sub
 End Class

@@ -85,7 +85,7 @@ Public Class frm_Fan_Curve_Manager_Batch
 
 
     End Sub
-    Private Sub BT_CURVE_MAKE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_CURVE_MAKE.Click
+    Private Sub BT_CURVE_MAKE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_CURVE_MAKE.Click, 표준특성작성ToolStripMenuItem.Click
 
 
         Dim i As Integer, j As Integer
