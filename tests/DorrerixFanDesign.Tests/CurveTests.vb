@@ -1,0 +1,281 @@
+Imports System.Reflection
+
+' The curve screens through their own handlers: mouse events are raised on the picture box as
+' Windows raises them, so the forms' Handles and AddHandler wiring run. Message boxes are
+' answered with their default button.
+Public Class CurveTests
+
+    Private Shared Sub Sql(ByVal SQL_TEXT As String, ParamArray VALUES() As Object)
+        Dim CMD As New OleDb.OleDbCommand(SQL_TEXT, SQL_CON())
+        For Each V As Object In VALUES
+            CMD.Parameters.AddWithValue("?", V)
+        Next
+        CMD.ExecuteNonQuery()
+    End Sub
+
+    Private Shared Function Scalar(ByVal SQL_TEXT As String) As Double
+        Return CDbl(New OleDb.OleDbCommand(SQL_TEXT, SQL_CON()).ExecuteScalar())
+    End Function
+
+    Private Shared Function Field(ByVal O As Object, ByVal NAME As String) As Object
+        Return O.GetType().GetField(NAME, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(O)
+    End Function
+
+    Private Shared Function Points(ByVal F As Form) As List(Of DrawPoint)
+        Return Field(F, "_SupportPoints")
+    End Function
+
+    ' Raises the control's event the way Windows does (OnMouseDown, OnClick, ...).
+    Private Shared Sub Raise(ByVal C As Control, ByVal EVT As String, ByVal E As EventArgs)
+        GetType(Control).GetMethod("On" & EVT, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, New Object() {E})
+    End Sub
+
+    Private Shared Sub Mouse(ByVal C As Control, ByVal EVT As String, ByVal BUTTON As MouseButtons, ByVal P As PointF)
+        Raise(C, EVT, New MouseEventArgs(BUTTON, 1, CInt(P.X), CInt(P.Y), 0))
+    End Sub
+
+    ' Hover, press, move by (DX, DY) and release, as a drag of the point at P; WAIT lets the clock's
+    ' second pass between press and move.
+    Private Shared Sub Drag(ByVal C As Control, ByVal P As PointF, ByVal DX As Single, ByVal DY As Single, Optional ByVal WAIT As Boolean = False)
+        Mouse(C, "MouseMove", MouseButtons.None, P)
+        Mouse(C, "MouseDown", MouseButtons.Left, P)
+        If WAIT Then Threading.Thread.Sleep(1100)
+        Mouse(C, "MouseMove", MouseButtons.Left, New PointF(P.X + DX, P.Y + DY))
+        Mouse(C, "MouseUp", MouseButtons.Left, New PointF(P.X + DX, P.Y + DY))
+    End Sub
+
+    ' Runs ACT while a timer presses the default button of any message box.
+    Private Shared Sub Answering(ByVal ACT As Action)
+        Dim T As New Timer With {.Interval = 200}
+        AddHandler T.Tick, Sub()
+                               For Each F As Form In Application.OpenForms
+                                   If F.Modal AndAlso F.AcceptButton IsNot Nothing Then F.AcceptButton.PerformClick() : Exit For
+                               Next
+                           End Sub
+        T.Start()
+        Try
+            ACT()
+        Finally
+            T.Dispose()
+        End Try
+    End Sub
+
+    Private Shared Sub AddRows(ByVal GRID As DataGridView, ByVal ROWS As Double(,))
+        Dim TABLE As DataTable = GRID.DataSource
+        TABLE.Rows.Clear()
+        For R As Integer = 0 To ROWS.GetUpperBound(0)
+            Dim ROW As DataRow = TABLE.NewRow()
+            For C As Integer = 0 To ROWS.GetUpperBound(1)
+                ROW(C) = ROWS(R, C)
+            Next
+            TABLE.Rows.Add(ROW)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ExternalCurveLinear_PointDraggedAndApplied_GridTakesTracedPressure()
+        TestDb.Fresh()
+        Using F As New frm_Curve_Manager
+            F.Show()
+            AddRows(F.CurveDataGrid, {{20, 80, 5}, {40, 85, 8}, {60, 75, 10}, {80, 50, 11}})
+            F.BT_GRAPH.PerformClick()
+            Assert.Equal(4, Points(F).Count)
+            Assert.Equal(New PointF(40, 85), Points(F)(1).LogicalPT)
+
+            ' Unit boxes 10 × 10 mmAq over the height less 40 px at the bottom and 10 at the top.
+            Dim PX_PER_MMAQ As Double = (F.pbGraph.Height - 50) / 100
+            Drag(F.pbGraph, Points(F)(1).Location, 0, -20)
+            F.BT_미세조정.PerformClick()
+
+            Assert.Equal(4, Points(F).Count)
+            Assert.Equal(40, CDbl(F.CurveDataGrid.Item(0, 1).Value), 2)
+            Assert.Equal(85 + 20 / PX_PER_MMAQ, CDbl(F.CurveDataGrid.Item(1, 1).Value), 2)
+            ' Shaft power comes from the drawn shaft curve at the same flow.
+            Assert.Equal(8, CDbl(F.CurveDataGrid.Item(2, 1).Value), 2)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExternalCurveLog_TracedPointsAndEfficiency_GiveShaftPowerInChosenUnits()
+        TestDb.Fresh()
+        Using F As New frm_Curve_Manager_Log
+            F.Show()
+            AddRows(F.CurveDataGrid, {{1000, 450, 0, 0}, {2000, 500, 0, 0}, {4000, 420, 0, 0}})
+            F.BT_GRAPH.PerformClick()
+            Assert.Equal(3, Points(F).Count)
+            Drag(F.pbGraph, Points(F)(1).Location, 0, -30)
+            F.BT_미세조정.PerformClick()
+
+            ' The log scale (80..2000 mmAq over the height less 60 px) read back from the point.
+            Dim DECADES_PER_PX As Double = (Math.Log10(2000) - Math.Log10(80)) / (F.pbGraph.Height - 60)
+            Assert.Equal(3, F.CurveDataGrid.RowCount - 1)
+            Assert.Equal(2000, CDbl(F.CurveDataGrid.Item(0, 1).Value), 0)
+            Assert.Equal(500 * 10 ^ (30 * DECADES_PER_PX), CDbl(F.CurveDataGrid.Item(1, 1).Value), 0)
+
+            ' 효율(축동력)계산 in CMH and Pa: the middle row's missing efficiency comes from the others.
+            F.CurveDataGrid.Item(3, 0).Value = 70
+            F.CurveDataGrid.Item(3, 2).Value = 60
+            F.CB_CMH.Checked = True
+            F.CB_PA.Checked = True
+            F.BT_EFF_CALCULATION.PerformClick()
+            Dim Q As Double = CDbl(F.CurveDataGrid.Item(0, 0).Value), P As Double = CDbl(F.CurveDataGrid.Item(1, 0).Value)
+            Assert.Equal(Math.Round(Q / 60 * P * 0.101972 / 6120 * 100 / 70, 3), CDbl(F.CurveDataGrid.Item(2, 0).Value), 3)
+            Assert.InRange(CDbl(F.CurveDataGrid.Item(3, 1).Value), 60, 70)
+        End Using
+    End Sub
+
+    Private Shared Sub SeedFanType()
+        Sql("INSERT INTO FAN_DATA_MENU_INFO_T (DISP_SEQ, FAN_DEFINE_NO, FanName, FanDName, USE_OK) VALUES (1, 7, 'SIROCCO', 'SS', 1)")
+        Sql("INSERT INTO FAN_DATA_DEFINE_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, SEARCHRPM, WING_DIA, OUT_LET_X, OUT_LET_Y, START_CMM, END_CMM) VALUES (7, 2, 0, 1000, 400, 300, 200, 0, 0)")
+        Sql("INSERT INTO FAN_DATA_DEFINE_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, SEARCHRPM, WING_DIA, OUT_LET_X, OUT_LET_Y, START_CMM, END_CMM) VALUES (7, 3, 0, 1200, 600, 450, 300, 0, 0)")
+        For Each R As Double() In {New Double() {100, 80, 3, 70}, New Double() {200, 85, 4.5, 72}, New Double() {300, 78, 5.8, 74},
+                                   New Double() {400, 60, 6.6, 76}, New Double() {500, 35, 7, 78}}
+            Sql("INSERT INTO FAN_PER_CURVE_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, CMM, MMAQ, BKW, DBA) VALUES (7, 2, 0, ?, ?, ?, ?)", R(0), R(1), R(2), R(3))
+        Next
+        _FAN_INFO_REC_INIT()
+    End Sub
+
+    <Fact>
+    Public Sub FanCurve_EditedByMouseAppliedAndSaved_WritesCurveSearchPointsAndRange()
+        TestDb.Fresh()
+        SeedFanType()
+        Using F As New frm_Fan_Curve_Manager
+            F.Show()
+            Application.DoEvents()
+            Assert.Equal(5, Points(F).Count)
+            Assert.Equal(New PointF(300, 78), Points(F)(2).LogicalPT)
+
+            Dim PX_PER_MMAQ As Double = Field(F, "GVar").정압배율
+            Drag(F.pbGraph, Points(F)(2).Location, 0, 15, True)
+            Raise(F.Label22, "Click", EventArgs.Empty)
+
+            Assert.Equal(78 - 15 / PX_PER_MMAQ, CDbl(F.CurveDataGrid.Item(1, 2).Value), 2)
+            Assert.Equal(5.8, CDbl(F.CurveDataGrid.Item(2, 2).Value), 2)
+
+            Answering(Sub() F.BT_SAVE_DATA.PerformClick())
+            Assert.Equal(Math.Round(78 - 15 / PX_PER_MMAQ, 2), Math.Round(Scalar("SELECT MMAQ FROM FAN_PER_CURVE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 2 AND CMM = 300"), 2))
+            Assert.Equal(21, Scalar("SELECT COUNT(*) FROM FAN_PER_SEARCH_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 2"))
+            Assert.Equal(500, Scalar("SELECT END_CMM FROM FAN_DATA_DEFINE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 2"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FanCurve_PointDraggedPastRightNeighbour_TakesItsPlace()
+        TestDb.Fresh()
+        SeedFanType()
+        Using F As New frm_Fan_Curve_Manager
+            F.Show()
+            Application.DoEvents()
+            Dim P1 As DrawPoint = Points(F)(1)
+            Drag(F.pbGraph, P1.Location, Points(F)(2).Location.X - P1.Location.X + 10, 0, True)
+            Raise(F.Label22, "Click", EventArgs.Empty)
+            ' The moved point now lies between 300 and 400 and the rows stay in flow order.
+            Assert.Equal(300, CDbl(F.CurveDataGrid.Item(0, 1).Value), 1)
+            Assert.InRange(CDbl(F.CurveDataGrid.Item(0, 2).Value), 300, 400)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FanCurve_RpmGraph_ScalesByFanLaws()
+        TestDb.Fresh()
+        SeedFanType()
+        Using F As New frm_Fan_Curve_Manager
+            F.Show()
+            Application.DoEvents()
+            F.TB_RPMTEST.Text = "2000"
+            F.Button2.PerformClick()
+            Assert.Equal(New PointF(200, 320), Points(F)(0).LogicalPT)
+            Assert.Equal(12, Points(F)(0).SHAFT_PT.Y, 3)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FanCurveBatch_ContextItem_ScalesReferenceCurveIntoSelectedSize()
+        TestDb.Fresh()
+        SeedFanType()
+        Using F As New frm_Fan_Curve_Manager_Batch
+            F.Show()
+            Application.DoEvents()
+            F.DataGridView.CurrentCell = F.DataGridView.Rows(1).Cells(0)
+            F.DataGridView.ClearSelection()
+            F.DataGridView.Rows(1).Selected = True
+            F.CB_RPM.Checked = True
+            F.CB_WING.Checked = True
+            Answering(Sub() F.표준특성작성ToolStripMenuItem.PerformClick())
+        End Using
+        ' N·D³, N·D², N·D⁵ with N = 1200 / 1000 and D = 600 / 400.
+        Assert.Equal(5, Scalar("SELECT COUNT(*) FROM FAN_PER_CURVE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 3"))
+        Assert.Equal(300 * 1.2 * 1.5 ^ 3, Scalar("SELECT CMM FROM FAN_PER_CURVE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 3 AND MMAQ = 78 * 2.7"), 3)
+    End Sub
+
+    <Fact>
+    Public Sub CurveCompare_TestCurveDrawnListedAndClicked_ShowsItsValues()
+        TestDb.Fresh()
+        Sql("INSERT INTO Test_Project (Project_No, Fan_00, Fan_04) VALUES ('T-001', 'SS-2', '1000')")
+        For Each R As Double() In {New Double() {100, 80, 84, 3}, New Double() {200, 85, 92, 4.5}, New Double() {300, 78, 88, 5.8},
+                                   New Double() {400, 60, 75, 6.6}, New Double() {500, 35, 58, 7}}
+            Sql("INSERT INTO Test_CURVE (Project_No, 풍량, 정압, 전압, 축동력) VALUES ('T-001', ?, ?, ?, ?)", R(0), R(1), R(2), R(3))
+        Next
+        Using F As New frm_CurveManager
+            F.Show()
+            F.TB_Project_No.Text = "T-001"
+            F.BT_SEARCH.PerformClick()
+            F.DataGridViewTest.CurrentCell = F.DataGridViewTest.Rows(0).Cells(0)
+            F.TB_TEST_RPM_EDIT.Text = "1200"
+            F.TB_TEST_IMPELLER.Text = "400"
+            F.TB_TEST_IMPELLER_EDIT.Text = "400"
+            F.TB_TEST_DENSITY.Text = "1.2"
+            F.TB_TEST_COLOR.Text = "Red"
+            F.BT_TEST_ADD.PerformClick()
+            F.BT_CURVE_DISP.PerformClick()
+            Assert.NotNull(F.pbGraph.BackgroundImage)
+
+            F.LV_CURVE.Items(0).Selected = True
+            Assert.Equal(5, F.DataCurve.Items.Count)
+            Assert.Equal("360.0", F.DataCurve.Items(2).SubItems(3).Text)
+
+            ' A click at flow 360 (120 px from the left) shows the values there.
+            Dim X As Single = 120 + 360 * Field(F, "ScaleX")
+            Mouse(F.pbGraph, "MouseClick", MouseButtons.Left, New PointF(X, 100))
+            Assert.Contains("정압:" & Format(78 * 1.44, "0.0#"), F.ToolTip1.GetToolTip(F.pbGraph))
+
+            F.DrawGraph_ALL(True)
+            Assert.Equal(New Size(850, 600), F.pbGraph_PRINT.BackgroundImage.Size)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Curves_PassThroughTheirPointsAndGiveNoValueOutside()
+        Dim PTS As PointF() = {New PointF(100, 50), New PointF(200, 70), New PointF(300, 72), New PointF(400, 60)}
+        Dim LINE As New Polygon, CUBIC As New CubicSpline, BEZIER As New Mod_Spline
+        For Each C As Polygon In {LINE, CUBIC, BEZIER}
+            C.UpdatePath(PTS)
+            Assert.Equal(70, C.GetPointOnCurve(200).Value.Y, 3)
+            Assert.False(C.GetPointOnCurve(401).HasValue)
+        Next
+        Assert.Equal(71, LINE.GetPointOnCurve(250).Value.Y, 3)
+        ' The cubic spline is the program's natural spline.
+        Assert.Equal(getCurvePt(250, {0, 100, 200, 300, 400}, {0, 50, 70, 72, 60}), CUBIC.GetPointOnCurve(250).Value.Y, 1)
+        Assert.InRange(BEZIER.GetPointOnCurve(250).Value.Y, 72.0F, 74.0F)
+        Assert.Equal(10, BEZIER.DrawPath.PointCount)
+        ' The module reading works on a point with no control: the Y, or -1 off the curve.
+        Assert.Equal(70, Graph_Calulation.GetPointOnCurve(BEZIER, 200), 3)
+        Assert.Equal(-1, Graph_Calulation.GetPointOnCurve(BEZIER, 50))
+    End Sub
+
+    Private Class Tracked
+        Implements IDisposable
+        Public Disposed As Boolean
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Disposed = True
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub Disposer_ChainedCall_DisposesBothGroups()
+        Dim A As New Tracked, B As New Tracked
+        Dim LIST As New List(Of Tracked) From {New Tracked, New Tracked}
+        Disposer.DisposeAll(A, B).DisposeAll(LIST)
+        Assert.True(A.Disposed And B.Disposed And LIST(0).Disposed And LIST(1).Disposed)
+    End Sub
+End Class
