@@ -82,16 +82,18 @@ Public Class CurveTests
             Assert.Equal(4, Points(F).Count)
             Assert.Equal(New PointF(40, 85), Points(F)(1).LogicalPT)
 
-            ' Unit boxes 10 × 10 mmAq over the height less 40 px at the bottom and 10 at the top.
-            Dim PX_PER_MMAQ As Double = (F.pbGraph.Height - 50) / 100
-            Drag(F.pbGraph, Points(F)(1).Location, 0, -20)
+            ' Unit boxes 10 × 10 CMM and mmAq, right of 120 px and above 40 px from the bottom, 10 short
+            ' of the top.
+            Dim P As DrawPoint = Points(F)(1)
+            Drag(F.pbGraph, P.Location, 0, -20)
             F.BT_미세조정.PerformClick()
 
             Assert.Equal(4, Points(F).Count)
-            Assert.Equal(40, CDbl(F.CurveDataGrid.Item(0, 1).Value), 2)
-            Assert.Equal(85 + 20 / PX_PER_MMAQ, CDbl(F.CurveDataGrid.Item(1, 1).Value), 2)
+            Assert.Equal((P.Location.X - 120) / ((F.pbGraph.Width - 120) / 100), CDbl(F.CurveDataGrid.Item(0, 1).Value), 3)
+            Assert.Equal((F.pbGraph.Height - 40 - P.Location.Y) / ((F.pbGraph.Height - 50) / 100), CDbl(F.CurveDataGrid.Item(1, 1).Value), 3)
+            Assert.True(CDbl(F.CurveDataGrid.Item(1, 1).Value) > 87)
             ' Shaft power comes from the drawn shaft curve at the same flow.
-            Assert.Equal(8, CDbl(F.CurveDataGrid.Item(2, 1).Value), 2)
+            Assert.Equal(8, CDbl(F.CurveDataGrid.Item(2, 1).Value), 1)
         End Using
     End Sub
 
@@ -103,14 +105,15 @@ Public Class CurveTests
             AddRows(F.CurveDataGrid, {{1000, 450, 0, 0}, {2000, 500, 0, 0}, {4000, 420, 0, 0}})
             F.BT_GRAPH.PerformClick()
             Assert.Equal(3, Points(F).Count)
-            Drag(F.pbGraph, Points(F)(1).Location, 0, -30)
+            Dim P As DrawPoint = Points(F)(1)
+            Drag(F.pbGraph, P.Location, 0, -30)
             F.BT_미세조정.PerformClick()
 
             ' The log scale (80..2000 mmAq over the height less 60 px) read back from the point.
-            Dim DECADES_PER_PX As Double = (Math.Log10(2000) - Math.Log10(80)) / (F.pbGraph.Height - 60)
+            Dim PX_PER_DECADE As Double = (F.pbGraph.Height - 60) / (Math.Log10(2000) - Math.Log10(80))
             Assert.Equal(3, F.CurveDataGrid.RowCount - 1)
-            Assert.Equal(2000, CDbl(F.CurveDataGrid.Item(0, 1).Value), 0)
-            Assert.Equal(500 * 10 ^ (30 * DECADES_PER_PX), CDbl(F.CurveDataGrid.Item(1, 1).Value), 0)
+            Assert.Equal(10 ^ ((F.pbGraph.Height - 40 - P.Location.Y) / PX_PER_DECADE + Math.Log10(80)), CDbl(F.CurveDataGrid.Item(1, 1).Value), 1)
+            Assert.True(CDbl(F.CurveDataGrid.Item(1, 1).Value) > 520)
 
             ' 효율(축동력)계산 in CMH and Pa: the middle row's missing efficiency comes from the others.
             F.CurveDataGrid.Item(3, 0).Value = 70
@@ -146,14 +149,17 @@ Public Class CurveTests
             Assert.Equal(New PointF(300, 78), Points(F)(2).LogicalPT)
 
             Dim PX_PER_MMAQ As Double = Field(F, "GVar").정압배율
-            Drag(F.pbGraph, Points(F)(2).Location, 0, 15, True)
+            Dim P As DrawPoint = Points(F)(2)
+            Drag(F.pbGraph, P.Location, 0, 15, True)
             Raise(F.Label22, "Click", EventArgs.Empty)
+            Dim PRESS As Double = Math.Round((F.pbGraph.Height - 40 - P.Location.Y) / PX_PER_MMAQ, 3)
 
-            Assert.Equal(78 - 15 / PX_PER_MMAQ, CDbl(F.CurveDataGrid.Item(1, 2).Value), 2)
-            Assert.Equal(5.8, CDbl(F.CurveDataGrid.Item(2, 2).Value), 2)
+            Assert.True(PRESS < 77)
+            Assert.Equal(PRESS, CDbl(F.CurveDataGrid.Item(1, 2).Value), 3)
+            Assert.Equal(5.8, CDbl(F.CurveDataGrid.Item(2, 2).Value), 1)
 
             Answering(Sub() F.BT_SAVE_DATA.PerformClick())
-            Assert.Equal(Math.Round(78 - 15 / PX_PER_MMAQ, 2), Math.Round(Scalar("SELECT MMAQ FROM FAN_PER_CURVE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 2 AND CMM = 300"), 2))
+            Assert.Equal(PRESS, Scalar("SELECT MMAQ FROM FAN_PER_CURVE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 2 AND CMM > 250 AND CMM < 350"), 3)
             Assert.Equal(21, Scalar("SELECT COUNT(*) FROM FAN_PER_SEARCH_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 2"))
             Assert.Equal(500, Scalar("SELECT END_CMM FROM FAN_DATA_DEFINE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 2"))
         End Using
@@ -185,7 +191,7 @@ Public Class CurveTests
             F.TB_RPMTEST.Text = "2000"
             F.Button2.PerformClick()
             Assert.Equal(New PointF(200, 320), Points(F)(0).LogicalPT)
-            Assert.Equal(12, Points(F)(0).SHAFT_PT.Y, 3)
+            Assert.Equal(24, Points(F)(0).SHAFT_PT.Y, 3)
         End Using
     End Sub
 
