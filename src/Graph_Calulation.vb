@@ -1403,7 +1403,9 @@ EXIT_HAN:
 
     ''' <summary>
     ''' The grid line of an axis whose largest value is MAX_VALUE: the first table row covering it,
-    ''' as 눈금자동계산 takes it; with none, ten lines of a step rounded up to one significant digit.
+    ''' as 눈금자동계산 takes it; with none, ten lines of the first round step (1, 1.5, 2, 2.5, 3, 4,
+    ''' 5, 6 or 8 × 10^n) reaching 1.1 × MAX_VALUE, so the curve ends below the top (85 gives 10,
+    ''' 500 gives 60).
     ''' </summary>
     Function GRID_LINE_FIND(ByVal TABLE() As GRID_LINE_RECORD, ByVal MAX_VALUE As Double) As GRID_LINE_RECORD
         If TABLE IsNot Nothing Then
@@ -1411,9 +1413,14 @@ EXIT_HAN:
                 If MAX_VALUE <= TABLE(I).MAX_VALUE Then Return TABLE(I)
             Next
         End If
-        Dim STEP_ As Double = IIf(MAX_VALUE > 0, MAX_VALUE / 10, 1)
+        Dim STEP_ As Double = IIf(MAX_VALUE > 0, MAX_VALUE * 1.1 / 10, 1)
         Dim UNIT As Double = 10 ^ Math.Floor(Math.Log10(STEP_))
-        GRID_LINE_FIND.LINE_VALUE = Math.Ceiling(STEP_ / UNIT) * UNIT
+        For Each M As Double In {1, 1.5, 2, 2.5, 3, 4, 5, 6, 8, 10}
+            If M * UNIT >= STEP_ Then
+                GRID_LINE_FIND.LINE_VALUE = M * UNIT
+                Exit For
+            End If
+        Next
         GRID_LINE_FIND.LINE_CNT = 10
         GRID_LINE_FIND.MAX_VALUE = GRID_LINE_FIND.LINE_VALUE * 10
     End Function

@@ -558,10 +558,11 @@ PROC_ERR:
     End Sub
 
     ''' <summary>
-    ''' One line of DrawGraph_ALL; a solid line (LineType 0) gets the curve's number at its end.
+    ''' One line of DrawGraph_ALL, with a copy of the curve's pen (DrawCurve changes the pen it gets);
+    ''' a solid line (LineType 0) gets the curve's number at its end.
     ''' </summary>
     Private Sub DRAW_CURVE_LINE(ByVal PTS() As PointF, ByVal P As Pen, ByVal LineType As Integer, ByVal NO As Integer, ByVal C As Color)
-        DrawCurve(PTS, P, graphic, Print_Mode, GX, GY, OrgX, -1, LineType)
+        DrawCurve(PTS, P.Clone(), graphic, Print_Mode, GX, GY, OrgX, -1, LineType)
         If LineType = 0 Then DrawText(graphic, PTS(PTS.GetUpperBound(0)), CStr(NO + 1), C)
     End Sub
 

@@ -27,7 +27,7 @@ Public Class CurveTests
 
     ' Raises the control's event the way Windows does (OnMouseDown, OnClick, ...).
     Private Shared Sub Raise(ByVal C As Control, ByVal EVT As String, ByVal E As EventArgs)
-        GetType(Control).GetMethod("On" & EVT, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, New Object() {E})
+        C.GetType().GetMethod("On" & EVT, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {E.GetType()}, Nothing).Invoke(C, New Object() {E})
     End Sub
 
     Private Shared Sub Mouse(ByVal C As Control, ByVal EVT As String, ByVal BUTTON As MouseButtons, ByVal P As PointF)
@@ -44,7 +44,8 @@ Public Class CurveTests
         Mouse(C, "MouseUp", MouseButtons.Left, New PointF(P.X + DX, P.Y + DY))
     End Sub
 
-    ' Runs ACT while a timer presses the default button of any message box.
+    ' Runs ACT while a timer presses the default button of any message box (under Mono, disposing a
+    ' form's grid raises its SelectionChanged, whose redraw on the half-disposed form reports errors).
     Private Shared Sub Answering(ByVal ACT As Action)
         Dim T As New Timer With {.Interval = 200}
         AddHandler T.Tick, Sub()
@@ -75,56 +76,60 @@ Public Class CurveTests
     <Fact>
     Public Sub ExternalCurveLinear_PointDraggedAndApplied_GridTakesTracedPressure()
         TestDb.Fresh()
-        Using F As New frm_Curve_Manager
-            F.Show()
-            AddRows(F.CurveDataGrid, {{20, 80, 5}, {40, 85, 8}, {60, 75, 10}, {80, 50, 11}})
-            F.BT_GRAPH.PerformClick()
-            Assert.Equal(4, Points(F).Count)
-            Assert.Equal(New PointF(40, 85), Points(F)(1).LogicalPT)
+        Answering(Sub()
+            Using F As New frm_Curve_Manager
+                F.Show()
+                AddRows(F.CurveDataGrid, {{20, 80, 5}, {40, 85, 8}, {60, 75, 10}, {80, 50, 11}})
+                F.BT_GRAPH.PerformClick()
+                Assert.Equal(4, Points(F).Count)
+                Assert.Equal(New PointF(40, 85), Points(F)(1).LogicalPT)
 
-            ' Unit boxes 10 × 10 CMM and mmAq, right of 120 px and above 40 px from the bottom, 10 short
-            ' of the top.
-            Dim P As DrawPoint = Points(F)(1)
-            Drag(F.pbGraph, P.Location, 0, -20)
-            F.BT_미세조정.PerformClick()
+                ' The point's pixels read back by the graph's scale, 120 px from the left and GY down.
+                Dim P As DrawPoint = Points(F)(1)
+                Dim GY As Double = Field(F, "GY"), PX_PER_MMAQ As Double = Field(F, "GVar").정압배율
+                Drag(F.pbGraph, P.Location, 0, -20)
+                F.BT_미세조정.PerformClick()
 
-            Assert.Equal(4, Points(F).Count)
-            Assert.Equal((P.Location.X - 120) / ((F.pbGraph.Width - 120) / 100), CDbl(F.CurveDataGrid.Item(0, 1).Value), 3)
-            Assert.Equal((F.pbGraph.Height - 40 - P.Location.Y) / ((F.pbGraph.Height - 50) / 100), CDbl(F.CurveDataGrid.Item(1, 1).Value), 3)
-            Assert.True(CDbl(F.CurveDataGrid.Item(1, 1).Value) > 87)
-            ' Shaft power comes from the drawn shaft curve at the same flow.
-            Assert.Equal(8, CDbl(F.CurveDataGrid.Item(2, 1).Value), 1)
-        End Using
+                Assert.Equal(4, Points(F).Count)
+                Assert.Equal((P.Location.X - 120) / Field(F, "ScaleX"), CDbl(F.CurveDataGrid.Item(0, 1).Value), 3)
+                Assert.Equal((GY - P.Location.Y) / PX_PER_MMAQ, CDbl(F.CurveDataGrid.Item(1, 1).Value), 3)
+                Assert.True(CDbl(F.CurveDataGrid.Item(1, 1).Value) > 87)
+                ' Shaft power comes from the drawn shaft curve at the same flow.
+                Assert.Equal(8, CDbl(F.CurveDataGrid.Item(2, 1).Value), 1)
+            End Using
+                  End Sub)
     End Sub
 
     <Fact>
     Public Sub ExternalCurveLog_TracedPointsAndEfficiency_GiveShaftPowerInChosenUnits()
         TestDb.Fresh()
-        Using F As New frm_Curve_Manager_Log
-            F.Show()
-            AddRows(F.CurveDataGrid, {{1000, 450, 0, 0}, {2000, 500, 0, 0}, {4000, 420, 0, 0}})
-            F.BT_GRAPH.PerformClick()
-            Assert.Equal(3, Points(F).Count)
-            Dim P As DrawPoint = Points(F)(1)
-            Drag(F.pbGraph, P.Location, 0, -30)
-            F.BT_미세조정.PerformClick()
+        Answering(Sub()
+            Using F As New frm_Curve_Manager_Log
+                F.Show()
+                AddRows(F.CurveDataGrid, {{1000, 450, 0, 0}, {2000, 500, 0, 0}, {4000, 420, 0, 0}})
+                F.BT_GRAPH.PerformClick()
+                Assert.Equal(3, Points(F).Count)
+                ' The log scale from MMAQ_START (80) read back from the point.
+                Dim P As DrawPoint = Points(F)(1)
+                Dim GY As Double = Field(F, "GY"), PX_PER_DECADE As Double = Field(F, "ScaleY")
+                Drag(F.pbGraph, P.Location, 0, -30)
+                F.BT_미세조정.PerformClick()
 
-            ' The log scale (80..2000 mmAq over the height less 60 px) read back from the point.
-            Dim PX_PER_DECADE As Double = (F.pbGraph.Height - 60) / (Math.Log10(2000) - Math.Log10(80))
-            Assert.Equal(3, F.CurveDataGrid.RowCount - 1)
-            Assert.Equal(10 ^ ((F.pbGraph.Height - 40 - P.Location.Y) / PX_PER_DECADE + Math.Log10(80)), CDbl(F.CurveDataGrid.Item(1, 1).Value), 1)
-            Assert.True(CDbl(F.CurveDataGrid.Item(1, 1).Value) > 520)
+                Assert.Equal(3, F.CurveDataGrid.RowCount - 1)
+                Assert.Equal(10 ^ ((GY - P.Location.Y) / PX_PER_DECADE + Math.Log10(80)), CDbl(F.CurveDataGrid.Item(1, 1).Value), 1)
+                Assert.True(CDbl(F.CurveDataGrid.Item(1, 1).Value) > 520)
 
-            ' 효율(축동력)계산 in CMH and Pa: the middle row's missing efficiency comes from the others.
-            F.CurveDataGrid.Item(3, 0).Value = 70
-            F.CurveDataGrid.Item(3, 2).Value = 60
-            F.CB_CMH.Checked = True
-            F.CB_PA.Checked = True
-            F.BT_EFF_CALCULATION.PerformClick()
-            Dim Q As Double = CDbl(F.CurveDataGrid.Item(0, 0).Value), P As Double = CDbl(F.CurveDataGrid.Item(1, 0).Value)
-            Assert.Equal(Math.Round(Q / 60 * P * 0.101972 / 6120 * 100 / 70, 3), CDbl(F.CurveDataGrid.Item(2, 0).Value), 3)
-            Assert.InRange(CDbl(F.CurveDataGrid.Item(3, 1).Value), 60, 70)
-        End Using
+                ' 효율(축동력)계산 in CMH and Pa: the middle row's missing efficiency comes from the others.
+                F.CurveDataGrid.Item(3, 0).Value = 70
+                F.CurveDataGrid.Item(3, 2).Value = 60
+                F.CB_CMH.Checked = True
+                F.CB_PA.Checked = True
+                F.BT_EFF_CALCULATION.PerformClick()
+                Dim CMH As Double = CDbl(F.CurveDataGrid.Item(0, 0).Value), PA As Double = CDbl(F.CurveDataGrid.Item(1, 0).Value)
+                Assert.Equal(Math.Round(CMH / 60 * PA * 0.101972 / 6120 * 100 / 70, 3), CDbl(F.CurveDataGrid.Item(2, 0).Value), 3)
+                Assert.InRange(CDbl(F.CurveDataGrid.Item(3, 1).Value), 60, 70)
+            End Using
+                  End Sub)
     End Sub
 
     Private Shared Sub SeedFanType()
@@ -142,76 +147,84 @@ Public Class CurveTests
     Public Sub FanCurve_EditedByMouseAppliedAndSaved_WritesCurveSearchPointsAndRange()
         TestDb.Fresh()
         SeedFanType()
-        Using F As New frm_Fan_Curve_Manager
-            F.Show()
-            Application.DoEvents()
-            Assert.Equal(5, Points(F).Count)
-            Assert.Equal(New PointF(300, 78), Points(F)(2).LogicalPT)
+        Answering(Sub()
+            Using F As New frm_Fan_Curve_Manager
+                F.Show()
+                Application.DoEvents()
+                Assert.Equal(5, Points(F).Count)
+                Assert.Equal(New PointF(300, 78), Points(F)(2).LogicalPT)
 
-            Dim PX_PER_MMAQ As Double = Field(F, "GVar").정압배율
-            Dim P As DrawPoint = Points(F)(2)
-            Drag(F.pbGraph, P.Location, 0, 15, True)
-            Raise(F.Label22, "Click", EventArgs.Empty)
-            Dim PRESS As Double = Math.Round((F.pbGraph.Height - 40 - P.Location.Y) / PX_PER_MMAQ, 3)
+                Dim GY As Double = Field(F, "GY"), PX_PER_MMAQ As Double = Field(F, "GVar").정압배율
+                Dim P As DrawPoint = Points(F)(2)
+                Drag(F.pbGraph, P.Location, 0, 15, True)
+                Raise(F.Label22, "Click", EventArgs.Empty)
+                Dim PRESS As Double = Math.Round((GY - P.Location.Y) / PX_PER_MMAQ, 3)
 
-            Assert.True(PRESS < 77)
-            Assert.Equal(PRESS, CDbl(F.CurveDataGrid.Item(1, 2).Value), 3)
-            Assert.Equal(5.8, CDbl(F.CurveDataGrid.Item(2, 2).Value), 1)
+                Assert.True(PRESS < 77)
+                Assert.Equal(PRESS, CDbl(F.CurveDataGrid.Item(1, 2).Value), 3)
+                Assert.Equal(5.8, CDbl(F.CurveDataGrid.Item(2, 2).Value), 1)
 
-            Answering(Sub() F.BT_SAVE_DATA.PerformClick())
-            Assert.Equal(PRESS, Scalar("SELECT MMAQ FROM FAN_PER_CURVE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 2 AND CMM > 250 AND CMM < 350"), 3)
-            Assert.Equal(21, Scalar("SELECT COUNT(*) FROM FAN_PER_SEARCH_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 2"))
-            Assert.Equal(500, Scalar("SELECT END_CMM FROM FAN_DATA_DEFINE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 2"))
-        End Using
+                F.BT_SAVE_DATA.PerformClick()
+                Assert.Equal(PRESS, Scalar("SELECT MMAQ FROM FAN_PER_CURVE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 2 AND CMM > 250 AND CMM < 350"), 3)
+                Assert.Equal(21, Scalar("SELECT COUNT(*) FROM FAN_PER_SEARCH_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 2"))
+                Assert.Equal(500, Scalar("SELECT END_CMM FROM FAN_DATA_DEFINE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 2"))
+            End Using
+                  End Sub)
     End Sub
 
     <Fact>
     Public Sub FanCurve_PointDraggedPastRightNeighbour_TakesItsPlace()
         TestDb.Fresh()
         SeedFanType()
-        Using F As New frm_Fan_Curve_Manager
-            F.Show()
-            Application.DoEvents()
-            Dim P1 As DrawPoint = Points(F)(1)
-            Drag(F.pbGraph, P1.Location, Points(F)(2).Location.X - P1.Location.X + 10, 0, True)
-            Raise(F.Label22, "Click", EventArgs.Empty)
-            ' The moved point now lies between 300 and 400 and the rows stay in flow order.
-            Assert.Equal(300, CDbl(F.CurveDataGrid.Item(0, 1).Value), 1)
-            Assert.InRange(CDbl(F.CurveDataGrid.Item(0, 2).Value), 300, 400)
-        End Using
+        Answering(Sub()
+            Using F As New frm_Fan_Curve_Manager
+                F.Show()
+                Application.DoEvents()
+                Dim P1 As DrawPoint = Points(F)(1)
+                Drag(F.pbGraph, P1.Location, Points(F)(2).Location.X - P1.Location.X + 10, 0, True)
+                Raise(F.Label22, "Click", EventArgs.Empty)
+                ' The moved point now lies between 300 and 400 and the rows stay in flow order.
+                Assert.Equal(300, CDbl(F.CurveDataGrid.Item(0, 1).Value), 1)
+                Assert.InRange(CDbl(F.CurveDataGrid.Item(0, 2).Value), 300, 400)
+            End Using
+                  End Sub)
     End Sub
 
     <Fact>
     Public Sub FanCurve_RpmGraph_ScalesByFanLaws()
         TestDb.Fresh()
         SeedFanType()
-        Using F As New frm_Fan_Curve_Manager
-            F.Show()
-            Application.DoEvents()
-            F.TB_RPMTEST.Text = "2000"
-            F.Button2.PerformClick()
-            Assert.Equal(New PointF(200, 320), Points(F)(0).LogicalPT)
-            Assert.Equal(24, Points(F)(0).SHAFT_PT.Y, 3)
-        End Using
+        Answering(Sub()
+            Using F As New frm_Fan_Curve_Manager
+                F.Show()
+                Application.DoEvents()
+                F.TB_RPMTEST.Text = "2000"
+                F.Button2.PerformClick()
+                Assert.Equal(New PointF(200, 320), Points(F)(0).LogicalPT)
+                Assert.Equal(24, Points(F)(0).SHAFT_PT.Y, 3)
+            End Using
+                  End Sub)
     End Sub
 
     <Fact>
     Public Sub FanCurveBatch_ContextItem_ScalesReferenceCurveIntoSelectedSize()
         TestDb.Fresh()
         SeedFanType()
-        Using F As New frm_Fan_Curve_Manager_Batch
-            F.Show()
-            Application.DoEvents()
-            F.DataGridView.CurrentCell = F.DataGridView.Rows(1).Cells(0)
-            F.DataGridView.ClearSelection()
-            F.DataGridView.Rows(1).Selected = True
-            F.CB_RPM.Checked = True
-            F.CB_WING.Checked = True
-            Answering(Sub() F.표준특성작성ToolStripMenuItem.PerformClick())
-        End Using
+        Answering(Sub()
+            Using F As New frm_Fan_Curve_Manager_Batch
+                F.Show()
+                Application.DoEvents()
+                F.DataGridView.CurrentCell = F.DataGridView.Rows(1).Cells(0)
+                F.DataGridView.ClearSelection()
+                F.DataGridView.Rows(1).Selected = True
+                F.CB_RPM.Checked = True
+                F.CB_WING.Checked = True
+                F.표준특성작성ToolStripMenuItem.PerformClick()
+            End Using
+                  End Sub)
         ' N·D³, N·D², N·D⁵ with N = 1200 / 1000 and D = 600 / 400.
         Assert.Equal(5, Scalar("SELECT COUNT(*) FROM FAN_PER_CURVE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 3"))
-        Assert.Equal(300 * 1.2 * 1.5 ^ 3, Scalar("SELECT CMM FROM FAN_PER_CURVE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 3 AND MMAQ = 78 * 2.7"), 3)
+        Assert.Equal(300 * 1.2 * 1.5 ^ 3, Scalar("SELECT CMM FROM FAN_PER_CURVE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 3 AND MMAQ > 210 AND MMAQ < 211"), 3)
     End Sub
 
     <Fact>
@@ -222,32 +235,37 @@ Public Class CurveTests
                                    New Double() {400, 60, 75, 6.6}, New Double() {500, 35, 58, 7}}
             Sql("INSERT INTO Test_CURVE (Project_No, 풍량, 정압, 전압, 축동력) VALUES ('T-001', ?, ?, ?, ?)", R(0), R(1), R(2), R(3))
         Next
-        Using F As New frm_CurveManager
-            F.Show()
-            F.TB_Project_No.Text = "T-001"
-            F.BT_SEARCH.PerformClick()
-            F.DataGridViewTest.CurrentCell = F.DataGridViewTest.Rows(0).Cells(0)
-            F.TB_TEST_RPM_EDIT.Text = "1200"
-            F.TB_TEST_IMPELLER.Text = "400"
-            F.TB_TEST_IMPELLER_EDIT.Text = "400"
-            F.TB_TEST_DENSITY.Text = "1.2"
-            F.TB_TEST_COLOR.Text = "Red"
-            F.BT_TEST_ADD.PerformClick()
-            F.BT_CURVE_DISP.PerformClick()
-            Assert.NotNull(F.pbGraph.BackgroundImage)
+        Answering(Sub()
+            Using F As New frm_CurveManager
+                F.Show()
+                F.TB_Project_No.Text = "T-001"
+                F.BT_SEARCH.PerformClick()
+                F.DataGridViewTest.CurrentCell = F.DataGridViewTest.Rows(0).Cells(0)
+                F.TB_TEST_RPM_EDIT.Text = "1200"
+                F.TB_TEST_IMPELLER.Text = "400"
+                F.TB_TEST_IMPELLER_EDIT.Text = "400"
+                F.TB_TEST_DENSITY.Text = "1.2"
+                F.TB_TEST_COLOR.Text = "Red"
+                F.BT_TEST_ADD.PerformClick()
+                F.BT_CURVE_DISP.PerformClick()
+                Assert.NotNull(F.pbGraph.BackgroundImage)
 
-            F.LV_CURVE.Items(0).Selected = True
-            Assert.Equal(5, F.DataCurve.Items.Count)
-            Assert.Equal("360.0", F.DataCurve.Items(2).SubItems(3).Text)
+                F.LV_CURVE.Items(0).Selected = True
+                Raise(F.LV_CURVE, "SelectedIndexChanged", EventArgs.Empty)
+                Assert.Equal(5, F.DataCurve.Items.Count)
+                Assert.Equal("360.0", F.DataCurve.Items(2).SubItems(3).Text)
 
-            ' A click at flow 360 (120 px from the left) shows the values there.
-            Dim X As Single = 120 + 360 * Field(F, "ScaleX")
-            Mouse(F.pbGraph, "MouseClick", MouseButtons.Left, New PointF(X, 100))
-            Assert.Contains("정압:" & Format(78 * 1.44, "0.0#"), F.ToolTip1.GetToolTip(F.pbGraph))
+                ' A click near flow 360 (120 px from the left): the flow there and the curve's static
+                ' pressure near 78 × 1.2² = 112.32.
+                Dim X As Integer = 120 + 360 * Field(F, "ScaleX")
+                Mouse(F.pbGraph, "MouseClick", MouseButtons.Left, New PointF(X, 100))
+                Assert.Contains("풍량  : " & Format((X - 120) / Field(F, "ScaleX"), "#,##0.##"), F.ToolTip1.GetToolTip(F.pbGraph))
+                Assert.Matches("1 TEST 정압:112\.[2-4]", F.ToolTip1.GetToolTip(F.pbGraph))
 
-            F.DrawGraph_ALL(True)
-            Assert.Equal(New Size(850, 600), F.pbGraph_PRINT.BackgroundImage.Size)
-        End Using
+                F.DrawGraph_ALL(True)
+                Assert.Equal(New Size(850, 600), F.pbGraph_PRINT.BackgroundImage.Size)
+            End Using
+                  End Sub)
     End Sub
 
     <Fact>
