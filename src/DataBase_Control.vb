@@ -78,7 +78,7 @@ ERROR_PRC:
         On Error GoTo ERROR_PRC
 
         If MY_CON Is Nothing Then
-            MY_CON = New OleDbConnection("Provider=SQLOLEDB;Data Source=203.0.113.10;Initial Catalog=DORRERIX_FAN;User ID=sa;Password=YOUR_PASSWORD;")
+            MY_CON = New OleDbConnection(Configuration.ConfigurationManager.ConnectionStrings("SQL_CON").ConnectionString)
         End If
 
 
@@ -106,18 +106,18 @@ ERROR_PRC:
 
         ' A closed PJ_CON is replaced with a new object, not reopened.
         If PJ_CON Is Nothing Then
-            ' The data source is a relative file name, so it resolves against the process working
-            ' directory.
-            PJ_CON = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=DORRERIX_DB.DAT")
+            ' The data source comes from App.config (PJ_CON); a relative file name resolves against
+            ' the program's folder.
+            PJ_CON = New OleDbConnection(Configuration.ConfigurationManager.ConnectionStrings("PJ_CON").ConnectionString)
         ElseIf PJ_CON.State() = ConnectionState.Closed Then
-            PJ_CON = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=DORRERIX_DB.DAT")
+            PJ_CON = New OleDbConnection(Configuration.ConfigurationManager.ConnectionStrings("PJ_CON").ConnectionString)
         End If
 
         If PJ_CON.State() = ConnectionState.Closed Then
             PJ_CON.Open()
         End If
 ERROR_PRC:
-        ' If the Jet provider cannot open the file, the same file is tried with the ACE provider.
+        ' If the file cannot be opened, it is tried once more through SQL_CON_PRJ_WIN7.
         ' PJ_CON is cleared first so the failed Jet object is not reused.
         If Err.Number <> 0 Then
             PJ_CON = Nothing
@@ -134,7 +134,7 @@ ERROR_PRC:
     Public Function SQL_CON_PRJ_WIN7(ByRef DB_CON As OleDbConnection, ByVal FILE_NAME As String) As OleDbConnection
         On Error GoTo ERROR_PRC
 
-        DB_CON = New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=DORRERIX_DB.DAT")
+        DB_CON = New OleDbConnection(Configuration.ConfigurationManager.ConnectionStrings("PJ_CON").ConnectionString)
 
 
         If DB_CON.State() = ConnectionState.Closed Then
