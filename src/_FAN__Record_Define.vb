@@ -16,10 +16,10 @@ Module _FAN__Record_Define
     Public PJ_CON As OleDb.OleDbConnection
     Public FULL_NAME As String = ""
     Public UPDATE_MAIL_ADDR(0) As String
-    Public FTPSITE As String = "files.example"
-    Public FTP_USER As String = "ftp_login"
-    Public FTP_PW As String = "<FTP_PASSWORD>"
-    Public SERVER_IP As String = "files.example"
+    Public FTPSITE As String = System.Configuration.ConfigurationManager.AppSettings("FTPSITE")
+    Public FTP_USER As String = System.Configuration.ConfigurationManager.AppSettings("FTP_USER")
+    Public FTP_PW As String = System.Configuration.ConfigurationManager.AppSettings("FTP_PW")
+    Public SERVER_IP As String = System.Configuration.ConfigurationManager.AppSettings("SERVER_IP")
     Public DownLoadAddr As String = ""
     Public DownLoadFolder As String = ""
     Public UPLOAD_FTP As String = "/DORRERIX_FAN/STD_DWG/"

@@ -105,7 +105,7 @@ Module _System_Update
                 SYSTEM_VERSION = SV_FILENAME_
                 FTP_DOWN_APP = "http://" & FULL_NAME & SV_파일명
                 LOCAL_DOWN_APP_COPY = LOCAL_FILENAME_
-                SOURCE_FULL_NAME = "http://www.update-host.example/ftp_root/SYSTEM_UPDATE.ZIP"
+                SOURCE_FULL_NAME = System.Configuration.ConfigurationManager.AppSettings("UPDATE_URL")
 
                 LOCAL_RUN_APP = App_Path & "\SYSTEM_UPDATE.EXE"
                 UPDATE_INI_WRITE = LOCAL_RUN_APP & " " & FTP_DOWN_APP & " " & LOCAL_DOWN_APP_COPY
@@ -260,7 +260,7 @@ Err_:
                 SYSTEM_VERSION = SV_FILENAME_
                 FTP_DOWN_APP = "http://" & FULL_NAME & SV_파일명
                 LOCAL_DOWN_APP_COPY = LOCAL_FILENAME_
-                SOURCE_FULL_NAME = "http://www.update-host.example/ftp_root/SYSTEM_UPDATE.ZIP"
+                SOURCE_FULL_NAME = System.Configuration.ConfigurationManager.AppSettings("UPDATE_URL")
 
                 LOCAL_RUN_APP = App_Path & "\SYSTEM_UPDATE.EXE"
                 UPDATE_INI_WRITE = LOCAL_RUN_APP & " " & FTP_DOWN_APP & " " & LOCAL_DOWN_APP_COPY
