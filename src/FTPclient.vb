@@ -64,11 +64,12 @@ Public Class FTPclient
     End Function
 
     ''' <summary>
-    ''' True when the server reports a size for REMOTE_FILE, which it does only for a file.
+    ''' True when the server reports a modification time for REMOTE_FILE (MDTM), which it does only
+    ''' for a file. (SIZE would do as well, but Mono asks for it in ASCII mode, which servers refuse.)
     ''' </summary>
     Public Function FtpFileExists(ByVal REMOTE_FILE As String) As Boolean
         Try
-            FTP_REQUEST(REMOTE_FILE, WebRequestMethods.Ftp.GetFileSize).GetResponse().Close()
+            FTP_REQUEST(REMOTE_FILE, WebRequestMethods.Ftp.GetDateTimestamp).GetResponse().Close()
             Return True
         Catch ex As WebException
             Return False

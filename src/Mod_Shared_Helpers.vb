@@ -6,14 +6,15 @@ Module Mod_Shared_Helpers
 
     ''' <summary>
     ''' Ends every running process of the program PROCESS_NAME ("ACAD.EXE" ends each ACAD process),
-    ''' with the name compared without case. It waits a moment for each to exit, since callers
-    ''' delete the program's file right after. A process that cannot be ended is passed over.
+    ''' with the name compared without case and without its extension (Windows gives a process name
+    ''' without ".EXE", Mono keeps it). It waits a moment for each to exit, since callers delete the
+    ''' program's file right after. A process that cannot be ended is passed over.
     ''' </summary>
     Public Sub Kill_Process(ByVal PROCESS_NAME As String)
         Dim NAME As String = IO.Path.GetFileNameWithoutExtension(PROCESS_NAME)
         For Each PROC As Process In Process.GetProcesses()
             Try
-                If String.Equals(PROC.ProcessName, NAME, StringComparison.OrdinalIgnoreCase) Then
+                If String.Equals(IO.Path.GetFileNameWithoutExtension(PROC.ProcessName), NAME, StringComparison.OrdinalIgnoreCase) Then
                     PROC.Kill()
                     PROC.WaitForExit(3000)
                 End If
