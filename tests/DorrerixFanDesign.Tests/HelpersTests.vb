@@ -33,6 +33,16 @@ Public Class HelpersTests
         Return P
     End Function
 
+    ' A FILE_DIR of the update table that leads from the program's folder (under the test runner the
+    ' test host's) to DIR, so the test writes only there.
+    Private Shared Function FileDir(ByVal DIR As String) As String
+        Dim UP As String = ""
+        For Each PART As String In Application.StartupPath.Split("/"c)
+            If PART <> "" Then UP = UP & "/.."
+        Next
+        Return UP & DIR & "/"
+    End Function
+
     Private Shared Function FtpServer(ByVal ROOT As String) As System.Diagnostics.Process
         Dim PORT As Integer
         Dim P = Serve("-m pyftpdlib -i 127.0.0.1 -p {0} -u ftp_login -P ftp_password -w -d " & ROOT, PORT)
@@ -96,13 +106,12 @@ Public Class HelpersTests
         Dim ROOT As String = TempDir(), MAIL As String = TempDir(), SMTP_PORT As Integer
         Dim FTP = FtpServer(ROOT)
         Dim SMTP = Serve("-m aiosmtpd -n -l 127.0.0.1:{0} -c aiosmtpd.handlers.Mailbox " & MAIL, SMTP_PORT)
-        Dim LOCAL_FILE As String = Path.Combine(Application.StartupPath, "DOC", "publish_test.txt")
+        Dim LOCAL_DIR As String = TempDir()
         Dim FORM As New frm_System_Update_Manager
         Try
-            Directory.CreateDirectory(Path.GetDirectoryName(LOCAL_FILE))
-            File.WriteAllText(LOCAL_FILE, "new version")
+            File.WriteAllText(Path.Combine(LOCAL_DIR, "publish.txt"), "new version")
             Sql("INSERT INTO " & TABLE_SYSTEM_UPDATE_T & " ([FILE_DIR],[LOCAL_FILE],[FILE_NAME],[FULL_NAME],[DATE],[UPDATE_TYPE]) VALUES (?,?,?,?,?,?)",
-                "\DOC\", "publish_test.txt", "publish_test.txt", "web/ftp_root/", "200001010000", "ALL")
+                FileDir(LOCAL_DIR), "publish.txt", "publish.txt", "web/ftp_root/", "200001010000", "ALL")
             Dim CONFIG = Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.None)
             CONFIG.AppSettings.Settings.Remove("SMTP_PORT")
             CONFIG.AppSettings.Settings.Add("SMTP_PORT", CStr(SMTP_PORT))
@@ -115,14 +124,13 @@ Public Class HelpersTests
             FORM.메일.Checked = True
             FORM.BTN_UPDATE.PerformClick()
 
-            Assert.Equal("new version", File.ReadAllText(Path.Combine(ROOT, "web/ftp_root/publish_test.txt")))
+            Assert.Equal("new version", File.ReadAllText(Path.Combine(ROOT, "web/ftp_root/publish.txt")))
             Dim NEW_DATE As String = ""
             Grid_Data(NEW_DATE, FORM.DataGrid, "DATE", 0)
             Assert.Equal(Now.ToString("yyyyMMdd"), NEW_DATE.Substring(0, 8))
             Assert.Equal(2, Directory.GetFiles(Path.Combine(MAIL, "new")).Length)
         Finally
             FORM.Close()
-            File.Delete(LOCAL_FILE)
             Stop_(SMTP)
             Stop_(FTP)
         End Try
@@ -137,19 +145,17 @@ Public Class HelpersTests
         Dim UPDATER_EXE As String = Path.Combine(TempDir(), "SYSTEM_UPDATE.EXE")
         File.Copy("/bin/sleep", UPDATER_EXE)
         Dim UPDATER = System.Diagnostics.Process.Start(New System.Diagnostics.ProcessStartInfo(UPDATER_EXE, "60") With {.UseShellExecute = False})
-        Dim LOCAL_FILE As String = Path.Combine(Application.StartupPath, "DOC", "update_test.txt")
+        Dim LOCAL_DIR As String = TempDir()
         Try
-            File.Delete(LOCAL_FILE)
             Sql("INSERT INTO " & TABLE_SYSTEM_UPDATE_T & " ([FILE_DIR],[LOCAL_FILE],[FILE_NAME],[FULL_NAME],[DATE],[UPDATE_TYPE]) VALUES (?,?,?,?,?,?)",
-                "\DOC\", "update_test.txt", "newer.txt", "127.0.0.1:" & PORT & "/", "209912312359", "ALL")
+                FileDir(LOCAL_DIR), "local.txt", "newer.txt", "127.0.0.1:" & PORT & "/", "209912312359", "ALL")
 
             UPDATEFILE_PROCESS()
 
-            Assert.StartsWith("server copy", File.ReadAllText(LOCAL_FILE))
+            Assert.StartsWith("server copy", File.ReadAllText(Path.Combine(LOCAL_DIR, "local.txt")))
             Assert.True(UPDATER.WaitForExit(5000))
         Finally
             If Not UPDATER.HasExited Then UPDATER.Kill()
-            File.Delete(LOCAL_FILE)
             Stop_(HTTP)
         End Try
     End Sub
@@ -180,6 +186,7 @@ Public Class HelpersTests
     <Fact>
     Public Sub DirectionPicker_ShowsAPictureOnEachDirectionButton()
         TestDb.Fresh()
+        IMAGE_PATH = AppDomain.CurrentDomain.BaseDirectory & "IMAGE\"
         Dim FORM As New frm_Fan_Dir_Select
         Try
             FORM.Show()
