@@ -153,6 +153,8 @@ Namespace AutoCAD
                     SummaryInfo.Custom(Part(1)) = Part(2)
                 ElseIf Part(0) = "command" Then
                     Commands.Add(Part(1))
+                ElseIf Part.Length <> 5 Then
+                    Throw New COMException(FullName & " is not a drawing in the plain text form.", &H80004005)
                 Else
                     Dim Item As New Entity(Me, Part(0), Part(1), Part(2), Coordinates(Part(3)))
                     For Each Pair As String In Part(4).Split(";"c)

@@ -185,6 +185,7 @@ Namespace Excel
             For Each Line As String In File.ReadAllLines(FullName, Encoding.UTF8)
                 If Line = "" Then Continue For
                 Dim Part() As String = Line.Split(ControlChars.Tab)
+                If Part.Length = 2 OrElse Part.Length = 4 OrElse Part.Length = 5 OrElse Part.Length > 6 Then Throw Application.Fail(Name & " is not a workbook in the plain text form.")
                 Dim Sheet As Worksheet = List.Find(Function(S) S.Title = Part(0))
                 If Sheet Is Nothing Then Sheet = AddSheet(Part(0))
                 If Part.Length = 3 Then
