@@ -302,6 +302,23 @@ Public Class frm_MainProject
         End If
     End Sub
 
+    ''' <summary>
+    ''' Writes the project data edited in the detail panel back to the selected project.
+    ''' </summary>
+    Private Sub BT_PRJ_UPDATE_Click(sender As Object, e As EventArgs) Handles BT_PRJ_UPDATE.Click
+        If DataGridView.RowCount <= 0 Or PRJ_NO.Text = "" Then Exit Sub
+        Dim FIELDS() As String = {"PRJ_OWNER", "PRJ_CUSTOMER", "PRJ_PROJECT_NAME", "PRJ_EQUIP_NAME", "PRJ_EQUIP_NO", "PRJ_SITE",
+                                  "PRJ_SERVICE_AREA", "PRJ_QTY_OPERRATE", "PRJ_QTY_STANBY", "PRJ_DATE", "PRJ_PER_CREATION",
+                                  "PRJ_PER_CHECKED", "PRJ_PER_APPROVAL", "PRJ_PER_CUSTOMER", "PRJ_PER_USER"}
+        Dim Com As New OleDbCommand("UPDATE " & TABLE_FAN_DESIGN_T & " SET " & String.Join(" = ?, ", FIELDS) & " = ? WHERE PRJ_NO = ?", PJ_Cconnection())
+        For Each FIELD As String In FIELDS
+            Com.Parameters.AddWithValue("@" & FIELD, Me.Controls.Find(FIELD, True)(0).Text)
+        Next
+        Com.Parameters.AddWithValue("@PRJ_NO", PRJ_NO.Text)
+        Com.ExecuteNonQuery()
+        Call BT_SEARCH_Click(Nothing, Nothing)
+    End Sub
+
     Private Sub DataGridView_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView.CellMouseDoubleClick
         Call BT_PRJ_OPEN_Click(Nothing, Nothing)
     End Sub
