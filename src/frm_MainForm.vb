@@ -279,7 +279,7 @@ ERR_LOAD:
                 .STD_DWG_NAME = STD_DWG_NAME_MAKE(SearchData(SelectedModelIndex).FAN_SIZE, .MOTOR_KW)
                 .STD_DWG_FOLDER = App_Path_STD_DWG & "\" & Mid(.STD_DWG_NAME, 2, 4) & "\" & Mid(.STD_DWG_NAME, 5, 4)
                 .STD_DWG_FULL_NAME = .STD_DWG_FOLDER & "\" & .STD_DWG_NAME & ".DWG"
-                .STD_DWG_EXIST = EXIST_DWG_NAME(.STD_DWG_NAME) And FileIO.FileSystem.FileExists(.STD_DWG_FULL_NAME)
+                .STD_DWG_EXIST = EXIST_DWG_NAME(.STD_DWG_NAME)
             End If
             MOTOR_HP.Text = .MOTOR_HP
             LOADING_WEIGHT_TOTAL.Text = .LOADING_WEIGHT_TOTAL
