@@ -638,7 +638,15 @@ ERR_AUTO:
     Private Sub BT_DELETE_Click(sender As Object, e As EventArgs) Handles BT_DELETE.Click
         If _MAIN_FORM_TABLE_T_REC.PRJ_NO = "" Then Exit Sub
         If MsgBox("현재 프로젝트를 삭제하시겠습니까?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
+        PROJECT_DELETE()
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the project on screen (its design and search rows) and clears the screen.
+    ''' </summary>
+    Public Sub PROJECT_DELETE()
         DELETE_DESIGN_DB(_MAIN_FORM_TABLE_T_REC.PRJ_NO)
+        USER_LOGIN_HST("프로젝트 DELETE", "PRJ_NO:" & _MAIN_FORM_TABLE_T_REC.PRJ_NO)
         CLEA_SCREEN()
     End Sub
 #End Region
