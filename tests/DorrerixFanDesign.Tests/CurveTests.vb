@@ -6,15 +6,11 @@ Imports System.Reflection
 Public Class CurveTests
 
     Private Shared Sub Sql(ByVal SQL_TEXT As String, ParamArray VALUES() As Object)
-        Dim CMD As New OleDb.OleDbCommand(SQL_TEXT, SQL_CON())
-        For Each V As Object In VALUES
-            CMD.Parameters.AddWithValue("?", V)
-        Next
-        CMD.ExecuteNonQuery()
+        TestDb.Sql(SQL_TEXT, VALUES)
     End Sub
 
     Private Shared Function Scalar(ByVal SQL_TEXT As String) As Double
-        Return CDbl(New OleDb.OleDbCommand(SQL_TEXT, SQL_CON()).ExecuteScalar())
+        Return CDbl(TestDb.Sql(SQL_TEXT))
     End Function
 
     Private Shared Function Field(ByVal O As Object, ByVal NAME As String) As Object

@@ -58,11 +58,7 @@ Public Class HelpersTests
     End Sub
 
     Private Shared Sub Sql(ByVal SQL_TEXT As String, ParamArray VALUES() As Object)
-        Dim CMD As New OleDb.OleDbCommand(SQL_TEXT, SQL_CON())
-        For Each V As Object In VALUES
-            CMD.Parameters.AddWithValue("?", V)
-        Next
-        CMD.ExecuteNonQuery()
+        TestDb.Sql(SQL_TEXT, VALUES)
     End Sub
 
     <Fact>
