@@ -57,7 +57,8 @@ Namespace Global.System.Data.OleDb
             Dim create As Boolean = Not IO.File.Exists(file)
             Sqlite = New SqliteConnection("Data Source=" & file)
             Sqlite.Open()
-            If create Then
+            If Not create Then Return
+            Try
                 Using tr As SqliteTransaction = Sqlite.BeginTransaction(), cmd As New SqliteCommand(Sqlite)
                     For Each sql As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DB"), "*.sql")
                         cmd.CommandText = IO.File.ReadAllText(sql)
@@ -65,7 +66,12 @@ Namespace Global.System.Data.OleDb
                     Next
                     tr.Commit()
                 End Using
-            End If
+            Catch
+                ' No half-made file is left behind to be taken for a database next time.
+                Close()
+                IO.File.Delete(file)
+                Throw
+            End Try
         End Sub
 
         Public Overrides Sub Close()
