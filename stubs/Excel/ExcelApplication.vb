@@ -89,7 +89,7 @@ Namespace Excel
         End Function
 
         Public Function Open(Filename As String) As Workbook
-            Dim Full As String = Path.GetFullPath(Filename)
+            Dim Full As String = Path.GetFullPath(Filename.Replace("\"c, Path.DirectorySeparatorChar))
             For Each Book As Workbook In Books
                 If String.Equals(Book.FullName, Full, StringComparison.OrdinalIgnoreCase) Then
                     App.Active = Book
