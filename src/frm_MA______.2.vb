@@ -378,7 +378,7 @@ Partial Public Class frm_MA_방진계산서
     End Sub
 
 
-    Private Sub cbo_Model_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cbo_Model_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CBO_MODEL.SelectedIndexChanged
         If CBO_MODEL.Text = "방진고무" Then
             CBO_DELTA1.Enabled = False
         Else
@@ -404,7 +404,7 @@ Partial Public Class frm_MA_방진계산서
 
     End Sub
 
-    Private Sub cbo_Delta1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cbo_Delta1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CBO_DELTA1.SelectedIndexChanged
         ' A saved record's displacement is overwritten only during form loading.
         If Not (_MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.SAVE_) Or FORM_LOADING Then _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.CBO_DELTA1 = Val(CBO_DELTA1.Text)
         Call LoadResultModel(_MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.CBO_DELTA1, Val(CBO_DELTA1.Text), CBO_MAKER.Text, CBO_MODEL.Text)
@@ -417,7 +417,7 @@ Partial Public Class frm_MA_방진계산서
         End If
     End Sub
 
-    Private Sub cbo_delta2_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cbo_delta2_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CBO_DELTA2.SelectedIndexChanged
         ' Index -1 means nothing is selected and would be out of range for HEIGHTTYPE.
         If CBO_DELTA2.SelectedIndex < 0 Then Exit Sub
         _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.CBO_DELTA2 = CBO_DELTA2.Text

@@ -6,7 +6,7 @@ Partial Public Class frm_MA_방진계산서
 
     Public WithEvents lbl_f As System.Windows.Forms.Label
 
-    Private Sub txtQty_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtQty_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles WEIGHT_BASE.TextChanged, WEIGHT_BKT.TextChanged, WEIGHT_CONCRET.TextChanged, SIZE_1.TextChanged, SIZE_2.TextChanged, ISOL_QTY.TextChanged
         ' Text changes are ignored until AntiVibLoadOK is set, so filling the boxes does not write
         ' to the record or trigger a recalculation.
         If AntiVibLoadOK = False Then Exit Sub
@@ -36,7 +36,7 @@ Partial Public Class frm_MA_방진계산서
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BT_CLOSE.Click
         Me.Close()
     End Sub
-    Private Sub cbo_Maker_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbo_Maker_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBO_MAKER.SelectedIndexChanged
         _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.FAN_CODE = ""
         CBO_DELTA1.Items.Clear() : CBO_DELTA2.Items.Clear()
 
