@@ -2613,6 +2613,362 @@ SUB_ERR_:
     End Sub
 
     ''' <summary>
+    ''' Steps of one chart axis: START, START + (END − START)/COUNT, ..., END (COUNT + 1 values; a
+    ''' count below 1 counts as 1).
+    ''' </summary>
+    Public Function AXIS_LIST(ByVal START_ As String, ByVal END_ As String, ByVal COUNT_ As String) As Double()
+        Dim CNT As Integer = Math.Max(1, CInt(Val(COUNT_)))
+        Dim LIST(CNT) As Double
+        For I As Integer = 0 To CNT
+            LIST(I) = Val(START_) + (Val(END_) - Val(START_)) * I / CNT
+        Next
+        Return LIST
+    End Function
+
+    ''' <summary>
+    ''' Fills the axis lists and the plot box of a catalogue chart from its record: the RPM list,
+    ''' the flow, pressure and power steps (G_*_S, _E, _Q), Pa, m³/h and L/s beside the steps, the
+    ''' margins, and the plot inside a W × H picture as DrawGraph_Array_Grid draws it (GX the left
+    ''' margin, the same margin on the right for the power labels, GY the bottom of the plot).
+    ''' </summary>
+    Public Sub AMCA_AXIS_SET(ByVal CAT_REC As _AMCA_CATALOG_T_REC, ByRef MIN_MAX_AMCA_REC As MIN_MAX_AMCA_STRUCT, ByVal W As Single, ByVal H As Single)
+        Dim I As Integer
+        MIN_MAX_AMCA_REC.LIST_RPM = STRING_SPLIT(CAT_REC.TB_G_LIST_RPM, True)
+        MIN_MAX_AMCA_REC.G_LIST_EFF = STRING_SPLIT(CAT_REC.TB_G_LIST_EFF, True)
+        MIN_MAX_AMCA_REC.G_LIST_CMM = AXIS_LIST(CAT_REC.TB_G_CMM_S, CAT_REC.TB_G_CMM_E, CAT_REC.TB_G_CMM_Q)
+        MIN_MAX_AMCA_REC.G_LIST_MMAQ = AXIS_LIST(CAT_REC.TB_G_MMAQ_S, CAT_REC.TB_G_MMAQ_E, CAT_REC.TB_G_MMAQ_Q)
+        MIN_MAX_AMCA_REC.G_LIST_KW = AXIS_LIST(CAT_REC.TB_G_KW_S, CAT_REC.TB_G_KW_E, CAT_REC.TB_G_KW_Q)
+        ReDim MIN_MAX_AMCA_REC.G_LIST_PA(MIN_MAX_AMCA_REC.G_LIST_MMAQ.GetUpperBound(0))
+        For I = 0 To MIN_MAX_AMCA_REC.G_LIST_MMAQ.GetUpperBound(0)
+            MIN_MAX_AMCA_REC.G_LIST_PA(I) = MIN_MAX_AMCA_REC.G_LIST_MMAQ(I) * 9.80665
+        Next
+        ReDim MIN_MAX_AMCA_REC.G_LIST_CMH(MIN_MAX_AMCA_REC.G_LIST_CMM.GetUpperBound(0))
+        ReDim MIN_MAX_AMCA_REC.G_LIST_L_S(MIN_MAX_AMCA_REC.G_LIST_CMM.GetUpperBound(0))
+        For I = 0 To MIN_MAX_AMCA_REC.G_LIST_CMM.GetUpperBound(0)
+            MIN_MAX_AMCA_REC.G_LIST_CMH(I) = MIN_MAX_AMCA_REC.G_LIST_CMM(I) * 60
+            MIN_MAX_AMCA_REC.G_LIST_L_S(I) = MIN_MAX_AMCA_REC.G_LIST_CMM(I) * 1000 / 60
+        Next
+        MIN_MAX_AMCA_REC.MARGINE_DOWN = Val(CAT_REC.MARGINE_DOWN)
+        MIN_MAX_AMCA_REC.MARGINE_UP = Val(CAT_REC.MARGINE_UP)
+        MIN_MAX_AMCA_REC.MARGINE_LR = Val(CAT_REC.MARGINE_LR)
+        MIN_MAX_AMCA_REC.MARGINE_LRLEFT = Val(CAT_REC.MARGINE_LRLEFT)
+        MIN_MAX_AMCA_REC.MARGINE_LRRIGHT = Val(CAT_REC.MARGINE_LRRIGHT)
+        MIN_MAX_AMCA_REC.GX = MIN_MAX_AMCA_REC.MARGINE_LR
+        MIN_MAX_AMCA_REC.WIDTH_T = W - 2 * MIN_MAX_AMCA_REC.MARGINE_LR
+        MIN_MAX_AMCA_REC.WIDTH = MIN_MAX_AMCA_REC.WIDTH_T - MIN_MAX_AMCA_REC.MARGINE_LRLEFT - MIN_MAX_AMCA_REC.MARGINE_LRRIGHT
+        MIN_MAX_AMCA_REC.HEIGHT_T = H
+        MIN_MAX_AMCA_REC.HEIGHT = H - MIN_MAX_AMCA_REC.MARGINE_UP - MIN_MAX_AMCA_REC.MARGINE_DOWN
+        MIN_MAX_AMCA_REC.GY = MIN_MAX_AMCA_REC.MARGINE_UP + MIN_MAX_AMCA_REC.HEIGHT
+    End Sub
+
+    ''' <summary>
+    ''' One catalogue curve at RPM, a point per test point: CMM, MMAQ (static) and MMAQ_T (total
+    ''' mmAq), 축동력 (kW), ETAT (fraction) and DBA. With an AMCA test (CURVE_ARRAY) the points are
+    ''' AMCA_성능_CACULATION's conversions of the test to DIA and RPM; without one (NONE_AMCA) they
+    ''' are the base curve SplineData at FAN_DEFINE_REC.SEARCHRPM by the fan laws: flow × N, static
+    ''' pressure × N², power × N³, sound + 50·log10 N, total pressure with CalcDynamicPress.
+    ''' </summary>
+    Public Function AMCA_RPM_CURVE(ByVal AMCA_성능_ As AMCA_MASTER, ByVal AMCA_소음_ As AMCA_MASTER, ByVal RPM As Double, ByVal DIA As Double,
+                                   ByVal CURVE_ARRAY() As AMCA_Struct, ByVal SOUND_ARRAY() As _AMCA_소음, ByVal NONE_AMCA As Boolean) As AMCA_Struct()
+        Dim K As Integer
+        Dim PTS() As AMCA_Struct
+        Dim CAL As AMCA_성능_CACULATION
+        Dim R As Double
+        If NONE_AMCA Then
+            PTS = New AMCA_Struct(SplineData.GetUpperBound(0)) {}
+            R = RPM / FAN_DEFINE_REC.SEARCHRPM
+            For K = 0 To SplineData.GetUpperBound(0)
+                PTS(K).RPM = RPM
+                PTS(K).CMM = SplineData(K).풍량 * R
+                PTS(K).MMAQ = SplineData(K).정압 * R ^ 2
+                PTS(K).MMAQ_T = PTS(K).MMAQ + CalcDynamicPress(PTS(K).CMM, FAN_DEFINE_REC.OUT_LET_X, FAN_DEFINE_REC.OUT_LET_Y)
+                PTS(K).축동력 = SplineData(K).축동력 * R ^ 3
+                PTS(K).DBA = SplineData(K).소음 + 50 * Math.Log10(R)
+                If PTS(K).축동력 > 0 Then PTS(K).ETAT = PTS(K).CMM * PTS(K).MMAQ_T / 6120 / PTS(K).축동력
+            Next
+        Else
+            PTS = New AMCA_Struct(CURVE_ARRAY.GetUpperBound(0)) {}
+            For K = 0 To CURVE_ARRAY.GetUpperBound(0)
+                CAL = New AMCA_성능_CACULATION(AMCA_성능_, AMCA_소음_, RPM, DIA, CURVE_ARRAY, SOUND_ARRAY, K)
+                PTS(K).RPM = RPM
+                PTS(K).CMM = CAL.CMM
+                PTS(K).MMAQ = CAL.mmAq
+                PTS(K).MMAQ_T = CAL.mmAq_t
+                PTS(K).축동력 = CAL.BKw
+                PTS(K).ETAT = CAL.etat
+                PTS(K).DBA = CAL.dB
+            Next
+        End If
+        Return PTS
+    End Function
+
+    ''' <summary>
+    ''' The use range of a curve as point numbers: 풍량시작_PT to 풍량종료_PT, or the whole curve
+    ''' (0 to LAST_PT) where they are missing or out of order.
+    ''' </summary>
+    Public Sub AMCA_USE_RANGE(ByVal S_TEXT As String, ByVal E_TEXT As String, ByVal LAST_PT As Integer, ByRef S_PT As Integer, ByRef E_PT As Integer)
+        S_PT = Val(S_TEXT)
+        E_PT = Val(E_TEXT)
+        If S_PT < 0 Or S_PT >= LAST_PT Then S_PT = 0
+        If E_PT <= S_PT Or E_PT > LAST_PT Then E_PT = LAST_PT
+    End Sub
+
+    ''' <summary>
+    ''' Lowest and highest flow, total pressure, power, sound and efficiency (×100) that the curves
+    ''' of the lowest and highest RPM of LIST_RPM reach in the use range: MIN_MAX(n)(0) the minimum
+    ''' and (1) the maximum, n = 0 CMM, 1 mmAq, 2 kW, 3 dB, 4 %.
+    ''' </summary>
+    Public Function AMCA_MIN_MAX(ByVal AMCA_성능_ As AMCA_MASTER, ByVal AMCA_소음_ As AMCA_MASTER, ByVal LIST_RPM() As Double, ByVal DIA As Double,
+                                 ByVal CURVE_ARRAY() As AMCA_Struct, ByVal SOUND_ARRAY() As _AMCA_소음, ByVal NONE_AMCA As Boolean,
+                                 ByVal S_TEXT As String, ByVal E_TEXT As String) As Double()()
+        Dim MIN_MAX(4)() As Double
+        Dim PTS() As AMCA_Struct
+        Dim S_PT, E_PT, I, K As Integer
+        For I = 0 To 4
+            MIN_MAX(I) = New Double() {Double.MaxValue, Double.MinValue}
+        Next
+        For Each RPM As Double In New Double() {LIST_RPM(0), LIST_RPM(LIST_RPM.GetUpperBound(0))}
+            PTS = AMCA_RPM_CURVE(AMCA_성능_, AMCA_소음_, RPM, DIA, CURVE_ARRAY, SOUND_ARRAY, NONE_AMCA)
+            Call AMCA_USE_RANGE(S_TEXT, E_TEXT, PTS.GetUpperBound(0), S_PT, E_PT)
+            For K = S_PT To E_PT
+                Call MIN_MAX_CHECK(MIN_MAX(0), PTS(K).CMM)
+                Call MIN_MAX_CHECK(MIN_MAX(1), PTS(K).MMAQ_T)
+                Call MIN_MAX_CHECK(MIN_MAX(2), PTS(K).축동력)
+                Call MIN_MAX_CHECK(MIN_MAX(3), PTS(K).DBA)
+                Call MIN_MAX_CHECK(MIN_MAX(4), PTS(K).ETAT * 100)
+            Next
+        Next
+        Return MIN_MAX
+    End Function
+
+    ''' <summary>
+    ''' The catalogue performance table into CHART_TABLE (AMCA_CATALOG_CHART_T or _NONE) for CAT_NO:
+    ''' curves every RPM_STEP from RPM_S to RPM_E; for each flow of LIST_CMM and total pressure of
+    ''' LIST_MMAQ the curve whose use range holds the flow and whose pressure there comes nearest
+    ''' gives MMAQ_REAL, BHP and RPM, and with WITH_SOUND also PWL (its sound + DBA_ADD) and SPL
+    ''' (PWL spread over a hemisphere of radius SOUND_DIST m, 1 m when not given). A pair no curve
+    ''' reaches within MMAQ_DIFF (any, when 0) gets no row. Returns the rows written.
+    ''' </summary>
+    Public Function AMCA_CHART_MAKE(ByVal CAT_NO As String, ByVal CHART_TABLE As String, ByVal LIST_CMM() As Double, ByVal LIST_MMAQ() As Double,
+                                    ByVal RPM_S As Double, ByVal RPM_E As Double, ByVal RPM_STEP As Double, ByVal MMAQ_DIFF As Double,
+                                    ByVal AMCA_성능_ As AMCA_MASTER, ByVal AMCA_소음_ As AMCA_MASTER, ByVal DIA As Double,
+                                    ByVal CURVE_ARRAY() As AMCA_Struct, ByVal SOUND_ARRAY() As _AMCA_소음, ByVal NONE_AMCA As Boolean,
+                                    ByVal S_TEXT As String, ByVal E_TEXT As String, ByVal WITH_SOUND As Boolean, ByVal DBA_ADD As Double, ByVal SOUND_DIST As Double) As Integer
+        Dim CURVES As New List(Of AMCA_Struct())
+        Dim RPM As Double
+        Dim S_PT, E_PT, I, K, CNT As Integer
+        If RPM_STEP <= 0 Then RPM_STEP = 10
+        If SOUND_DIST <= 0 Then SOUND_DIST = 1
+        For RPM = RPM_S To RPM_E Step RPM_STEP
+            CURVES.Add(AMCA_RPM_CURVE(AMCA_성능_, AMCA_소음_, RPM, DIA, CURVE_ARRAY, SOUND_ARRAY, NONE_AMCA))
+        Next
+        Call AMCA_USE_RANGE(S_TEXT, E_TEXT, CURVES(0).GetUpperBound(0), S_PT, E_PT)
+        Dim X(E_PT - S_PT), Y(E_PT - S_PT), KW(E_PT - S_PT), DB(E_PT - S_PT) As Double
+
+        Dim CMD As New OleDbCommand("DELETE FROM " & CHART_TABLE & " WHERE CAT_NO = ?", SQL_CON())
+        CMD.Parameters.AddWithValue("@CAT_NO", CAT_NO)
+        CMD.ExecuteNonQuery()
+        Dim SQL_Q As String = "INSERT INTO " & CHART_TABLE & " (CAT_NO, CMM, MMAQ, MMAQ_REAL, BHP, RPM" & IIf(WITH_SOUND, ", PWL, SPL) VALUES (?, ?, ?, ?, ?, ?, ?, ?)", ") VALUES (?, ?, ?, ?, ?, ?)")
+
+        For Each CMM As Double In LIST_CMM
+            For Each MMAQ As Double In LIST_MMAQ
+                Dim BEST(3) As Double
+                BEST(0) = Double.MaxValue
+                For Each PTS As AMCA_Struct() In CURVES
+                    If CMM < PTS(S_PT).CMM Or CMM > PTS(E_PT).CMM Then Continue For
+                    For K = S_PT To E_PT
+                        X(K - S_PT) = PTS(K).CMM : Y(K - S_PT) = PTS(K).MMAQ_T : KW(K - S_PT) = PTS(K).축동력 : DB(K - S_PT) = PTS(K).DBA
+                    Next
+                    Dim P_REAL As Double = GET_LINE_POINT(X, Y, CMM)
+                    If Math.Abs(P_REAL - MMAQ) < Math.Abs(BEST(0) - MMAQ) Then
+                        BEST(0) = P_REAL : BEST(1) = GET_LINE_POINT(X, KW, CMM) : BEST(2) = PTS(0).RPM : BEST(3) = GET_LINE_POINT(X, DB, CMM) + DBA_ADD
+                    End If
+                Next
+                If BEST(0) = Double.MaxValue Then Continue For
+                If MMAQ_DIFF > 0 And Math.Abs(BEST(0) - MMAQ) > MMAQ_DIFF Then Continue For
+                CMD = New OleDbCommand(SQL_Q, SQL_CON())
+                CMD.Parameters.AddWithValue("@CAT_NO", CAT_NO)
+                CMD.Parameters.AddWithValue("@CMM", CMM)
+                CMD.Parameters.AddWithValue("@MMAQ", MMAQ)
+                CMD.Parameters.AddWithValue("@MMAQ_REAL", Val(MY_ROUND(BEST(0), 2)))
+                CMD.Parameters.AddWithValue("@BHP", Val(MY_ROUND(BEST(1), 2)))
+                CMD.Parameters.AddWithValue("@RPM", BEST(2))
+                If WITH_SOUND Then
+                    CMD.Parameters.AddWithValue("@PWL", Val(MY_ROUND(BEST(3), 1)))
+                    CMD.Parameters.AddWithValue("@SPL", Val(MY_ROUND(BEST(3) + 10 * Math.Log10(1 / (2 * Math.PI * SOUND_DIST ^ 2)), 1)))
+                End If
+                CMD.ExecuteNonQuery()
+                CNT += 1
+            Next
+        Next
+        Return CNT
+    End Function
+
+    ''' <summary>
+    ''' Draws a catalogue chart into PB's BackgroundImage (sized as PB_SIZE, or PB when Nothing):
+    ''' DrawGraph_Array_Grid's frame and scales, then for every RPM of G_LIST_RPM the pressure line
+    ''' (total with PT_DRAWING, else static) in the MMAQ colour and the power line in the KW colour
+    ''' between the use-range points 풍량시작_PT and 풍량종료_PT, the two use-range lines through
+    ''' those points, the efficiency lines through the points G_LIST_EFF_PT lists (test point
+    ''' numbers; flows of the base curve without AMCA test), the dB(A) curves of DB_CURVE_, and the
+    ''' operating point (OPER_CMM, OPER_MMAQ) with its RPM line when OPER_POINT is set and the flow
+    ''' is given. Colours come from COLOR_COMBO (MMAQ, KW, DBA, USE_RANGE, EFF) or the record.
+    ''' With 카다로그_DWG_ every line also goes to the drawing.
+    ''' </summary>
+    Public Sub DrawGraph_Array(ByVal CAT_REC As _AMCA_CATALOG_T_REC, ByRef MIN_MAX_AMCA_REC As MIN_MAX_AMCA_STRUCT,
+                               ByVal CURVE_ARRAY() As AMCA_Struct, ByVal SOUND_ARRAY() As _AMCA_소음,
+                               ByVal PB_SIZE As PictureBox, ByVal PB As PictureBox, ByVal AMCA_성능_NO As String, ByVal AMCA_소음_NO As String,
+                               ByVal COLOR_COMBO() As ComboBox, ByVal PT_DRAWING As Boolean, ByVal OPER_CMM As Double, ByVal OPER_MMAQ As Double,
+                               ByVal MMAQ_UNIT As Integer, ByVal OPER_POINT As Boolean, ByVal OPER_RPM As Double, ByVal NONE_AMCA As Boolean,
+                               ByVal SELECTED As Boolean, ByVal DB_CURVE_() As DB_CURVE_MAIN, ByVal AIR_VOLUME_UNIT As String, ByVal CATALOG As Boolean)
+        On Error GoTo SUB_ERR_
+        Dim I As Integer, J As Integer, K As Integer
+        Dim AMCA_성능_ As AMCA_MASTER, AMCA_소음_ As AMCA_MASTER
+        If PB_SIZE Is Nothing Then PB_SIZE = PB
+        If Not NONE_AMCA And CURVE_ARRAY Is Nothing Then Exit Sub
+        If NONE_AMCA And SplineData Is Nothing Then Exit Sub
+        If Not NONE_AMCA Then
+            AMCA_성능_ = AMCA_MASTER_READ(AMCA_성능_NO)
+            AMCA_소음_ = AMCA_MASTER_READ(AMCA_소음_NO)
+        End If
+
+        Dim BMP As New Bitmap(Math.Max(PB_SIZE.Width, 1), Math.Max(PB_SIZE.Height, 1))
+        Dim graphic As Graphics = Graphics.FromImage(BMP)
+        graphic.Clear(Color.White)
+        Call AMCA_AXIS_SET(CAT_REC, MIN_MAX_AMCA_REC, BMP.Width, BMP.Height)
+        Call DrawGraph_Array_Grid(MIN_MAX_AMCA_REC, graphic, PT_DRAWING, MMAQ_UNIT, AIR_VOLUME_UNIT, CATALOG)
+        graphic.SetClip(New RectangleF(MIN_MAX_AMCA_REC.GX + IIf(PRINT_NOW, PRINT_X, 0), MIN_MAX_AMCA_REC.MARGINE_UP + IIf(PRINT_NOW, PRINT_Y, 0),
+                                       MIN_MAX_AMCA_REC.WIDTH_T, MIN_MAX_AMCA_REC.HEIGHT))
+
+        Dim COLOR_NAME() As String = {CAT_REC.TB_COLOR_MMAQ, CAT_REC.TB_COLOR_KW, CAT_REC.TB_COLOR_DBA, CAT_REC.TB_COLOR_USE_RANGE, CAT_REC.TB_COLOR_EFF}
+        Dim PEN_(4) As Pen
+        Dim COLOR_REC As _WINDOWS_COLOR_RECORD
+        For I = 0 To 4
+            If COLOR_COMBO IsNot Nothing Then COLOR_NAME(I) = COLOR_COMBO(I).Text
+            COLOR_REC = SELECT_WINDOWS_COLOR_(COLOR_NAME(I))
+            PEN_(I) = New Pen(Color.FromArgb(COLOR_REC.R, COLOR_REC.G, COLOR_REC.B), 1)
+        Next
+        PEN_(1).DashStyle = Drawing2D.DashStyle.Dash
+        Dim NewFont As New Font("바탕체", 8)
+
+        ' One curve per listed RPM, drawn between the use-range points.
+        Dim LIST_RPM() As Double = MIN_MAX_AMCA_REC.LIST_RPM
+        Dim RPM_CURVE(LIST_RPM.GetUpperBound(0))() As AMCA_Struct
+        For I = 0 To LIST_RPM.GetUpperBound(0)
+            RPM_CURVE(I) = AMCA_RPM_CURVE(AMCA_성능_, AMCA_소음_, LIST_RPM(I), Val(CAT_REC.TB_WHEEL_DIA), CURVE_ARRAY, SOUND_ARRAY, NONE_AMCA)
+        Next
+        Dim S_PT, E_PT As Integer
+        Dim LAST_PT As Integer = RPM_CURVE(0).GetUpperBound(0)
+        Call AMCA_USE_RANGE(CAT_REC.TB_풍량시작_PT, CAT_REC.TB_풍량종료_PT, LAST_PT, S_PT, E_PT)
+
+        Dim PTS() As PointF, PTS_KW() As PointF
+        For I = 0 To LIST_RPM.GetUpperBound(0)
+            ReDim PTS(E_PT - S_PT), PTS_KW(E_PT - S_PT)
+            For K = S_PT To E_PT
+                PTS(K - S_PT) = ARRAY_XY(MIN_MAX_AMCA_REC, RPM_CURVE(I)(K), PT_DRAWING)
+                PTS_KW(K - S_PT) = New PointF(PTS(K - S_PT).X, MIN_MAX_AMCA_REC.GY - (RPM_CURVE(I)(K).축동력 - MIN_MAX_AMCA_REC.G_LIST_KW(0)) * MIN_MAX_AMCA_REC.SCALE_축동력)
+            Next
+            Call ARRAY_LINE(PEN_(0), PTS)
+            Call ARRAY_LINE(PEN_(1), PTS_KW)
+            Call ARRAY_TEXT(LIST_RPM(I) & " rpm", NewFont, PEN_(0).Color, PTS(PTS.GetUpperBound(0)))
+            Call ARRAY_TEXT(MY_ROUND(RPM_CURVE(I)(E_PT).축동력, 1) & "kW", NewFont, PEN_(1).Color, PTS_KW(PTS_KW.GetUpperBound(0)))
+        Next
+
+        ' Lines across the RPMs through one curve point: the use range, then the efficiencies.
+        Dim EFF_PT() As Double = STRING_SPLIT(CAT_REC.TB_G_LIST_EFF_PT, False)
+        Dim THROUGH As New List(Of Integer)
+        THROUGH.Add(S_PT) : THROUGH.Add(E_PT)
+        For Each V As Double In EFF_PT
+            If V <= 0 Then Continue For
+            K = CInt(V)
+            If NONE_AMCA Then
+                K = 0
+                For J = 0 To SplineData.GetUpperBound(0)
+                    If Math.Abs(SplineData(J).풍량 - V) < Math.Abs(SplineData(K).풍량 - V) Then K = J
+                Next
+            End If
+            If K <= LAST_PT Then THROUGH.Add(K)
+        Next
+        For J = 0 To THROUGH.Count - 1
+            ReDim PTS(LIST_RPM.GetUpperBound(0) + 1)
+            PTS(0) = ARRAY_XY(MIN_MAX_AMCA_REC, New AMCA_Struct, PT_DRAWING)
+            For I = 0 To LIST_RPM.GetUpperBound(0)
+                PTS(I + 1) = ARRAY_XY(MIN_MAX_AMCA_REC, RPM_CURVE(I)(THROUGH(J)), PT_DRAWING)
+            Next
+            If J < 2 Then
+                Call ARRAY_LINE(PEN_(3), PTS)
+            Else
+                Call ARRAY_LINE(PEN_(4), PTS)
+                Call ARRAY_TEXT(MY_ROUND(RPM_CURVE(0)(THROUGH(J)).ETAT * 100, 1) & "%", NewFont, PEN_(4).Color, PTS(1))
+            End If
+        Next
+
+        ' dB(A) curves, labelled with their level plus TB_DBA_ADD.
+        If DB_CURVE_ IsNot Nothing Then
+            For J = 0 To DB_CURVE_.GetUpperBound(0)
+                If DB_CURVE_(J).DB_DATA Is Nothing Then Continue For
+                ReDim PTS(DB_CURVE_(J).DB_DATA.GetUpperBound(0))
+                For I = 0 To PTS.GetUpperBound(0)
+                    Dim DB_PT As New AMCA_Struct
+                    DB_PT.CMM = DB_CURVE_(J).DB_DATA(I).CMM
+                    DB_PT.MMAQ = DB_CURVE_(J).DB_DATA(I).MMAQ
+                    DB_PT.MMAQ_T = DB_CURVE_(J).DB_DATA(I).MMAQ_T
+                    PTS(I) = ARRAY_XY(MIN_MAX_AMCA_REC, DB_PT, PT_DRAWING)
+                Next
+                Call ARRAY_LINE(PEN_(2), PTS)
+                Call ARRAY_TEXT(DB_CURVE_(J).DBA + Val(CAT_REC.TB_DBA_ADD) & "dB(A)", NewFont, PEN_(2).Color, PTS(0))
+            Next
+        End If
+
+        ' The operating point, with the curve of its RPM.
+        If OPER_POINT And OPER_CMM > 0 Then
+            Dim OPER As New AMCA_Struct
+            OPER.CMM = OPER_CMM : OPER.MMAQ = OPER_MMAQ : OPER.MMAQ_T = OPER_MMAQ
+            Dim P0 As PointF = ARRAY_XY(MIN_MAX_AMCA_REC, OPER, PT_DRAWING)
+            If OPER_RPM > 0 Then
+                Dim OPER_CURVE() As AMCA_Struct = AMCA_RPM_CURVE(AMCA_성능_, AMCA_소음_, OPER_RPM, Val(CAT_REC.TB_WHEEL_DIA), CURVE_ARRAY, SOUND_ARRAY, NONE_AMCA)
+                ReDim PTS(E_PT - S_PT)
+                For K = S_PT To E_PT
+                    PTS(K - S_PT) = ARRAY_XY(MIN_MAX_AMCA_REC, OPER_CURVE(K), PT_DRAWING)
+                Next
+                Call ARRAY_LINE(New Pen(Color.Red, 2), PTS)
+            End If
+            Dim R As Single = IIf(SELECTED, 6, 4)
+            graphic.FillEllipse(Brushes.Red, P0.X - R, P0.Y - R, 2 * R, 2 * R)
+        End If
+        graphic.Dispose()
+        PB.BackgroundImage = BMP
+SUB_ERR_:
+        If Err.Number <> 0 Then
+            Call MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", "그래프 Drawing Error")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Pixel of a chart point: flow across from the left of the plot, total (PT_DRAWING) or static
+    ''' pressure up from GY.
+    ''' </summary>
+    Private Function ARRAY_XY(ByVal MIN_MAX_AMCA_REC As MIN_MAX_AMCA_STRUCT, ByVal PT As AMCA_Struct, ByVal PT_DRAWING As Boolean) As PointF
+        Return New PointF(MIN_MAX_AMCA_REC.GX + MIN_MAX_AMCA_REC.MARGINE_LRLEFT + (PT.CMM - MIN_MAX_AMCA_REC.G_LIST_CMM(0)) * MIN_MAX_AMCA_REC.SCALEX,
+                          MIN_MAX_AMCA_REC.GY - (IIf(PT_DRAWING, PT.MMAQ_T, PT.MMAQ) - MIN_MAX_AMCA_REC.G_LIST_MMAQ(0)) * MIN_MAX_AMCA_REC.SCALE_정압)
+    End Function
+
+    ''' <summary>
+    ''' A polyline on GRAPHIC_CURVE as DRAW_GRAPHIC_LINE draws, and in the drawing with 카다로그_DWG_.
+    ''' </summary>
+    Private Sub ARRAY_LINE(ByVal P As Pen, ByVal PTS() As PointF)
+        For I As Integer = 1 To PTS.GetUpperBound(0)
+            Call DRAW_GRAPHIC_LINE(P, PTS(I - 1).X, PTS(I - 1).Y, PTS(I).X, PTS(I).Y)
+            If 카다로그_DWG_ Then Call DWG_LINE_WRITE(PTS(I - 1).X, PTS(I - 1).Y, PTS(I).X, PTS(I).Y, P.Color, "Continuous", True, 0.176)
+        Next
+    End Sub
+
+    Private Sub ARRAY_TEXT(ByVal STR As String, ByVal F As Font, ByVal C As Color, ByVal PT As PointF)
+        Call DRAW_GRAPHIC_DRAWSTRING(STR, F, New SolidBrush(C), PT.X + 2, PT.Y - F.Height)
+        If 카다로그_DWG_ Then Call DWG_TEXT_WRITE(C, STR, PT.X + 2, PT.Y - F.Height, 2, False, "CALLOUT", 10, True)
+    End Sub
+
+    ''' <summary>
     ''' Finds the x between SX and EX where the curve (ptX, ptZ), read through getCurvePt, equals
     ''' Y_VAL. It starts one step below EX and walks toward SX in steps of (EX−SX)/10. Whenever it
     ''' passes the target it steps back and halves the step. The curve values at SX and EX decide

@@ -93,8 +93,57 @@ ERROR_Renamed:
         TabControl1.SelectedIndex = 0
     End Sub
 
-    Sub MAKE_GRID_CMM_MMAQ(Optional ByVal SAVE_ As Boolean = True)
+    ''' <summary>
+    ''' Checks the inputs, takes the form into _AMCA_CAT_T_REC and MIN_MAX_AMCA_REC (RPM list, axes,
+    ''' margins) and shows in the MIN/MAX boxes what the lowest and highest RPM reach in the use
+    ''' range; MSG_ also reports it in a message. False when the inputs or the test data are missing.
+    ''' </summary>
+    Function MIN_MAX_CALCULATION(ByVal MSG_ As Boolean) As Boolean
+        On Error GoTo ERROR_Renamed
+        MIN_MAX_CALCULATION = False
+        If INPUT_CHEK("MIN_MAX_CALCULATION") = False Or _AMCA_CURVE_ARRAY Is Nothing Then Exit Function
+        SAVE_DATA()
+        Call AMCA_AXIS_SET(_AMCA_CAT_T_REC, MIN_MAX_AMCA_REC, pbGraph_VIEW.Width, pbGraph_VIEW.Height)
+        Dim MIN_MAX As Double()() = AMCA_MIN_MAX(AMCA_성능, AMCA_소음, MIN_MAX_AMCA_REC.LIST_RPM, Val(TB_WHEEL_DIA.Text), _AMCA_CURVE_ARRAY, _AMCA_소음_ARRAY, False, TB_풍량시작_PT.Text, TB_풍량종료_PT.Text)
+        TB_MIN_CMM.Text = MY_ROUND(MIN_MAX(0)(0), 1) : TB_MAX_CMM.Text = MY_ROUND(MIN_MAX(0)(1), 1)
+        TB_MIN_MMAQ.Text = MY_ROUND(MIN_MAX(1)(0), 1) : TB_MAX_MMAQ.Text = MY_ROUND(MIN_MAX(1)(1), 1)
+        TB_MIN_KW.Text = MY_ROUND(MIN_MAX(2)(0), 2) : TB_MAX_KW.Text = MY_ROUND(MIN_MAX(2)(1), 2)
+        TB_MIN_DBA.Text = MY_ROUND(MIN_MAX(3)(0), 0) : TB_MAX_DBA.Text = MY_ROUND(MIN_MAX(3)(1), 0)
+        TB_MIN_ETAT.Text = MY_ROUND(MIN_MAX(4)(0), 1) : TB_MAX_ETAT.Text = MY_ROUND(MIN_MAX(4)(1), 1)
+        If MSG_ Then MY_MSG_BOX("CMM : " & TB_MIN_CMM.Text & " ~ " & TB_MAX_CMM.Text & vbCrLf & "mmAq : " & TB_MIN_MMAQ.Text & " ~ " & TB_MAX_MMAQ.Text & vbCrLf &
+                                "kW : " & TB_MIN_KW.Text & " ~ " & TB_MAX_KW.Text & vbCrLf & "dB(A) : " & TB_MIN_DBA.Text & " ~ " & TB_MAX_DBA.Text & vbCrLf &
+                                "효율 : " & TB_MIN_ETAT.Text & " ~ " & TB_MAX_ETAT.Text, "MAX확인")
+        MIN_MAX_CALCULATION = True
+ERROR_Renamed:
+        If Err.Number <> 0 Then MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
+                                           "[에러내용]:[" & Err.Description & "]")
+    End Function
 
+    ''' <summary>
+    ''' Writes the performance table of the shown catalogue (AMCA_CATALOG_CHART_T: for each flow of
+    ''' LIST_CMM and pressure of LIST_MMAQ the real pressure, BHP, RPM, PWL and SPL, searched every
+    ''' RPM STEP over the RPM list within 정압유효차이). SAVE_ (the single-catalogue run) then shows the
+    ''' table; the batch over all catalogues shows each one as it opens it.
+    ''' </summary>
+    Sub MAKE_GRID_CMM_MMAQ(Optional ByVal SAVE_ As Boolean = True)
+        On Error GoTo ERROR_Renamed
+        If Val(TB_CAT_NO.Text) <= 0 Then
+            LBL_MESSAGE.BackColor = Color.Yellow
+            LBL_MESSAGE.Text = "카다로그를 저장후 실행하세요."
+            Exit Sub
+        End If
+        If MIN_MAX_CALCULATION(False) = False Then Exit Sub
+        Me.Cursor = Cursors.WaitCursor
+        Dim CNT As Integer = AMCA_CHART_MAKE(TB_CAT_NO.Text, TABLE_AMCA_CATALOG_CHART_T, STRING_SPLIT(TB_LIST_CMM.Text, True), STRING_SPLIT(TB_LIST_MMAQ.Text, True),
+                                             MIN_MAX_AMCA_REC.LIST_RPM(0), MIN_MAX_AMCA_REC.LIST_RPM(MIN_MAX_AMCA_REC.LIST_RPM.GetUpperBound(0)), Val(TB_RPM_STEP.Text), Val(TB_MMAQ_DIFF.Text),
+                                             AMCA_성능, AMCA_소음, Val(TB_WHEEL_DIA.Text), _AMCA_CURVE_ARRAY, _AMCA_소음_ARRAY, False,
+                                             TB_풍량시작_PT.Text, TB_풍량종료_PT.Text, True, Val(TB_DBA_ADD.Text), Val(TB_SOUND_DIST.Text))
+        LBL_MESSAGE.Text = "성능도표 " & CNT & " 건 작성"
+        If SAVE_ Then VIEW_성능표_DISPLAY()
+ERROR_Renamed:
+        Me.Cursor = Cursors.Default
+        If Err.Number <> 0 Then MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
+                                           "[에러내용]:[" & Err.Description & "]")
     End Sub
 
     Private Sub BT_PERFORM_Click(sender As Object, e As EventArgs) Handles BT_PERFORM.Click

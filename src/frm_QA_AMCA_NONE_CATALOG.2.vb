@@ -114,7 +114,7 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
         Next
     End Function
 
-    Private Sub MARGINE_LR_TextChanged(sender As Object, e As EventArgs)
+    Private Sub MARGINE_LR_TextChanged(sender As Object, e As EventArgs) Handles MARGINE_LR.TextChanged
         ' Keeps the second margin box in step with this one.
         MARGINE_LR1.Text = MARGINE_LR.Text
     End Sub
@@ -248,6 +248,65 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
             Call MAKE_GRID_CMM_MMAQ(True)
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Reads the base curve of the chosen fan (FAN_PER_SEARCH_T at its SEARCHRPM) into SplineData,
+    ''' takes the form into _AMCA_CAT_T_REC and MIN_MAX_AMCA_REC and shows in the MIN/MAX boxes what
+    ''' the lowest and highest listed RPM reach; AXIS_ also sets the axis ends to the maxima and MSG_
+    ''' reports them. False when the inputs or the curve are missing.
+    ''' </summary>
+    Function MIN_MAX_CALCULATION(ByVal MSG_ As Boolean, ByVal AXIS_ As Boolean) As Boolean
+        On Error GoTo ErrorHandler
+        MIN_MAX_CALCULATION = False
+        If INPUT_CHEK("MIN_MAX_CALCULATION") = False Or FAN_DEFINE_REC_NO < 0 Then Exit Function
+        _FAN__Record_Define.FAN_DEFINE_REC = FAN_DEFINE_REC_(FAN_DEFINE_REC_NO)
+        GetBaseSPLINE(FAN_DEFINE_REC_(FAN_DEFINE_REC_NO).FAN_TYPE_NO, FAN_DEFINE_REC_(FAN_DEFINE_REC_NO).FAN_SIZE, FAN_DEFINE_REC_(FAN_DEFINE_REC_NO).FAN_ANGLE,
+                      FAN_DEFINE_REC_(FAN_DEFINE_REC_NO).OUT_LET_X, FAN_DEFINE_REC_(FAN_DEFINE_REC_NO).OUT_LET_Y, False, False)
+        SplineData = _FAN__Record_Define.SplineData
+        If SplineData Is Nothing Then Exit Function
+        SAVE_DATA()
+        Call AMCA_AXIS_SET(_AMCA_CAT_T_REC, MIN_MAX_AMCA_REC, pbGraph_VIEW.Width, pbGraph_VIEW.Height)
+        Dim MIN_MAX As Double()() = AMCA_MIN_MAX(AMCA_성능, AMCA_소음, MIN_MAX_AMCA_REC.LIST_RPM, Val(TB_WHEEL_DIA.Text), Nothing, Nothing, True, "", "")
+        TB_MIN_CMM.Text = MY_ROUND(MIN_MAX(0)(0), 1) : TB_MAX_CMM.Text = MY_ROUND(MIN_MAX(0)(1), 1)
+        TB_MIN_MMAQ.Text = MY_ROUND(MIN_MAX(1)(0), 1) : TB_MAX_MMAQ.Text = MY_ROUND(MIN_MAX(1)(1), 1)
+        TB_MIN_KW.Text = MY_ROUND(MIN_MAX(2)(0), 2) : TB_MAX_KW.Text = MY_ROUND(MIN_MAX(2)(1), 2)
+        TB_MIN_ETAT.Text = MY_ROUND(MIN_MAX(4)(0), 1) : TB_MAX_ETAT.Text = MY_ROUND(MIN_MAX(4)(1), 1)
+        If AXIS_ Then
+            TB_G_CMM_E.Text = TB_MAX_CMM.Text
+            TB_G_MMAQ_E.Text = TB_MAX_MMAQ.Text
+            TB_G_KW_E.Text = TB_MAX_KW.Text
+        End If
+        If MSG_ Then MY_MSG_BOX("CMM : " & TB_MIN_CMM.Text & " ~ " & TB_MAX_CMM.Text & vbCrLf & "mmAq : " & TB_MIN_MMAQ.Text & " ~ " & TB_MAX_MMAQ.Text & vbCrLf &
+                                "kW : " & TB_MIN_KW.Text & " ~ " & TB_MAX_KW.Text & vbCrLf & "효율 : " & TB_MIN_ETAT.Text & " ~ " & TB_MAX_ETAT.Text, "MAX확인")
+        MIN_MAX_CALCULATION = True
+ErrorHandler:
+        If Err.Number <> 0 Then MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
+    End Function
+
+    ''' <summary>
+    ''' Writes the performance table of the shown catalogue into AMCA_CATALOG_CHART_T_NONE (for each
+    ''' flow of LIST_CMM and pressure of LIST_MMAQ the real pressure, BHP and RPM, searched every RPM
+    ''' STEP over the RPM list within 정압유효차이). SAVE_ (the single-catalogue run) then shows the
+    ''' table; the batch over all catalogues shows each one as it opens it.
+    ''' </summary>
+    Sub MAKE_GRID_CMM_MMAQ(Optional ByVal SAVE_ As Boolean = True)
+        On Error GoTo ErrorHandler
+        If Val(TB_CAT_NO.Text) <= 0 Then
+            LBL_MESSAGE.BackColor = Color.Yellow
+            LBL_MESSAGE.Text = "카다로그를 저장후 실행하세요."
+            Exit Sub
+        End If
+        If MIN_MAX_CALCULATION(False, False) = False Then Exit Sub
+        Me.Cursor = Cursors.WaitCursor
+        Dim CNT As Integer = AMCA_CHART_MAKE(TB_CAT_NO.Text, TABLE_AMCA_CATALOG_CHART_T_NONE, STRING_SPLIT(TB_LIST_CMM.Text, True), STRING_SPLIT(TB_LIST_MMAQ.Text, True),
+                                             MIN_MAX_AMCA_REC.LIST_RPM(0), MIN_MAX_AMCA_REC.LIST_RPM(MIN_MAX_AMCA_REC.LIST_RPM.GetUpperBound(0)), Val(TB_RPM_STEP.Text), Val(TB_MMAQ_DIFF.Text),
+                                             AMCA_성능, AMCA_소음, Val(TB_WHEEL_DIA.Text), Nothing, Nothing, True, "", "", False, 0, 0)
+        LBL_MESSAGE.Text = "성능도표 " & CNT & " 건 작성"
+        If SAVE_ Then VIEW_성능표_DISPLAY()
+ErrorHandler:
+        Me.Cursor = Cursors.Default
+        If Err.Number <> 0 Then MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
     End Sub
 
     Sub VIEW_성능표_DISPLAY()

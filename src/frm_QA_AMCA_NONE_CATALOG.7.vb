@@ -395,6 +395,9 @@ ERR_PART:
 
         SOUND_BATCH_CALCULATION()
     End Sub
+    Private Sub BT_SOUND_CAL_SAVE_ALL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_SOUND_CAL_SAVE_ALL.Click
+        SOUND_BATCH_CALCULATION(True)
+    End Sub
     ''' <summary>
     ''' Curves are cleared and the row is loaded into the fields before each calculation, so no
     ''' curves carry over between rows. DBA_SAVE_TABLE runs even when the calculation exits early or

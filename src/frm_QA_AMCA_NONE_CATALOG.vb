@@ -143,6 +143,7 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
     Private FAN_DEFINE_NO As Integer
     Private FAN_DEFINE_REC_NO As Integer
     Private DB_CURVE() As Mod_Curve_CALCULATION.DB_CURVE_MAIN
+    Private 풍량시작_PT As Integer
 
 
 End Class
