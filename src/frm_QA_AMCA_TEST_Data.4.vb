@@ -43,12 +43,12 @@ Partial Public Class frm_QA_AMCA_TEST_Data
         ' The last grid row is never read. Reading stops at the first row with any non-numeric
         ' cell, and later slots stay 0.
         For i = 0 To AMCA_TEST_PERFORMANCE_T.RowCount - 2
-            If Not IsNumeric(AMCA_TEST_PERFORMANCE_T.Item("PT", i).Value) Or Not IsNumeric(AMCA_TEST_PERFORMANCE_T.Item("PS", i).Value) Or Not IsNumeric(AMCA_TEST_PERFORMANCE_T.Item("Q", i).Value) Or Not IsNumeric(AMCA_TEST_PERFORMANCE_T.Item("H", i).Value) _
-            Or Not IsNumeric(AMCA_TEST_PERFORMANCE_T.Item("ETAT", i).Value) Or Not IsNumeric(AMCA_TEST_PERFORMANCE_T.Item("ETAS", i).Value) Then
+            If Not IsNumeric(AMCA_TEST_PERFORMANCE_T.Item("Pt", i).Value) Or Not IsNumeric(AMCA_TEST_PERFORMANCE_T.Item("Ps", i).Value) Or Not IsNumeric(AMCA_TEST_PERFORMANCE_T.Item("Q", i).Value) Or Not IsNumeric(AMCA_TEST_PERFORMANCE_T.Item("H", i).Value) _
+            Or Not IsNumeric(AMCA_TEST_PERFORMANCE_T.Item("etat", i).Value) Or Not IsNumeric(AMCA_TEST_PERFORMANCE_T.Item("etas", i).Value) Then
                 Exit For
             End If
             X_Q(i) = AMCA_TEST_PERFORMANCE_T.Item("Q", i).Value
-            Y_E(i) = AMCA_TEST_PERFORMANCE_T.Item("ETAT", i).Value
+            Y_E(i) = AMCA_TEST_PERFORMANCE_T.Item("etat", i).Value
 
 
             If RT < AMCA_TEST_PERFORMANCE_T.Item("Q", i).Value Then
@@ -56,8 +56,8 @@ Partial Public Class frm_QA_AMCA_TEST_Data
             End If
 
             ' MAX_E holds the largest PT value, which drives the pressure scale.
-            If MAX_E < AMCA_TEST_PERFORMANCE_T.Item("PT", i).Value Then
-                MAX_E = AMCA_TEST_PERFORMANCE_T.Item("PT", i).Value
+            If MAX_E < AMCA_TEST_PERFORMANCE_T.Item("Pt", i).Value Then
+                MAX_E = AMCA_TEST_PERFORMANCE_T.Item("Pt", i).Value
             End If
             If MAX_H < AMCA_TEST_PERFORMANCE_T.Item("H", i).Value Then
                 MAX_H = AMCA_TEST_PERFORMANCE_T.Item("H", i).Value
@@ -155,6 +155,103 @@ Partial Public Class frm_QA_AMCA_TEST_Data
     End Sub
 
 #Region "그래프"
+
+    ''' <summary>
+    ''' Draws the test on pbGraph: the grid of the unit boxes (step and line count per axis), then
+    ''' the static and total pressure, shaft power and the two efficiency curves through the
+    ''' performance rows (points shown with CAL), 120 px from the left and 40 px above the bottom
+    ''' as POINT_DISP_UPDATE reads them. It sets the search points ptSEARCH (S_CNT steps of flow
+    ''' from the least to the greatest test flow, the static pressure read off its curve) that
+    ''' INSEART_CATALOG_SEARCH saves, the use range as search point numbers and m³/s, and the
+    ''' point numbers of the efficiency flows, and the unit factors of 암카단위기준 for saving.
+    ''' </summary>
+    Public Sub DrawGraph_ALL(ByVal CAL As Boolean)
+        On Error GoTo PROC_ERR
+        Dim I As Integer, R As Integer
+        Dim ROWS As New List(Of Double())
+        DRAW_ON = False
+        Call DATA_CONVERSION_SET(암카단위기준.Text)
+        For R = 0 To AMCA_TEST_PERFORMANCE_T.RowCount - 1
+            Dim V(8) As Double
+            For I = 1 To 8
+                If Not IsNumeric(AMCA_TEST_PERFORMANCE_T.Item(I, R).Value) Then Exit For
+                V(I) = AMCA_TEST_PERFORMANCE_T.Item(I, R).Value
+            Next
+            If I <= 8 Then Exit For
+            ROWS.Add(V)
+        Next
+        ROWS.Sort(Function(A, B) A(4).CompareTo(B(4)))
+        MAX_PT = ROWS.Count
+        소음MAX_PT = Math.Max(AMCA_TEST_SOUND_T.RowCount - 1, 0)
+        LBL_MAX_PT.Text = "성능 " & MAX_PT & " / 소음 " & 소음MAX_PT
+
+        GX = 120
+        GY = pbGraph.Height - 40
+        GVar.풍량표시 = Val(TB풍량단위.Text) : GVar.풍량_눈금갯수 = Val(TB풍량눈금갯수.Text)
+        GVar.정압표시 = Val(TB정압단위.Text) : GVar.정압_눈금갯수 = Val(TB정압눈금갯수.Text)
+        GVar.축동력표시 = Val(TB축동력단위.Text) : GVar.축동력_눈금갯수 = Val(TB축동력눈금갯수.Text)
+        If MAX_PT < 2 Or GY <= 10 Or GVar.풍량표시 * GVar.풍량_눈금갯수 * GVar.정압표시 * GVar.정압_눈금갯수 * GVar.축동력표시 * GVar.축동력_눈금갯수 <= 0 Then Exit Sub
+        ScaleX = GRID_SETTING_SCALE(GVar, pbGraph.Width, GX, GY)
+        ScaleY = 1
+        Scale효율 = GY / 100
+
+        Dim BMP As New Bitmap(pbGraph.Width, pbGraph.Height)
+        graphic = Graphics.FromImage(BMP)
+        DRAWCURVEGRID_SETTING(graphic, False, pbGraph.Height, pbGraph.Width, GVar, ScaleX, GVar.정압배율, 0, GX, GY)
+        graphic.Dispose()
+        pbGraph.BackgroundImage = BMP
+
+        ReDim pt전압(MAX_PT - 1), pt동압(MAX_PT - 1), pt정압(MAX_PT - 1), pt축동력(MAX_PT - 1), pt전압효율(MAX_PT - 1), pt정압효율(MAX_PT - 1)
+        For I = 0 To MAX_PT - 1
+            pt전압(I) = New PointF(ROWS(I)(4), ROWS(I)(1))
+            pt동압(I) = New PointF(ROWS(I)(4), ROWS(I)(2))
+            pt정압(I) = New PointF(ROWS(I)(4), ROWS(I)(3))
+            pt축동력(I) = New PointF(ROWS(I)(4), ROWS(I)(5))
+            pt전압효율(I) = New PointF(ROWS(I)(4), ROWS(I)(7))
+            pt정압효율(I) = New PointF(ROWS(I)(4), ROWS(I)(8))
+        Next
+        Call 커브생성(pt정압, _정압SupportPoints, GVar.정압배율, Color.Red, CURVE_정압, CAL)
+        Call 커브생성(pt전압, _전압SupportPoints, GVar.정압배율, Color.YellowGreen, CURVE_전압, CAL)
+        Call 커브생성(pt축동력, _축동력SupportPoints, GVar.축동력배율, Color.Black, CURVE_축동력, CAL)
+        Call 커브생성(pt정압효율, _정압효율SupportPoints, Scale효율, Color.Blue, CURVE_정압효율, CAL)
+        Call 커브생성(pt전압효율, _전압효율SupportPoints, Scale효율, Color.White, CURVE_전압효율, CAL)
+
+        ' Search points: flows in S_CNT steps, the static pressure read off its drawn curve.
+        ReDim ptSEARCH(S_CNT)
+        For I = 0 To S_CNT
+            Dim Q As Single = IIf(I = S_CNT, pt정압(MAX_PT - 1).X, pt정압(0).X + (pt정압(MAX_PT - 1).X - pt정압(0).X) * I / S_CNT)
+            Dim PT As PointF? = CURVE_정압(0).GetPointOnCurve(Q * ScaleX + 120)
+            ptSEARCH(I) = New PointF(Q, IIf(PT.HasValue, (pbGraph.Height - 40 - PT.Value.Y) / GVar.정압배율, pt정압(IIf(I = 0, 0, MAX_PT - 1)).Y))
+        Next
+        Call 커브생성(ptSEARCH, _SEARCHSupportPoints, GVar.정압배율, Color.Yellow, CURVE_SEARCH, False)
+
+        TB풍량시작_PT.Text = SEARCH_PT_NO(Val(TB풍량사용구간시작.Text))
+        TB풍량종료_PT.Text = SEARCH_PT_NO(Val(TB풍량사용구간종료.Text))
+        TB풍량시작_CMS.Text = MY_ROUND(ptSEARCH(Val(TB풍량시작_PT.Text)).X * AMCA_CONVERSION_UNIT.풍량_변환, 5)
+        TB풍량종료_CMS.Text = MY_ROUND(ptSEARCH(Val(TB풍량종료_PT.Text)).X * AMCA_CONVERSION_UNIT.풍량_변환, 5)
+        Dim EFF_PT As String = ""
+        For Each Q As Double In STRING_SPLIT(TB효율표시포인트.Text, False)
+            EFF_PT = EFF_PT & IIf(EFF_PT = "", "", ",") & SEARCH_PT_NO(Q)
+        Next
+        TB효율표시_PT.Text = EFF_PT
+
+        _ToInterpolate = CURVE_정압(0)
+        DRAW_ON = True
+PROC_ERR:
+        If Err.Number <> 0 Then
+            MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Number of the search point whose flow lies nearest Q.
+    ''' </summary>
+    Private Function SEARCH_PT_NO(ByVal Q As Double) As Integer
+        SEARCH_PT_NO = 0
+        For I As Integer = 1 To ptSEARCH.GetUpperBound(0)
+            If Math.Abs(ptSEARCH(I).X - Q) < Math.Abs(ptSEARCH(SEARCH_PT_NO).X - Q) Then SEARCH_PT_NO = I
+        Next
+    End Function
 
 
 
