@@ -49,6 +49,8 @@ Partial Class _MainForm
         Me.도면관리ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.표준도면관리ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.도면자동관리ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.도면대장관리ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.계약도면관리ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.품관부ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.테스트성적서등록관리ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.연구소ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -232,7 +234,7 @@ Partial Class _MainForm
         '
         '기술부ToolStripMenuItem
         '
-        Me.기술부ToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.도면관리ToolStripMenuItem1, Me.표준도면관리ToolStripMenuItem1, Me.도면자동관리ToolStripMenuItem})
+        Me.기술부ToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.도면관리ToolStripMenuItem1, Me.표준도면관리ToolStripMenuItem1, Me.도면자동관리ToolStripMenuItem, Me.도면대장관리ToolStripMenuItem, Me.계약도면관리ToolStripMenuItem})
         Me.기술부ToolStripMenuItem.Name = "기술부ToolStripMenuItem"
         Me.기술부ToolStripMenuItem.Size = New System.Drawing.Size(55, 20)
         Me.기술부ToolStripMenuItem.Tag = "400000"
@@ -258,6 +260,18 @@ Partial Class _MainForm
         Me.도면자동관리ToolStripMenuItem.Size = New System.Drawing.Size(170, 22)
         Me.도면자동관리ToolStripMenuItem.Tag = ""
         Me.도면자동관리ToolStripMenuItem.Text = "도면자동생성관리"
+        '
+        '도면대장관리ToolStripMenuItem
+        '
+        Me.도면대장관리ToolStripMenuItem.Name = "도면대장관리ToolStripMenuItem"
+        Me.도면대장관리ToolStripMenuItem.Size = New System.Drawing.Size(170, 22)
+        Me.도면대장관리ToolStripMenuItem.Text = "도면대장관리"
+        '
+        '계약도면관리ToolStripMenuItem
+        '
+        Me.계약도면관리ToolStripMenuItem.Name = "계약도면관리ToolStripMenuItem"
+        Me.계약도면관리ToolStripMenuItem.Size = New System.Drawing.Size(170, 22)
+        Me.계약도면관리ToolStripMenuItem.Text = "계약도면관리"
         '
         '품관부ToolStripMenuItem
         '
@@ -428,6 +442,8 @@ Partial Class _MainForm
     Private WithEvents 도면관리ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents 표준도면관리ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents 도면자동관리ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents 도면대장관리ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents 계약도면관리ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents 창WToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents cascadeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents horizontalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

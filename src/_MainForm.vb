@@ -147,6 +147,14 @@ Public Class _MainForm
         Mdi_frm_Show("frm_DEVELOPE_AUTO", Me, False)
     End Sub
 
+    Private Sub 도면대장관리ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 도면대장관리ToolStripMenuItem.Click
+        Mdi_frm_Show("frm_DWG_WORK", Me, False)
+    End Sub
+
+    Private Sub 계약도면관리ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 계약도면관리ToolStripMenuItem.Click
+        Mdi_frm_Show("frm_Dwg_Manager", Me, False)
+    End Sub
+
     Private Sub 외부커브복사하기직교2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 외부커브복사하기직교2ToolStripMenuItem.Click
         Mdi_frm_Show("frm_Curve생성2", Me, False)
     End Sub
@@ -340,7 +348,21 @@ Public Class _MainForm
             End If
             subForm.Show()
         ElseIf Module_Name = UCase("frm_Curve생성2") Then
-            subForm = New frm_Curve생성2
+            subForm = New frm_Curve_Manager
+            If Mdi_Frm = True Then
+                subForm.MdiParent = MainForm
+                subForm.WindowState = FormWindowState.Maximized
+            End If
+            subForm.Show()
+        ElseIf Module_Name = UCase("frm_DWG_WORK") Then
+            subForm = New frm_DWG_WORK
+            If Mdi_Frm = True Then
+                subForm.MdiParent = MainForm
+                subForm.WindowState = FormWindowState.Maximized
+            End If
+            subForm.Show()
+        ElseIf Module_Name = UCase("frm_Dwg_Manager") Then
+            subForm = New frm_Dwg_Manager
             If Mdi_Frm = True Then
                 subForm.MdiParent = MainForm
                 subForm.WindowState = FormWindowState.Maximized
@@ -363,6 +385,18 @@ Public Class _MainForm
             End If
             logForm.Show()
         End If
+    End Sub
+
+    Private Sub cascadeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cascadeToolStripMenuItem.Click
+        Me.LayoutMdi(MdiLayout.Cascade)
+    End Sub
+
+    Private Sub horizontalToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles horizontalToolStripMenuItem.Click
+        Me.LayoutMdi(MdiLayout.TileHorizontal)
+    End Sub
+
+    Private Sub verticalToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles verticalToolStripMenuItem.Click
+        Me.LayoutMdi(MdiLayout.TileVertical)
     End Sub
 
     Private Sub 시스템사용현황ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 시스템사용현황ToolStripMenuItem.Click
