@@ -20,6 +20,8 @@ Module _FAN__Record_Define
     Public FTP_USER As String = System.Configuration.ConfigurationManager.AppSettings("FTP_USER")
     Public FTP_PW As String = System.Configuration.ConfigurationManager.AppSettings("FTP_PW")
     Public SERVER_IP As String = System.Configuration.ConfigurationManager.AppSettings("SERVER_IP")
+    Public SMTP_SERVER As String = System.Configuration.ConfigurationManager.AppSettings("SMTP_SERVER")
+    Public SMTP_PORT As String = System.Configuration.ConfigurationManager.AppSettings("SMTP_PORT")
     Public DownLoadAddr As String = ""
     Public DownLoadFolder As String = ""
     Public UPLOAD_FTP As String = "/DORRERIX_FAN/STD_DWG/"

@@ -184,14 +184,14 @@ L0:
         ReDim UPDATE_MAIL_ADDR(0)
         UPDATE_MAIL_ADDR(0) = 수신1
 
-        Mailing = Mail_Send(FROM_Addr, UPDATE_MAIL_ADDR, TITLE, CONTENTS, Nothing, System.Configuration.ConfigurationManager.AppSettings("SMTP_SERVER"), System.Configuration.ConfigurationManager.AppSettings("SMTP_PORT"), BCC_ADDR)
+        Mailing = Mail_Send(FROM_Addr, UPDATE_MAIL_ADDR, TITLE, CONTENTS, Nothing, SMTP_SERVER, SMTP_PORT, BCC_ADDR)
         If Mailing <> "" Then
             MY_MSG_BOX("메일오류." & vbCrLf & Mailing)
             Exit Sub
         End If
 
         TITLE = "시스템 업그레이드(한빛송풍기)"
-        Mailing = Mail_Send(FROM_Addr, FROM_Addr, TITLE, CONTENTS, Nothing, System.Configuration.ConfigurationManager.AppSettings("SMTP_SERVER"), System.Configuration.ConfigurationManager.AppSettings("SMTP_PORT"), BCC_ADDR)
+        Mailing = Mail_Send(FROM_Addr, FROM_Addr, TITLE, CONTENTS, Nothing, SMTP_SERVER, SMTP_PORT, BCC_ADDR)
         If Mailing <> "" Then
             MY_MSG_BOX("메일오류." & vbCrLf & Mailing)
             Exit Sub
@@ -253,7 +253,7 @@ L0:
             Next
         End If
         Message.Attachments.Clear()
-        Client.SendAsyncCancel()
+        Client.Dispose()
 L0:
         If Err.Number <> 0 Then
             Mail_Send = "메일송신오류:" & Err.Description
@@ -299,7 +299,7 @@ L0:
             Next
         End If
         Message.Attachments.Clear()
-        Client.SendAsyncCancel()
+        Client.Dispose()
 L0:
         If Err.Number <> 0 Then
             Mail_Send = "메일송신오류:" & Err.Description

@@ -57,10 +57,6 @@ Public Class HelpersTests
         P.WaitForExit()
     End Sub
 
-    Private Shared Sub Sql(ByVal SQL_TEXT As String, ParamArray VALUES() As Object)
-        TestDb.Sql(SQL_TEXT, VALUES)
-    End Sub
-
     <Fact>
     Public Sub Attachment_DroppedFile_IsUploadedListedReadBackAndDeleted()
         TestDb.Fresh()
@@ -99,20 +95,17 @@ Public Class HelpersTests
     <Fact>
     Public Sub UpgradePublish_UploadsSelectedFileStampsItAndMailsTwice()
         TestDb.Fresh()
-        Dim ROOT As String = TempDir(), MAIL As String = TempDir(), SMTP_PORT As Integer
+        Dim ROOT As String = TempDir(), MAIL As String = TempDir(), SMTP_PORT_NO As Integer
         Dim FTP = FtpServer(ROOT)
-        Dim SMTP = Serve("-m aiosmtpd -n -l 127.0.0.1:{0} -c aiosmtpd.handlers.Mailbox " & MAIL, SMTP_PORT)
+        Dim SMTP = Serve("-m aiosmtpd -n -l 127.0.0.1:{0} -c aiosmtpd.handlers.Mailbox " & MAIL & "/box", SMTP_PORT_NO)
         Dim LOCAL_DIR As String = TempDir()
         Dim FORM As New frm_System_Update_Manager
         Try
             File.WriteAllText(Path.Combine(LOCAL_DIR, "publish.txt"), "new version")
             Sql("INSERT INTO " & TABLE_SYSTEM_UPDATE_T & " ([FILE_DIR],[LOCAL_FILE],[FILE_NAME],[FULL_NAME],[DATE],[UPDATE_TYPE]) VALUES (?,?,?,?,?,?)",
                 FileDir(LOCAL_DIR), "publish.txt", "publish.txt", "web/ftp_root/", "200001010000", "ALL")
-            Dim CONFIG = Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.None)
-            CONFIG.AppSettings.Settings.Remove("SMTP_PORT")
-            CONFIG.AppSettings.Settings.Add("SMTP_PORT", CStr(SMTP_PORT))
-            CONFIG.Save()
-            Configuration.ConfigurationManager.RefreshSection("appSettings")
+            SMTP_SERVER = "127.0.0.1"
+            SMTP_PORT = CStr(SMTP_PORT_NO)
 
             FORM.Show()
             FORM.DataGrid.Rows(0).Selected = True
@@ -124,7 +117,7 @@ Public Class HelpersTests
             Dim NEW_DATE As String = ""
             Grid_Data(NEW_DATE, FORM.DataGrid, "DATE", 0)
             Assert.Equal(Now.ToString("yyyyMMdd"), NEW_DATE.Substring(0, 8))
-            Assert.Equal(2, Directory.GetFiles(Path.Combine(MAIL, "new")).Length)
+            Assert.Equal(2, Directory.GetFiles(Path.Combine(MAIL, "box/new")).Length)
         Finally
             FORM.Close()
             Stop_(SMTP)
@@ -182,7 +175,7 @@ Public Class HelpersTests
     <Fact>
     Public Sub DirectionPicker_ShowsAPictureOnEachDirectionButton()
         TestDb.Fresh()
-        IMAGE_PATH = AppDomain.CurrentDomain.BaseDirectory & "IMAGE\"
+        IMAGE_PATH = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "IMAGE") & "\"
         Dim FORM As New frm_Fan_Dir_Select
         Try
             FORM.Show()
