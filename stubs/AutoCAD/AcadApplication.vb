@@ -5,8 +5,9 @@
 '   custom:   custom, key, value          (SummaryInfo custom properties)
 '   command:  command, text               (every command sent to the drawing, in order)
 ' Of the commands, QSAVE saves, SAVE <file> writes the drawing to that file, SCRIPT <file> sends
-' the file's lines as commands, and CHANGE L / P C <colour> colours the last entity; the others
-' (ZOOM, FILEDIA, plotting, ...) only stay in the drawing. Fields are written as in PlainText.vb.
+' the file's lines as commands, CHANGE L / P C <colour> colours the last entity and -PLOT to a
+' .pdf file plots the drawing there; the others (ZOOM, FILEDIA, ...) only stay in the drawing.
+' Fields are written as in PlainText.vb.
 Imports System.Globalization
 Imports System.IO
 Imports System.Linq
@@ -100,20 +101,66 @@ Namespace AutoCAD
             End Select
         End Sub
 
-        ' A script's lines go in as commands; a CHANGE of the last entity's colour is carried out.
+        ' A script's lines go in as commands; a CHANGE of the last entity's colour and a -PLOT to a
+        ' PDF file are carried out.
         Private Sub RunScript(Lines() As String)
-            For Each Line As String In Lines
-                Commands.Add(Line)
-            Next
-            If Lines.Length >= 6 AndAlso Lines(0).Trim().ToUpperInvariant() = "CHANGE" AndAlso Lines(1).Trim().ToUpperInvariant() = "L" _
-                AndAlso Lines(3).Trim().ToUpperInvariant() = "P" AndAlso Lines(4).Trim().ToUpperInvariant() = "C" AndAlso ModelSpace.Count > 0 Then
+            Dim Word() As String = Lines.Select(Function(L) L.Trim().ToUpperInvariant()).ToArray()
+            Commands.AddRange(Lines)
+            If Word.Length >= 6 AndAlso Word(0) = "CHANGE" AndAlso Word(1) = "L" AndAlso Word(3) = "P" AndAlso Word(4) = "C" AndAlso ModelSpace.Count > 0 Then
                 Dim Last As Entity = ModelSpace.Item(ModelSpace.Count - 1)
-                If Lines(5).Trim().ToUpperInvariant() = "T" AndAlso Lines.Length >= 7 Then
+                If Word(5) = "T" AndAlso Lines.Length >= 7 Then
                     Last.SetProperty("TrueColor", Lines(6).Trim())
                 Else
                     Last.color = CInt(Val(Lines(5)))
                 End If
+            ElseIf Word.Length > 0 AndAlso Word(0) = "-PLOT" AndAlso Word.Any(Function(W) W.EndsWith(".PDF")) Then
+                Plot(Lines(Array.FindIndex(Word, Function(W) W.EndsWith(".PDF"))).Trim())
             End If
+        End Sub
+
+        ' Plots the drawing's extents, fitted and centred, in black on an A3 landscape page of a
+        ' PDF file (texts in Helvetica: characters it lacks print as "?").
+        Private Sub Plot(Target As String)
+            Const W As Double = 1190.55, H As Double = 841.89, Margin As Double = 20
+            Dim All As Double() = ModelSpace.Entities.SelectMany(Function(E) E.Points).ToArray()
+            Dim Xs = All.Where(Function(V, I) I Mod 3 = 0), Ys = All.Where(Function(V, I) I Mod 3 = 1)
+            Dim Scale As Double = 1, X0 As Double = 0, Y0 As Double = 0
+            If All.Length > 0 Then
+                Scale = Math.Min((W - 2 * Margin) / Math.Max(Xs.Max() - Xs.Min(), 1), (H - 2 * Margin) / Math.Max(Ys.Max() - Ys.Min(), 1))
+                X0 = (W - (Xs.Max() - Xs.Min()) * Scale) / 2 - Xs.Min() * Scale
+                Y0 = (H - (Ys.Max() - Ys.Min()) * Scale) / 2 - Ys.Min() * Scale
+            End If
+            Dim N As Func(Of Double, String) = Function(V) V.ToString("0.##", CultureInfo.InvariantCulture)
+            Dim Page As New StringBuilder("0.5 w" & vbLf)
+            For Each E As Entity In ModelSpace.Entities
+                If E.Points.Length < 3 Then Continue For
+                If E.EntityName = "AcDbText" Then
+                    Dim Text As String = New String(E.Text.Select(Function(C) If(AscW(C) < 32 OrElse AscW(C) > 126, "?"c, C)).ToArray())
+                    Page.Append("BT /F1 " & N(Math.Max(E.Height, 1) * Scale) & " Tf " & N(X0 + E.Points(0) * Scale) & " " & N(Y0 + E.Points(1) * Scale) & " Td (" &
+                                Text.Replace("\", "\\").Replace("(", "\(").Replace(")", "\)") & ") Tj ET" & vbLf)
+                Else
+                    For I As Integer = 0 To E.Points.Length - 3 Step 3
+                        Page.Append(N(X0 + E.Points(I) * Scale) & " " & N(Y0 + E.Points(I + 1) * Scale) & If(I = 0, " m ", " l "))
+                    Next
+                    Page.Append("S" & vbLf)
+                End If
+            Next
+            Dim Objects() As String = {"<< /Type /Catalog /Pages 2 0 R >>", "<< /Type /Pages /Kids [3 0 R] /Count 1 >>",
+                "<< /Type /Page /Parent 2 0 R /MediaBox [0 0 " & N(W) & " " & N(H) & "] /Resources << /Font << /F1 4 0 R >> >> /Contents 5 0 R >>",
+                "<< /Type /Font /Subtype /Type1 /BaseFont /Helvetica >>", "<< /Length " & Page.Length & " >>" & vbLf & "stream" & vbLf & Page.ToString() & "endstream"}
+            Dim Pdf As New StringBuilder("%PDF-1.4" & vbLf)
+            Dim Offsets As New List(Of Integer)
+            For I As Integer = 0 To Objects.Length - 1
+                Offsets.Add(Pdf.Length)
+                Pdf.Append(I + 1 & " 0 obj" & vbLf & Objects(I) & vbLf & "endobj" & vbLf)
+            Next
+            Dim Xref As Integer = Pdf.Length
+            Pdf.Append("xref" & vbLf & "0 " & Objects.Length + 1 & vbLf & "0000000000 65535 f " & vbLf)
+            For Each Offset As Integer In Offsets
+                Pdf.Append(Offset.ToString("0000000000") & " 00000 n " & vbLf)
+            Next
+            Pdf.Append("trailer" & vbLf & "<< /Size " & Objects.Length + 1 & " /Root 1 0 R >>" & vbLf & "startxref" & vbLf & Xref & vbLf & "%%EOF" & vbLf)
+            File.WriteAllText(Target, Pdf.ToString(), Encoding.ASCII)
         End Sub
 
         Public Sub Save()
