@@ -160,6 +160,9 @@ Namespace AutoCAD
                 Pdf.Append(Offset.ToString("0000000000") & " 00000 n " & vbLf)
             Next
             Pdf.Append("trailer" & vbLf & "<< /Size " & Objects.Length + 1 & " /Root 1 0 R >>" & vbLf & "startxref" & vbLf & Xref & vbLf & "%%EOF" & vbLf)
+            ' The plot goes to a fixed "C:\..." path; here such a drive root is a folder to be made.
+            Target = Path.GetFullPath(Target.Replace("\"c, Path.DirectorySeparatorChar))
+            Directory.CreateDirectory(Path.GetDirectoryName(Target))
             File.WriteAllText(Target, Pdf.ToString(), Encoding.ASCII)
         End Sub
 
