@@ -79,6 +79,7 @@ Partial Public Class frm_QA_AMCA_TEST_Data
         ' InvariantCulture keeps string comparison and sorting in the table independent of
         ' regional settings.
         CURVE_table.Locale = System.Globalization.CultureInfo.InvariantCulture
+        NEW_ROW_OFF(True)
         CURVE_table.Clear()
         d_Adapter.Fill(CURVE_table)
         AMCA_TEST_PERFORMANCE_T.DataSource = CURVE_table
@@ -91,6 +92,7 @@ Partial Public Class frm_QA_AMCA_TEST_Data
         소음_table.Clear()
         d_Adapter.Fill(소음_table)
         AMCA_TEST_SOUND_T.DataSource = 소음_table
+        NEW_ROW_OFF(False)
     End Sub
 
     ''' <summary>
@@ -131,6 +133,7 @@ GO_NEXT_STEP:
         CURVE_table.Locale = System.Globalization.CultureInfo.InvariantCulture
         ' Clear before Fill, otherwise rows of the previously selected test stay in the table next
         ' to the new ones.
+        NEW_ROW_OFF(True)
         CURVE_table.Clear()
         d_Adapter.Fill(CURVE_table)
         AMCA_TEST_PERFORMANCE_T.DataSource = CURVE_table
@@ -144,6 +147,7 @@ GO_NEXT_STEP:
         소음_table.Clear()
         d_Adapter.Fill(소음_table)
         AMCA_TEST_SOUND_T.DataSource = 소음_table
+        NEW_ROW_OFF(False)
         ' Clears the tooltip left from the previous test before the graph is redrawn.
         ToolTip1.SetToolTip(pbGraph, "")
         DrawGraph_ALL(False)
@@ -153,6 +157,15 @@ PROC_ERR:
         If Err.Number <> 0 Then
             MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono a grid showing the new row miscounts the rows its table gains or loses while
+    ''' bound, and its AllCells sizing fails the binding, so the point tables change with it off.
+    ''' </summary>
+    Private Sub NEW_ROW_OFF(ByVal OFF As Boolean)
+        AMCA_TEST_PERFORMANCE_T.AllowUserToAddRows = Not OFF
+        AMCA_TEST_SOUND_T.AllowUserToAddRows = Not OFF
     End Sub
 
     Private Sub frm_AncaOrgData_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load

@@ -460,13 +460,19 @@ ERROR_:
         Call DISP_AMCA_TEST_MASTER_T()
     End Sub
     Private Sub ToolStripMenuItem2_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem2.Click
+        NEW_ROW_OFF(True)
+        If CURVE_table.Rows.Count = 0 Then CURVE_table.Rows.Add()
         Call PASTE_GRID_DATA(Me.AMCA_TEST_PERFORMANCE_T)
+        NEW_ROW_OFF(False)
         ' Pasting performance data immediately recalculates it.
         Call BT_AUTO_CAL_Click(Nothing, Nothing)
     End Sub
     Private Sub ToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem1.Click
 
+        NEW_ROW_OFF(True)
+        If 소음_table.Rows.Count = 0 Then 소음_table.Rows.Add()
         Call PASTE_GRID_DATA(Me.AMCA_TEST_SOUND_T)
+        NEW_ROW_OFF(False)
     End Sub
     Private Sub TBInletArea_dia_mm_TextChanged(sender As System.Object, e As System.EventArgs) Handles TBInletArea_dia_mm.TextChanged
         If IsNumeric(Me.TBInletArea_dia_mm.Text) Then
