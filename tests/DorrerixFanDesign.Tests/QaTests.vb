@@ -1,0 +1,220 @@
+Imports System.Reflection
+
+' The QA / AMCA screens through their own buttons and handlers, on a fresh database. Message
+' boxes stay silent (AUTODWG) and confirmations go ahead.
+Public Class QaTests
+
+    Private Shared Function Scalar(ByVal SQL_TEXT As String, ParamArray VALUES() As Object) As Double
+        Return CDbl(TestDb.Sql(SQL_TEXT, VALUES))
+    End Function
+
+    Private Shared Sub AddRows(ByVal GRID As DataGridView, ByVal ROWS As Double(,))
+        Dim TABLE As DataTable = GRID.DataSource
+        GRID.AllowUserToAddRows = False
+        TABLE.Rows.Clear()
+        For R As Integer = 0 To ROWS.GetUpperBound(0)
+            Dim ROW As DataRow = TABLE.NewRow()
+            For C As Integer = 0 To ROWS.GetUpperBound(1)
+                ROW(C) = ROWS(R, C)
+            Next
+            TABLE.Rows.Add(ROW)
+        Next
+        GRID.AllowUserToAddRows = True
+    End Sub
+
+    ' A test of 6 points (NO, Pt, Pv, Ps, Q CMM, H kW, Kp, etat %, etas %) at 1000 rpm, 508 mm, and
+    ' its sound at 4 flows, entered on the screen and saved as new: the AMCA_NO.
+    Private Shared Function NewTest(ByVal F As frm_QA_AMCA_TEST_Data) As String
+        F.암카단위기준.Text = "국내"
+        F.TBMODEL.Text = "AF-500" : F.TBInletArea_dia_mm.Text = "508" : F.TBrho_kg.Text = "1.2" : F.TBPb_Kpa.Text = "101.325"
+        F.TBRPM.Text = "1000" : F.TBSHR.Text = "1.4" : F.TBblade.Text = "12" : F.TBRPM_SOUND.Text = "1000"
+        F.TB풍량단위.Text = "100" : F.TB풍량눈금갯수.Text = "7" : F.TB정압단위.Text = "20" : F.TB정압눈금갯수.Text = "8"
+        F.TB축동력단위.Text = "2" : F.TB축동력눈금갯수.Text = "6"
+        F.TB풍량사용구간시작.Text = "200" : F.TB풍량사용구간종료.Text = "500" : F.TB효율표시포인트.Text = "200,300,400,450,500"
+        AddRows(F.AMCA_TEST_PERFORMANCE_T, {{1, 121, 1, 120, 100, 4, 1, 49, 49}, {2, 118, 3, 115, 200, 5.5, 1, 70, 68},
+                {3, 111, 6, 105, 300, 7, 1, 78, 74}, {4, 100, 10, 90, 400, 8.2, 1, 80, 72},
+                {5, 86, 16, 70, 500, 9, 1, 78, 64}, {6, 68, 23, 45, 600, 9.4, 1, 71, 47}})
+        AddRows(F.AMCA_TEST_SOUND_T, {{1, 80, 82, 84, 83, 80, 76, 70, 62, 100, 120, 0}, {2, 81, 83, 85, 84, 81, 77, 71, 63, 300, 105, 0},
+                {3, 83, 85, 87, 86, 83, 79, 73, 65, 500, 70, 0}, {4, 85, 87, 89, 88, 85, 81, 75, 67, 600, 45, 0}})
+        F.btADD.PerformClick()
+        Return CStr(TestDb.Sql("SELECT MAX(AMCA_NO) FROM AMCA_TEST_MASTER_T"))
+    End Function
+
+    <Fact>
+    Public Sub AmcaTest_New_SavesTestCurveAndSearchPoints()
+        TestDb.Fresh()
+        Using F As New frm_QA_AMCA_TEST_Data
+            F.Show()
+            Dim NO As String = NewTest(F)
+            Assert.Equal(Date.Now.ToString("yyyyMMdd") & "01", NO)
+            Assert.Equal(6.0, Scalar("SELECT COUNT(*) FROM AMCA_TEST_PERFORMANCE_T WHERE AMCA_NO = ?", NO))
+            Assert.Equal(4.0, Scalar("SELECT COUNT(*) FROM AMCA_TEST_SOUND_T WHERE AMCA_NO = ?", NO))
+            ' The curve in SI: m³/s, Pa, W.
+            Assert.Equal(6.0, Scalar("SELECT COUNT(*) FROM AMCA_CURVE_T WHERE AMCA_NO = ?", NO))
+            Assert.Equal(105 * 9.806657, Scalar("SELECT 정압 FROM AMCA_CURVE_T WHERE AMCA_NO = ? AND 풍량 = 5", NO), 3)
+            ' 31 search points from 100 to 600 CMM; the use range and efficiency flows as their numbers.
+            Assert.Equal(31.0, Scalar("SELECT COUNT(*) FROM AMCA_SEARCH_T WHERE AMCA_NO = ?", NO))
+            Assert.Equal(6.0, Scalar("SELECT 풍량시작_PT FROM AMCA_TEST_MASTER_T"))
+            Assert.Equal(24.0, Scalar("SELECT 풍량종료_PT FROM AMCA_TEST_MASTER_T"))
+            Assert.Equal("6,12,18,21,24", CStr(TestDb.Sql("SELECT 효율표시_PT FROM AMCA_TEST_MASTER_T")))
+            Assert.Equal(200 / 60, Scalar("SELECT 풍량시작_CMS FROM AMCA_TEST_MASTER_T"), 4)
+            Assert.Equal(120 * 9.806657, Scalar("SELECT 정압 FROM AMCA_SEARCH_T WHERE AMCA_NO = ? ORDER BY 풍량 LIMIT 1", NO), 1)
+            Assert.InRange(Scalar("SELECT 축동력 FROM AMCA_SEARCH_T WHERE AMCA_NO = ? ORDER BY 풍량 DESC LIMIT 1", NO), 9300, 9500)
+        End Using
+    End Sub
+
+    Private Shared Sub Click(ByVal C As Control, ByVal X As Integer, ByVal Y As Integer)
+        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, New Object() {New MouseEventArgs(MouseButtons.Left, 1, X, Y, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub AmcaTest_ShowAndGraphClick_ReadsCurvesAndPicksUseRange()
+        TestDb.Fresh()
+        Using F As New frm_QA_AMCA_TEST_Data
+            F.Show()
+            NewTest(F)
+            ' The saved test is listed and shown with its points and curves.
+            Assert.Equal(1, F.AMCA_TEST_MASTER_T.RowCount)
+            Assert.Equal(6, F.AMCA_TEST_PERFORMANCE_T.RowCount - 1)
+            Assert.NotNull(F.pbGraph.BackgroundImage)
+            ' A click at 250 CMM (100 CMM × 7 right of 120 px) with the range start box chosen.
+            F.풍량사용구간시작 = True
+            Click(F.pbGraph, CInt(120 + 250 * (F.pbGraph.Width - 120) / 700), 10)
+            Assert.Equal(250, Val(F.TB풍량사용구간시작.Text), 0)
+            Assert.InRange(Val(F.LB정압.Text), 105, 115)
+            Assert.InRange(Val(F.LB축동력.Text), 5.5, 7)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AmcaTest_UpdateClearDelete()
+        TestDb.Fresh()
+        Using F As New frm_QA_AMCA_TEST_Data
+            F.Show()
+            NewTest(F)
+            F.TBMODEL.Text = "AF-600"
+            F.Button1.PerformClick()
+            Assert.Equal("AF-600", CStr(TestDb.Sql("SELECT MODEL FROM AMCA_TEST_MASTER_T")))
+            Assert.Equal(6.0, Scalar("SELECT COUNT(*) FROM AMCA_TEST_PERFORMANCE_T"))
+            F.BT_clear.PerformClick()
+            Assert.NotEqual("AF-600", F.TBMODEL.Text)
+            F.btDelete.PerformClick()
+            Assert.Equal(0.0, Scalar("SELECT COUNT(*) FROM AMCA_TEST_MASTER_T"))
+            Assert.Equal(0.0, Scalar("SELECT COUNT(*) FROM AMCA_TEST_PERFORMANCE_T"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AmcaTest_AutoCalculationAndUnitHelpers()
+        TestDb.Fresh()
+        For Each G As Object() In {New Object() {"풍량", 700, 7, 100}, New Object() {"정압", 160, 8, 20}, New Object() {"축동력", 12, 6, 2}, New Object() {"풍량_그래프", 1000, 10, 100}}
+            TestDb.Sql("INSERT INTO GRAPH_GRID_LINE_DEFINE_T (GUBUN, MAX_VALUE, LINE_CNT, LINE_VALUE) VALUES (?, ?, ?, ?)", G)
+        Next
+        Using F As New frm_QA_AMCA_TEST_Data
+            F.Show()
+            F.TBrho_kg.Text = "1.2" : F.TBPb_Kpa.Text = "101.325" : F.TBInletArea_dia_mm.Text = "508"
+            Assert.Equal(0.074913564, Val(F.TBrho.Text), 9)
+            Assert.Equal(29.9212524, Val(F.TBPb.Text), 6)
+            Assert.Equal(20.0, Val(F.TBInletArea_dia_inch.Text))
+            AddRows(F.AMCA_TEST_PERFORMANCE_T, {{1, 121, 1, 120, 100, 4, 1, 49, 49}, {2, 118, 3, 115, 200, 5.5, 1, 70, 68},
+                    {3, 111, 6, 105, 300, 7, 1, 78, 74}, {4, 100, 10, 90, 400, 8.2, 1, 80, 72},
+                    {5, 86, 16, 70, 500, 9, 1, 78, 64}, {6, 68, 23, 45, 600, 9.4, 1, 71, 47}})
+            F.TB풍량사용구간시작.Text = "200" : F.TB풍량사용구간종료.Text = "500"
+            F.BT_AUTO_CAL.PerformClick()
+            ' The peak of the efficiency curve, near 400 CMM, and the five flows around it; the scales
+            ' from the first grid lines above the maxima.
+            Assert.InRange(Val(F.TB최고효율.Text), 80, 81)
+            Dim EFF() As String = F.TB효율표시포인트.Text.Split(","c)
+            Assert.Equal("200", EFF(0)) : Assert.Equal("500", EFF(4))
+            Assert.InRange(Val(EFF(2)), 360, 420)
+            Assert.Equal("100", F.TB풍량단위.Text)
+            Assert.Equal("20", F.TB정압단위.Text)
+        End Using
+    End Sub
+
+    ' Colours, one fan type with a 508 mm size and its base curve at 1000 rpm (FAN_PER_SEARCH_T).
+    Private Shared Sub SeedFan()
+        For Each C As Object() In {New Object() {"black", 0, 0, 0}, New Object() {"red", 255, 0, 0}, New Object() {"magenta", 255, 0, 255},
+                                   New Object() {"dodgerblue", 30, 144, 255}, New Object() {"green", 0, 128, 0}}
+            TestDb.Sql("INSERT INTO SYSTEM_WINDOWS_COLOR_T (COLOR_NAME, COLOR_CODE, R, G, B, RGB) VALUES (?, '', ?, ?, ?, 0)", C)
+        Next
+        _WINDOWS_COLOR_ = Nothing
+        TestDb.Sql("INSERT INTO FAN_DATA_MENU_INFO_T (DISP_SEQ, FAN_DEFINE_NO, FanName, FanDName, USE_OK) VALUES (1, 7, 'AIRFOIL', 'SS', 1)")
+        TestDb.Sql("INSERT INTO FAN_DATA_DEFINE_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, SEARCHRPM, WING_DIA, OUT_LET_X, OUT_LET_Y, START_CMM, END_CMM, MODEL_NAME) VALUES (7, 5, 0, 1000, 508, 400, 300, 100, 600, 'AF-5')")
+        For Each R As Object() In {New Object() {100, 120, 4, 80}, New Object() {200, 115, 5.5, 81}, New Object() {300, 105, 7, 82},
+                                   New Object() {400, 90, 8.2, 83}, New Object() {500, 70, 9, 84}, New Object() {600, 45, 9.4, 86}}
+            TestDb.Sql("INSERT INTO FAN_PER_SEARCH_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, CMM, MMAQ, BKW, DBA) VALUES (7, 5, 0, ?, ?, ?, ?)", R)
+        Next
+        _FAN_INFO_REC_INIT()
+    End Sub
+
+    ' The chart settings of a catalogue (either screen): RPM list, axes, table flows and pressures.
+    Private Shared Sub ChartBoxes(ByVal F As Form)
+        For Each B As String() In {New String() {"TB_G_LIST_RPM", "800,1000,1200,1400"}, New String() {"TB_G_CMM_S", "0"}, New String() {"TB_G_CMM_E", "1000"},
+                                   New String() {"TB_G_CMM_Q", "10"}, New String() {"TB_G_MMAQ_S", "0"}, New String() {"TB_G_MMAQ_E", "250"}, New String() {"TB_G_MMAQ_Q", "5"},
+                                   New String() {"TB_G_KW_S", "0"}, New String() {"TB_G_KW_E", "30"}, New String() {"TB_G_KW_Q", "5"}, New String() {"TB_LIST_CMM", "300,400,500"},
+                                   New String() {"TB_LIST_MMAQ", "80,120"}, New String() {"TB_RPM_STEP", "10"}, New String() {"TB_MMAQ_DIFF", "2"}, New String() {"TB_G_DBA_START", "60"}, New String() {"TB_G_DBA_END", "100"}}
+            F.Controls.Find(B(0), True)(0).Text = B(1)
+        Next
+    End Sub
+
+    Private Shared Function NewCatalog() As frm_QA_AMCA_CATALOG
+        TestDb.Fresh()
+        SeedFan()
+        Using T As New frm_QA_AMCA_TEST_Data
+            T.Show()
+            NewTest(T)
+        End Using
+        Dim F As New frm_QA_AMCA_CATALOG
+        F.Show()
+        ChartBoxes(F)
+        F.BT_SAVE_INSERT.PerformClick()
+        Return F
+    End Function
+
+    <Fact>
+    Public Sub AmcaCatalog_ChooseTestSaveSearch_MaxAndGraph()
+        Using F As frm_QA_AMCA_CATALOG = NewCatalog()
+            ' The test chosen for performance and sound at open, its search points and FEG.
+            Assert.Equal(31, F.SearchDataGrid.RowCount)
+            Assert.Equal(4, F.DataGrid소음.RowCount)
+            Assert.Equal("6", F.TB_풍량시작_PT.Text)
+            Assert.StartsWith("FEG", F.TB_FEG.Text)
+            Assert.Equal(1.0, Scalar("SELECT COUNT(*) FROM AMCA_CATALOG_T"))
+            F.BT_SEARCH.PerformClick()
+            Assert.Equal(1, F.CATGRID_T.RowCount)
+
+            ' The use range (200..500 CMM at 1000 rpm) at 800 and 1400 rpm, in total pressure.
+            F.BT_MAX.PerformClick()
+            Assert.InRange(Val(F.TB_MIN_CMM.Text), 155, 165)
+            Assert.InRange(Val(F.TB_MAX_CMM.Text), 690, 710)
+            Assert.InRange(Val(F.TB_MAX_MMAQ.Text), 118 * 1.96 - 5, 118 * 1.96 + 5)
+            F.BT_GRAPH.PerformClick()
+            Assert.NotNull(F.pbGraph_VIEW.BackgroundImage)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AmcaCatalog_PerformanceTableSoundCurvesDelete()
+        Using F As frm_QA_AMCA_CATALOG = NewCatalog()
+            ' The table's group (GroupBox4) is hidden on the screen: its button's routine. 3 flows × 2
+            ' pressures met by the nearest 10 rpm step in the use range; 500 CMM at 80 mmAq lies
+            ' beyond it (past 500 CMM at 1000 rpm).
+            F.MAKE_GRID_CMM_MMAQ(True)
+            Assert.Equal(5.0, Scalar("SELECT COUNT(*) FROM AMCA_CATALOG_CHART_T"))
+            Assert.Equal(0.0, Scalar("SELECT COUNT(*) FROM AMCA_CATALOG_CHART_T WHERE CMM = 500 AND MMAQ = 80"))
+            Assert.InRange(Scalar("SELECT ABS(MMAQ - MMAQ_REAL) FROM AMCA_CATALOG_CHART_T WHERE CMM = 400 AND MMAQ = 120"), 0, 1.5)
+            Assert.InRange(Scalar("SELECT RPM FROM AMCA_CATALOG_CHART_T WHERE CMM = 400 AND MMAQ = 120"), 1000, 1200)
+            Assert.True(Scalar("SELECT PWL - SPL FROM AMCA_CATALOG_CHART_T WHERE CMM = 400 AND MMAQ = 120") > 7)
+            Assert.Equal(3, F.DataGrid_SHEET_T.RowCount)
+            F.BT_GRAPH.PerformClick()
+            F.BT_SOUND_CAL.PerformClick()
+            F.BT_GRAPH.PerformClick()
+            F.BT_SAVE_UPDATE.PerformClick()
+            Assert.True(Scalar("SELECT COUNT(DISTINCT DBA) FROM AMCA_CATALOG_LWA_CURVE_T") > 2)
+            F.BT_SAVE_DELETE.PerformClick()
+            Assert.Equal(0.0, Scalar("SELECT COUNT(*) FROM AMCA_CATALOG_T"))
+            Assert.Equal(0.0, Scalar("SELECT COUNT(*) FROM AMCA_CATALOG_CHART_T"))
+        End Using
+    End Sub
+End Class
