@@ -140,7 +140,7 @@ Public Class QaTests
         Next
         _WINDOWS_COLOR_ = Nothing
         TestDb.Sql("INSERT INTO FAN_DATA_MENU_INFO_T (DISP_SEQ, FAN_DEFINE_NO, FanName, FanDName, USE_OK) VALUES (1, 7, 'AIRFOIL', 'SS', 1)")
-        TestDb.Sql("INSERT INTO FAN_DATA_DEFINE_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, SEARCHRPM, WING_DIA, OUT_LET_X, OUT_LET_Y, START_CMM, END_CMM, MODEL_NAME) VALUES (7, 5, 0, 1000, 508, 400, 300, 100, 600, 'AF-5')")
+        TestDb.Sql("INSERT INTO FAN_DATA_DEFINE_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, SEARCHRPM, WING_DIA, OUT_LET_X, OUT_LET_Y, START_CMM, END_CMM, MODEL_NAME) VALUES (7, 5, 0, 1000, 508, 800, 600, 100, 600, 'AF-5')")
         For Each R As Object() In {New Object() {100, 120, 4, 80}, New Object() {200, 115, 5.5, 81}, New Object() {300, 105, 7, 82},
                                    New Object() {400, 90, 8.2, 83}, New Object() {500, 70, 9, 84}, New Object() {600, 45, 9.4, 86}}
             TestDb.Sql("INSERT INTO FAN_PER_SEARCH_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, CMM, MMAQ, BKW, DBA) VALUES (7, 5, 0, ?, ?, ?, ?)", R)
@@ -154,7 +154,9 @@ Public Class QaTests
                                    New String() {"TB_G_CMM_Q", "10"}, New String() {"TB_G_MMAQ_S", "0"}, New String() {"TB_G_MMAQ_E", "250"}, New String() {"TB_G_MMAQ_Q", "5"},
                                    New String() {"TB_G_KW_S", "0"}, New String() {"TB_G_KW_E", "30"}, New String() {"TB_G_KW_Q", "5"}, New String() {"TB_LIST_CMM", "300,400,500"},
                                    New String() {"TB_LIST_MMAQ", "80,120"}, New String() {"TB_RPM_STEP", "10"}, New String() {"TB_MMAQ_DIFF", "2"}, New String() {"TB_G_DBA_START", "60"}, New String() {"TB_G_DBA_END", "100"}}
-            F.Controls.Find(B(0), True)(0).Text = B(1)
+            For Each C As Control In F.Controls.Find(B(0), True)
+                C.Text = B(1)
+            Next
         Next
     End Sub
 
@@ -216,5 +218,145 @@ Public Class QaTests
             Assert.Equal(0.0, Scalar("SELECT COUNT(*) FROM AMCA_CATALOG_T"))
             Assert.Equal(0.0, Scalar("SELECT COUNT(*) FROM AMCA_CATALOG_CHART_T"))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub NoneCatalog_FanCascadeMaxGraphSaveTableSound()
+        TestDb.Fresh()
+        SeedFan()
+        Using F As New frm_QA_AMCA_NONE_CATALOG
+            F.Show()
+            ' The fan chosen at open: its base curve, RPMs 200..2000 around its 1000 rpm, the maxima as
+            ' axis ends (600 CMM × 2, total pressure × 4).
+            Assert.Equal(6, F.CurveDataGrid.RowCount)
+            Assert.Equal("200,400,600,800,1000,1200,1400,1600,1800,2000", F.TB_G_LIST_RPM.Text)
+            Assert.Equal(1200, Val(F.TB_G_CMM_E.Text), 0)
+            Assert.InRange(Val(F.TB_G_MMAQ_E.Text), 480, 500)
+            ChartBoxes(F)
+            F.MARGINE_LR.Text = "60"
+            Assert.Equal("60", F.MARGINE_LR1.Text)
+            F.BT_MAX.PerformClick()
+            Assert.Equal(840, Val(F.TB_MAX_CMM.Text), 0)
+            Assert.Equal(840, Val(F.TB_G_CMM_E.Text), 0)
+            F.BT_GRAPH.PerformClick()
+            Assert.NotNull(F.pbGraph_VIEW.BackgroundImage)
+            F.BT_SAVE_INSERT.PerformClick()
+            Assert.Equal(1.0, Scalar("SELECT COUNT(*) FROM AMCA_CATALOG_T_NONE"))
+            ' The performance table (hidden group) by the fan laws: 400 CMM at 120 mmAq total.
+            F.MAKE_GRID_CMM_MMAQ(True)
+            Assert.InRange(Scalar("SELECT RPM FROM AMCA_CATALOG_CHART_T_NONE WHERE CMM = 400 AND MMAQ = 120"), 1000, 1200)
+            ' 전체 소음커브생성 over the listed catalogues.
+            F.BT_SEARCH.PerformClick()
+            F.BT_SOUND_CAL_SAVE_ALL.PerformClick()
+            Assert.True(Scalar("SELECT COUNT(DISTINCT DBA) FROM AMCA_CATALOG_LWA_CURVE_T_NONE") > 2)
+        End Using
+    End Sub
+
+    ' Runs ACT while a timer presses the default button (Yes, OK) of any message box.
+    Private Shared Sub Answering(ByVal ACT As Action)
+        Dim T As New Timer With {.Interval = 200}
+        AddHandler T.Tick, Sub()
+                               For Each F As Form In Application.OpenForms
+                                   If F.Modal AndAlso F.AcceptButton IsNot Nothing Then F.AcceptButton.PerformClick() : Exit For
+                               Next
+                           End Sub
+        T.Start()
+        Try
+            ACT()
+        Finally
+            T.Dispose()
+        End Try
+    End Sub
+
+    ' Three grades, efficiency (%) against wheel diameter (mm).
+    Private Shared Sub SeedFeg()
+        For Each R As Object() In {New Object() {"FEG90", 100, 70}, New Object() {"FEG90", 2000, 85}, New Object() {"FEG85", 100, 65},
+                                   New Object() {"FEG85", 2000, 80}, New Object() {"FEG80", 100, 60}, New Object() {"FEG80", 2000, 75}}
+            TestDb.Sql("INSERT INTO QA_FEG_CURVE_T (FEG, DIA, EFF) VALUES (?, ?, ?)", R)
+        Next
+        QA_FEG_CURVE_REC = Nothing
+    End Sub
+
+    <Fact>
+    Public Sub FegManager_NewUpdateAllGradesDelete()
+        TestDb.Fresh()
+        SeedFeg()
+        Using F As New frm_AMCA_FEG_Manager
+            F.Show()
+            F.CUSTOMER.Text = "A사" : F.FAN_TYPE.Text = "AF" : F.SUCTION.Text = "SS" : F.MODEL_NAME.Text = "AF-5"
+            F.WHEEL_DIA.Text = "508" : F.PT_EFF.Text = "60" : F.FEG.Text = ""
+            Answering(Sub() F.btADD.PerformClick())
+            Assert.Equal(1.0, Scalar("SELECT COUNT(*) FROM QA_FEG_T"))
+            F.PT_EFF.Text = "70"
+            Answering(Sub() F.BT_UPDATE.PerformClick())
+            Assert.Equal(70.0, Scalar("SELECT PT_EFF FROM QA_FEG_T"))
+            ' Every row's grade: 70 % at 508 mm lies between the FEG90 and FEG85 lines.
+            Answering(Sub() F.BT_AUTOCAL.PerformClick())
+            Assert.Equal("FEG85", CStr(TestDb.Sql("SELECT FEG FROM QA_FEG_T")))
+            Answering(Sub() F.BTN_DELETE.PerformClick())
+            Assert.Equal(0.0, Scalar("SELECT COUNT(*) FROM QA_FEG_T"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TestReports_NewUpdateSearchDelete()
+        TestDb.Fresh()
+        Using F As New frm_QA_Test_Data_Manager
+            F.Show()
+            F.CONT_NO.Text = "C-1" : F.CUSTOMER.Text = "A사" : F.TDATE.Text = "2026-12-15" : F.REMARK.Text = "성능"
+            Answering(Sub() F.btADD.PerformClick())
+            Dim NO As String = Date.Now.ToString("yyyyMM") & "001"
+            Assert.Equal(NO, CStr(TestDb.Sql("SELECT TEST_NO FROM QA_TEST_DATA_T")))
+            F.REMARK.Text = "소음"
+            Answering(Sub() F.BT_UPDATE.PerformClick())
+            Assert.Equal("소음", CStr(TestDb.Sql("SELECT REMARK FROM QA_TEST_DATA_T")))
+            F.TB_CONT_검색.Text = "C-"
+            F.bt검색.PerformClick()
+            Assert.Equal(1, F.DataGridView.RowCount)
+            Answering(Sub() F.BTN_DELETE.PerformClick())
+            Assert.Equal(0.0, Scalar("SELECT COUNT(*) FROM QA_TEST_DATA_T"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Rules_UnitsKpConversionFegSound()
+        ' Units: SI mmAq→Pa, CMM→m³/s, kW→W; "미국" in.wg, cfm, hp.
+        DATA_CONVERSION_SET("국내")
+        Assert.Equal(9.806657, AMCA_CONVERSION_UNIT.압력_변환)
+        Assert.Equal(1 / 60, AMCA_CONVERSION_UNIT.풍량_변환, 12)
+        DATA_CONVERSION_SET("미국")
+        Assert.Equal(248.36, AMCA_CONVERSION_UNIT.압력_변환)
+        Assert.Equal(745.7, AMCA_CONVERSION_UNIT.축동력_변환)
+
+        ' Kp and total efficiency of a saved curve point (300 CMM, 111 mmAq, 7 kW at 29.92 inHg).
+        TestDb.Fresh()
+        Using T As New frm_QA_AMCA_TEST_Data
+            T.Show()
+            NewTest(T)
+        End Using
+        Dim Q As Double = 5, PT As Double = 111 * 9.806657, H As Double = 7000, PG As Double = 29.9212524 * 3386.389
+        Dim X As Double = PT / (PT + PG), Z As Double = (0.4 / 1.4) * H / (Q * (PT + PG))
+        Dim KP As Double = Math.Log(1 + X) / X * Z / Math.Log(1 + Z)
+        Assert.Equal(KP, Scalar("SELECT KP FROM AMCA_CURVE_T WHERE 풍량 = 5"), 4)
+        Assert.Equal(Q * PT * KP / H, Scalar("SELECT ETAT FROM AMCA_CURVE_T WHERE 풍량 = 5"), 4)
+
+        ' Conversion to twice the speed at the test size: static pressure × 4, flow × 2 and total
+        ' pressure × 4 each with the Kp ratio; efficiency stays; sound rises.
+        Dim M As AMCA_MASTER = AMCA_MASTER_READ(CStr(TestDb.Sql("SELECT AMCA_NO FROM AMCA_TEST_MASTER_T")))
+        Dim PTS() As AMCA_Struct = Nothing, SOUND() As _AMCA_소음 = Nothing
+        AMCA_STRUCT_DATA_READ(M.AMCA_NO, PTS)
+        AMCA_STRUCT_SOUND_DATA_READ(M.AMCA_NO, SOUND)
+        Dim A As New AMCA_성능_CACULATION(M, M, 1000, 508, PTS, SOUND, 12)
+        Dim B As New AMCA_성능_CACULATION(M, M, 2000, 508, PTS, SOUND, 12)
+        Assert.Equal(4 * A.mmAq, B.mmAq, 6)
+        Assert.Equal(2 * A.CMM * (B.KP / B.Kpc) / (A.KP / A.Kpc), B.CMM, 6)
+        Assert.Equal(A.etat, B.etat, 2)
+        Assert.True(B.dB > A.dB + 10)
+
+        ' FEG: the first grade whose line the efficiency reaches at the diameter.
+        SeedFeg()
+        Assert.Equal("FEG90", FEG_CALCULATION(508, 80))
+        Assert.Equal("FEG85", FEG_CALCULATION(508, 70))
+        Assert.Equal("FEG50", FEG_CALCULATION(508, 40))
     End Sub
 End Class
