@@ -177,7 +177,9 @@ Namespace AutoCAD
             If App.Active Is Me Then App.Active = If(App.Documents.Count > 0, App.Documents.Item(App.Documents.Count - 1), Nothing)
         End Sub
 
+        ' Like AutoCAD, keeps the file written over as a .bak beside it.
         Private Sub Write(Target As String)
+            If File.Exists(Target) Then File.Copy(Target, Path.ChangeExtension(Target, ".bak"), True)
             Dim Text As New StringBuilder
             For Each Item As Entity In ModelSpace.Entities
                 Text.Append(Item.EntityName).Append(vbTab).Append(Escape(Item.Layer)).Append(vbTab).Append(Escape(Item.Text)).Append(vbTab) _
