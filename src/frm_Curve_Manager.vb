@@ -40,10 +40,13 @@ Public Class frm_Curve_Manager
         d_table.Columns.Add("풍량")
         d_table.Columns.Add("정압")
         d_table.Columns.Add("축동력")
-        ' The columns must exist before binding. LINE_INSERT then writes into the bound grid's
-        ' current row.
+        ' The columns must exist before binding. LINE_INSERT then writes into the new table row.
+        ' Under Mono a grid showing the new row fails AllCells sizing on binding and miscounts
+        ' the rows its table gains while bound, so the table changes with it off.
+        CurveDataGrid.AllowUserToAddRows = False
         CurveDataGrid.DataSource = d_table
         LINE_INSERT()
+        CurveDataGrid.AllowUserToAddRows = True
 
         _BezierPathPoints.Control(pbGraph).Pen(Pens.Yellow)
         _BezierSpline.Control(pbGraph).Pen(Pens.Yellow)
@@ -145,7 +148,9 @@ FILE_DATA_READ_ERR:
     End Sub
 
     Private Sub 붙여넣기ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 붙여넣기ToolStripMenuItem.Click
+        CurveDataGrid.AllowUserToAddRows = False
         PASTE_GRID_DATA(CurveDataGrid)
+        CurveDataGrid.AllowUserToAddRows = True
         BT_GRID_AUTO_Click(Nothing, Nothing)
     End Sub
 
@@ -575,7 +580,7 @@ LOC_UPDATEALL:
 
         Dim k As Integer
         For k = 0 To CurveDataGrid.Columns.Count - 1
-            CurveDataGrid.Item(k, CurveDataGrid.CurrentRow.Index).Value = "0"
+            d_tRow(k) = "0"
         Next
         CurveDataGrid.Update()
     End Sub
@@ -600,6 +605,7 @@ LOC_UPDATEALL:
         Next
         CurveDataGrid.Update()
         MAX_PT = _SupportPoints.Count
+        CurveDataGrid.AllowUserToAddRows = False
         For ROWS_CNT = 0 To MAX_PT - 1
             LINE_INSERT()
             Application.DoEvents()
@@ -655,6 +661,7 @@ LOC_UPDATEALL:
             CurveDataGrid.Item(2, ROWS_CNT).Value = 축동력
             Application.DoEvents()
         Next
+        CurveDataGrid.AllowUserToAddRows = True
 
         DrawGraph_ALL()
     End Sub

@@ -72,9 +72,13 @@ Public Class frm_Curve_Manager_Log
     d_table.Columns.Add("정압")
     d_table.Columns.Add("축동력")
     d_table.Columns.Add("효율")
+    ' Under Mono a grid showing the new row fails AllCells sizing on binding and miscounts the rows
+    ' its table gains while bound, so the table changes with it off.
+    CurveDataGrid.AllowUserToAddRows = False
     CurveDataGrid.DataSource = d_table
     ' _SupportPoints is still empty here, so no rows are added yet.
     LINE_INSERT()
+    CurveDataGrid.AllowUserToAddRows = True
     _BezierPathPoints.Control(pbGraph).Pen(Pens.Yellow)
     _BezierSpline.Control(pbGraph).Pen(Pens.Yellow)
     _Polygon.Control(pbGraph).Pen(Pens.Yellow)
@@ -162,7 +166,11 @@ L0:
   End Sub
 
   Private Sub 붙여넣기ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles 붙여넣기ToolStripMenuItem.Click
+    CurveDataGrid.AllowUserToAddRows = False
+    ' The first pasted line goes into the first row, which an empty grid shows only as its new row.
+    If d_table.Rows.Count = 0 Then d_table.Rows.Add()
     PASTE_GRID_DATA(CurveDataGrid)
+    CurveDataGrid.AllowUserToAddRows = True
   End Sub
 
   Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
@@ -496,6 +504,7 @@ L0:
       Application.DoEvents()
 
       MAX_PT = _SupportPoints.Count
+      CurveDataGrid.AllowUserToAddRows = False
       ' LINE_INSERT adds one row per support point, filled from PRE_DATA row R, so the number of
       ' points cannot exceed the rows of PRE_DATA.
       LINE_INSERT()
@@ -515,6 +524,7 @@ L0:
         Application.DoEvents()
 
       Next
+      CurveDataGrid.AllowUserToAddRows = True
     End With
 
     DrawGraph_ALL()

@@ -183,7 +183,11 @@ Public Class frm_Fan_Curve_Manager
         DATA_TABLE.Clear()
         d_Adapter.Fill(DATA_TABLE)
 
+        ' Under Mono a grid showing the new row fails AllCells sizing on binding and miscounts the
+        ' rows its table gains while bound, so the tables change with it off.
+        DataGridView.AllowUserToAddRows = False
         DataGridView.DataSource = DATA_TABLE
+        DataGridView.AllowUserToAddRows = True
 
 
     End Sub
@@ -223,10 +227,12 @@ Public Class frm_Fan_Curve_Manager
         ' T_table is cleared and refilled rather than replaced, so CurveDataGrid stays bound to
         ' the same table object.
         T_table.Locale = CultureInfo.InvariantCulture
+        CurveDataGrid.AllowUserToAddRows = False
         T_table.Clear()
         d_Adapter.Fill(T_table)
 
         CurveDataGrid.DataSource = T_table
+        CurveDataGrid.AllowUserToAddRows = True
         Sort_NO(CurveDataGrid)
         DATA_DISPING = True
 
@@ -1017,6 +1023,7 @@ ERR_RTN:
             ClipTxt = ClipTxt.Replace(vbCr, "")
             LookStrs = ClipTxt.Split(vbLf)
 
+            CurveDataGrid.AllowUserToAddRows = False
             T_table.Clear()
             CurveDataGrid.Update()
             Application.DoEvents()
@@ -1063,6 +1070,7 @@ ERR_RTN:
 
         End If
 
+        CurveDataGrid.AllowUserToAddRows = True
         If CurveDataGrid.RowCount > 3 Then
 
             START_CMM.Text = CurveDataGrid.Item(0, CurveDataGrid.RowCount - 3).Value
@@ -1090,6 +1098,7 @@ ERR_RTN:
         Dim I As Integer
 
 
+        CurveDataGrid.AllowUserToAddRows = False
         T_table.Clear()
         CurveDataGrid.Update()
         Application.DoEvents()
@@ -1114,6 +1123,7 @@ ERR_RTN:
             Application.DoEvents()
 
         Next
+        CurveDataGrid.AllowUserToAddRows = True
         ' CURVE_FIRST is True only for this draw, so Data_Make rereads the rebuilt grid; later
         ' redraws go back to the support points.
         CURVE_FIRST = True

@@ -4,6 +4,17 @@ Imports System.Reflection
 ' Windows raises them, so the forms' Handles and AddHandler wiring run. Message boxes are
 ' answered with their default button.
 Public Class CurveTests
+    Implements IDisposable
+
+    ' The screens read the grid-line tables once into module arrays (GRID_LINE_정압 Nothing means
+    ' unread); each test reads its own database's and leaves them unread for the next.
+    Public Sub New()
+        GRID_LINE_정압 = Nothing
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        GRID_LINE_정압 = Nothing
+    End Sub
 
     Private Shared Sub Sql(ByVal SQL_TEXT As String, ParamArray VALUES() As Object)
         TestDb.Sql(SQL_TEXT, VALUES)
@@ -57,16 +68,15 @@ Public Class CurveTests
         End Try
     End Sub
 
-    Private Shared Sub AddRows(ByVal GRID As DataGridView, ByVal ROWS As Double(,))
-        Dim TABLE As DataTable = GRID.DataSource
-        TABLE.Rows.Clear()
+    ' Copies the rows as a spreadsheet does (tab-separated lines) for the grid's 붙여넣기 item.
+    Private Shared Sub Copy(ByVal ROWS As Double(,))
+        Dim TEXT As String = ""
         For R As Integer = 0 To ROWS.GetUpperBound(0)
-            Dim ROW As DataRow = TABLE.NewRow()
             For C As Integer = 0 To ROWS.GetUpperBound(1)
-                ROW(C) = ROWS(R, C)
+                TEXT &= ROWS(R, C) & IIf(C < ROWS.GetUpperBound(1), vbTab, vbCrLf)
             Next
-            TABLE.Rows.Add(ROW)
         Next
+        Clipboard.SetText(TEXT)
     End Sub
 
     <Fact>
@@ -75,8 +85,8 @@ Public Class CurveTests
         Answering(Sub()
             Using F As New frm_Curve_Manager
                 F.Show()
-                AddRows(F.CurveDataGrid, {{20, 80, 5}, {40, 85, 8}, {60, 75, 10}, {80, 50, 11}})
-                F.BT_GRAPH.PerformClick()
+                Copy({{20, 80, 5}, {40, 85, 8}, {60, 75, 10}, {80, 50, 11}})
+                F.붙여넣기ToolStripMenuItem.PerformClick()
                 Assert.Equal(4, Points(F).Count)
                 Assert.Equal(New PointF(40, 85), Points(F)(1).LogicalPT)
 
@@ -102,7 +112,8 @@ Public Class CurveTests
         Answering(Sub()
             Using F As New frm_Curve_Manager_Log
                 F.Show()
-                AddRows(F.CurveDataGrid, {{1000, 450, 0, 0}, {2000, 500, 0, 0}, {4000, 420, 0, 0}})
+                Copy({{1000, 450, 0, 0}, {2000, 500, 0, 0}, {4000, 420, 0, 0}})
+                F.붙여넣기ToolStripMenuItem.PerformClick()
                 F.BT_GRAPH.PerformClick()
                 Assert.Equal(3, Points(F).Count)
                 ' The log scale from MMAQ_START (80) read back from the point.
