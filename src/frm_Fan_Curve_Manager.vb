@@ -183,11 +183,7 @@ Public Class frm_Fan_Curve_Manager
         DATA_TABLE.Clear()
         d_Adapter.Fill(DATA_TABLE)
 
-        ' Under Mono a grid showing the new row fails AllCells sizing on binding and miscounts the
-        ' rows its table gains while bound, so the tables change with it off.
-        DataGridView.AllowUserToAddRows = False
         DataGridView.DataSource = DATA_TABLE
-        DataGridView.AllowUserToAddRows = True
 
 
     End Sub
@@ -227,6 +223,8 @@ Public Class frm_Fan_Curve_Manager
         ' T_table is cleared and refilled rather than replaced, so CurveDataGrid stays bound to
         ' the same table object.
         T_table.Locale = CultureInfo.InvariantCulture
+        ' Under Mono a grid showing the new row fails AllCells sizing on binding and miscounts the
+        ' rows its table gains while bound, so the table changes with it off.
         CurveDataGrid.AllowUserToAddRows = False
         T_table.Clear()
         d_Adapter.Fill(T_table)
