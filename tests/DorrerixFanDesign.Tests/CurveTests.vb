@@ -16,10 +16,6 @@ Public Class CurveTests
         GRID_LINE_정압 = Nothing
     End Sub
 
-    Private Shared Sub Sql(ByVal SQL_TEXT As String, ParamArray VALUES() As Object)
-        TestDb.Sql(SQL_TEXT, VALUES)
-    End Sub
-
     Private Shared Function Scalar(ByVal SQL_TEXT As String) As Double
         Return CDbl(TestDb.Sql(SQL_TEXT))
     End Function
@@ -140,12 +136,12 @@ Public Class CurveTests
     End Sub
 
     Private Shared Sub SeedFanType()
-        Sql("INSERT INTO FAN_DATA_MENU_INFO_T (DISP_SEQ, FAN_DEFINE_NO, FanName, FanDName, USE_OK) VALUES (1, 7, 'SIROCCO', 'SS', 1)")
-        Sql("INSERT INTO FAN_DATA_DEFINE_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, SEARCHRPM, WING_DIA, OUT_LET_X, OUT_LET_Y, START_CMM, END_CMM) VALUES (7, 2, 0, 1000, 400, 300, 200, 0, 0)")
-        Sql("INSERT INTO FAN_DATA_DEFINE_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, SEARCHRPM, WING_DIA, OUT_LET_X, OUT_LET_Y, START_CMM, END_CMM) VALUES (7, 3, 0, 1200, 600, 450, 300, 0, 0)")
+        TestDb.Sql("INSERT INTO FAN_DATA_MENU_INFO_T (DISP_SEQ, FAN_DEFINE_NO, FanName, FanDName, USE_OK) VALUES (1, 7, 'SIROCCO', 'SS', 1)")
+        TestDb.Sql("INSERT INTO FAN_DATA_DEFINE_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, SEARCHRPM, WING_DIA, OUT_LET_X, OUT_LET_Y, START_CMM, END_CMM) VALUES (7, 2, 0, 1000, 400, 300, 200, 0, 0)")
+        TestDb.Sql("INSERT INTO FAN_DATA_DEFINE_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, SEARCHRPM, WING_DIA, OUT_LET_X, OUT_LET_Y, START_CMM, END_CMM) VALUES (7, 3, 0, 1200, 600, 450, 300, 0, 0)")
         For Each R As Double() In {New Double() {100, 80, 3, 70}, New Double() {200, 85, 4.5, 72}, New Double() {300, 78, 5.8, 74},
                                    New Double() {400, 60, 6.6, 76}, New Double() {500, 35, 7, 78}}
-            Sql("INSERT INTO FAN_PER_CURVE_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, CMM, MMAQ, BKW, DBA) VALUES (7, 2, 0, ?, ?, ?, ?)", R(0), R(1), R(2), R(3))
+            TestDb.Sql("INSERT INTO FAN_PER_CURVE_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, CMM, MMAQ, BKW, DBA) VALUES (7, 2, 0, ?, ?, ?, ?)", R(0), R(1), R(2), R(3))
         Next
         _FAN_INFO_REC_INIT()
     End Sub
@@ -237,10 +233,10 @@ Public Class CurveTests
     <Fact>
     Public Sub CurveCompare_TestCurveDrawnListedAndClicked_ShowsItsValues()
         TestDb.Fresh()
-        Sql("INSERT INTO Test_Project (Project_No, Fan_00, Fan_04) VALUES ('T-001', 'SS-2', '1000')")
+        TestDb.Sql("INSERT INTO Test_Project (Project_No, Fan_00, Fan_04) VALUES ('T-001', 'SS-2', '1000')")
         For Each R As Double() In {New Double() {100, 80, 84, 3}, New Double() {200, 85, 92, 4.5}, New Double() {300, 78, 88, 5.8},
                                    New Double() {400, 60, 75, 6.6}, New Double() {500, 35, 58, 7}}
-            Sql("INSERT INTO Test_CURVE (Project_No, 풍량, 정압, 전압, 축동력) VALUES ('T-001', ?, ?, ?, ?)", R(0), R(1), R(2), R(3))
+            TestDb.Sql("INSERT INTO Test_CURVE (Project_No, 풍량, 정압, 전압, 축동력) VALUES ('T-001', ?, ?, ?, ?)", R(0), R(1), R(2), R(3))
         Next
         Answering(Sub()
             Using F As New frm_CurveManager
