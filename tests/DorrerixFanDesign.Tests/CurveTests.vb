@@ -265,8 +265,10 @@ Public Class CurveTests
                 Assert.Contains("풍량  : " & Format((X - 120) / Field(F, "ScaleX"), "#,##0.##"), F.ToolTip1.GetToolTip(F.pbGraph))
                 Assert.Matches("1 TEST 정압:112\.[2-4]", F.ToolTip1.GetToolTip(F.pbGraph))
 
-                F.DrawGraph_ALL(True)
+                ' Excel output: the sheet gets the points and the 850 × 600 print graph.
+                F.BT_EXCELL.PerformClick()
                 Assert.Equal(New Size(850, 600), F.pbGraph_PRINT.BackgroundImage.Size)
+                Assert.Equal("커브변환데이타", COMMON_ExcelApp.ActiveSheet.Range("A1").Value)
             End Using
                   End Sub)
     End Sub
