@@ -670,7 +670,7 @@ BT_DELETE_Click_Err:
                 BEARING = STD_DWG_NAME.Substring(8, 2)
             End If
 
-            If STD_DWG_NAME.Length >= 12 Then
+            If STD_DWG_NAME.Length >= 14 Then
                 MOTOR_BASE = STD_DWG_NAME.Substring(10, 4)
             End If
 

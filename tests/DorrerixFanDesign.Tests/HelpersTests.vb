@@ -62,7 +62,7 @@ Public Class HelpersTests
         TestDb.Fresh()
         Dim ROOT As String = TempDir()
         Dim FTP = FtpServer(ROOT)
-        Dim FORM As New Form
+        Dim FORM As New Form, OLD_PATH As String = App_Path
         Try
             App_Path = TempDir()
             Dim SRC As String = Path.Combine(TempDir(), "견적 도면.txt")
@@ -87,7 +87,29 @@ Public Class HelpersTests
             BOX.Text = "ABCD123"
             Assert.Equal(0, UP.LB_첨부화일.Items.Count)
         Finally
+            App_Path = OLD_PATH
             FORM.Close()
+            Stop_(FTP)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StandardDrawingForOutsideUser_IsFetchedOnlyWhenTheServerHasIt()
+        TestDb.Fresh()
+        USER_REC.USER_GUBUN = _사용자구분.일반사용자
+        Dim ROOT As String = TempDir()
+        Dim FTP = FtpServer(ROOT)
+        Try
+            _MAIN_FORM_TABLE_T_REC.STD_DWG_NAME = "TABA0560BB0000FW"
+            Dim TARGET As String = Path.Combine(TempDir(), "auto.DWG")
+            Assert.Equal("태일송풍기 서버에 표준도면이 없습니다.", MAKE_STD_DWG_DIRECT(TARGET))
+            Assert.False(File.Exists(TARGET))
+
+            Directory.CreateDirectory(Path.Combine(ROOT, "DORRERIX_FAN/STD_DWG"))
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "STD_DWG", "APPROVAL.DWG"), Path.Combine(ROOT, "DORRERIX_FAN/STD_DWG/TABA0560BB0000FW.ZIP"))
+            MAKE_STD_DWG_DIRECT(TARGET)
+            Assert.True(File.Exists(TARGET))
+        Finally
             Stop_(FTP)
         End Try
     End Sub
