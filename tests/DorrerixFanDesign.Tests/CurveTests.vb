@@ -194,13 +194,20 @@ Public Class CurveTests
     End Sub
 
     <Fact>
-    Public Sub FanCurve_RpmGraph_ScalesByFanLaws()
+    Public Sub FanCurve_CopyPasteAndRpmGraph_KeepRowsAndScaleByFanLaws()
         TestDb.Fresh()
         SeedFanType()
         Answering(Sub()
             Using F As New frm_Fan_Curve_Manager
                 F.Show()
                 Application.DoEvents()
+                ' 복사하기 then 붙여넣기 gives the same rows back and redraws them.
+                F.복사하기ToolStripMenuItem.PerformClick()
+                F.CurveDataGrid.Item(1, 2).Value = 1
+                F.ToolStripMenuItem1.PerformClick()
+                Assert.Equal(78, CDbl(F.CurveDataGrid.Item(1, 2).Value))
+                Assert.Equal(5, Points(F).Count)
+
                 F.TB_RPMTEST.Text = "2000"
                 F.Button2.PerformClick()
                 Assert.Equal(New PointF(200, 320), Points(F)(0).LogicalPT)
