@@ -1197,6 +1197,8 @@ ERR_RTN:
     End Sub
 
     Private Sub DataGridView_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridView.SelectionChanged
+        ' Under Mono the grid also raises this while the closing form disposes it.
+        If Disposing Then Exit Sub
         CURVE_FIRST = True
         loadINIT = False
         loadINIT = True

@@ -47,13 +47,13 @@ Public Class CurveTests
         Mouse(C, "MouseUp", MouseButtons.Left, New PointF(P.X + DX, P.Y + DY))
     End Sub
 
-    ' Runs ACT while a timer presses the default button of any message box (under Mono, disposing a
-    ' form's grid raises its SelectionChanged, whose redraw on the half-disposed form reports errors).
-    Private Shared Sub Answering(ByVal ACT As Action)
+    ' Runs ACT while a timer presses the default button of any message box; returns how many it met.
+    Private Shared Function Answering(ByVal ACT As Action) As Integer
         Dim T As New Timer With {.Interval = 200}
+        Dim BOXES As Integer = 0
         AddHandler T.Tick, Sub()
                                For Each F As Form In Application.OpenForms
-                                   If F.Modal AndAlso F.AcceptButton IsNot Nothing Then F.AcceptButton.PerformClick() : Exit For
+                                   If F.Modal AndAlso F.AcceptButton IsNot Nothing Then BOXES += 1 : F.AcceptButton.PerformClick() : Exit For
                                Next
                            End Sub
         T.Start()
@@ -62,7 +62,8 @@ Public Class CurveTests
         Finally
             T.Dispose()
         End Try
-    End Sub
+        Return BOXES
+    End Function
 
     ' Copies the rows as a spreadsheet does (tab-separated lines) for the grid's 붙여넣기 item.
     Private Shared Sub Copy(ByVal ROWS As Double(,))
@@ -191,6 +192,19 @@ Public Class CurveTests
                 Assert.InRange(CDbl(F.CurveDataGrid.Item(0, 2).Value), 300, 400)
             End Using
                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FanCurve_WindowClosed_ShowsNoMessage()
+        TestDb.Fresh()
+        SeedFanType()
+        Assert.Equal(0, Answering(Sub()
+                                      Dim F As New frm_Fan_Curve_Manager
+                                      F.Show()
+                                      Application.DoEvents()
+                                      F.Close()
+                                      Application.DoEvents()
+                                  End Sub))
     End Sub
 
     <Fact>
