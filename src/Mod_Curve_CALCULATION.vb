@@ -2805,7 +2805,8 @@ SUB_ERR_:
     End Function
 
     ''' <summary>
-    ''' Draws a catalogue chart into PB's BackgroundImage (sized as PB_SIZE, or PB when Nothing):
+    ''' Draws a catalogue chart into PB's BackgroundImage (sized as PB_SIZE, or PB when Nothing;
+    ''' PRINT_W × PRINT_H while PRINT_NOW, on graphic_Print at PRINT_X, PRINT_Y when that is set):
     ''' DrawGraph_Array_Grid's frame and scales, then for every RPM of G_LIST_RPM the pressure line
     ''' (total with PT_DRAWING, else static) in the MMAQ colour and the power line in the KW colour
     ''' between the use-range points 풍량시작_PT and 풍량종료_PT, the two use-range lines through
@@ -2832,9 +2833,10 @@ SUB_ERR_:
             AMCA_소음_ = AMCA_MASTER_READ(AMCA_소음_NO)
         End If
 
-        Dim BMP As New Bitmap(Math.Max(PB_SIZE.Width, 1), Math.Max(PB_SIZE.Height, 1))
-        Dim graphic As Graphics = Graphics.FromImage(BMP)
-        graphic.Clear(Color.White)
+        ' Printing draws PRINT_W × PRINT_H, on the page (graphic_Print) when one is given.
+        Dim BMP As New Bitmap(Math.Max(If(PRINT_NOW And PRINT_W > 0, PRINT_W, PB_SIZE.Width), 1), Math.Max(If(PRINT_NOW And PRINT_H > 0, PRINT_H, PB_SIZE.Height), 1))
+        Dim graphic As Graphics = If(PRINT_NOW AndAlso graphic_Print IsNot Nothing, graphic_Print, Graphics.FromImage(BMP))
+        If graphic IsNot graphic_Print Then graphic.Clear(Color.White)
         Call AMCA_AXIS_SET(CAT_REC, MIN_MAX_AMCA_REC, BMP.Width, BMP.Height)
         Call DrawGraph_Array_Grid(MIN_MAX_AMCA_REC, graphic, PT_DRAWING, MMAQ_UNIT, AIR_VOLUME_UNIT, CATALOG)
         graphic.SetClip(New RectangleF(MIN_MAX_AMCA_REC.GX + IIf(PRINT_NOW, PRINT_X, 0), MIN_MAX_AMCA_REC.MARGINE_UP + IIf(PRINT_NOW, PRINT_Y, 0),
@@ -2934,10 +2936,13 @@ SUB_ERR_:
                 Call ARRAY_LINE(New Pen(Color.Red, 2), PTS)
             End If
             Dim R As Single = IIf(SELECTED, 6, 4)
-            graphic.FillEllipse(Brushes.Red, P0.X - R, P0.Y - R, 2 * R, 2 * R)
+            graphic.FillEllipse(Brushes.Red, P0.X - R + IIf(PRINT_NOW, PRINT_X, 0), P0.Y - R + IIf(PRINT_NOW, PRINT_Y, 0), 2 * R, 2 * R)
         End If
-        graphic.Dispose()
-        PB.BackgroundImage = BMP
+        graphic.ResetClip()
+        If graphic IsNot graphic_Print Then
+            graphic.Dispose()
+            PB.BackgroundImage = BMP
+        End If
 SUB_ERR_:
         If Err.Number <> 0 Then
             Call MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", "그래프 Drawing Error")
