@@ -104,8 +104,19 @@ Public Class QaTests
         End Using
     End Sub
 
+    ' Rows as the clipboard holds them from a sheet: tab-separated, one line a row.
+    Private Shared Function Sheet(ByVal ROWS As Double(,)) As String
+        Dim S As String = ""
+        For R As Integer = 0 To ROWS.GetUpperBound(0)
+            For C As Integer = 0 To ROWS.GetUpperBound(1)
+                S &= ROWS(R, C) & IIf(C = ROWS.GetUpperBound(1), vbCrLf, vbTab)
+            Next
+        Next
+        Return S
+    End Function
+
     <Fact>
-    Public Sub AmcaTest_AutoCalculationAndUnitHelpers()
+    Public Sub AmcaTest_PasteRowsAutoCalculationAndUnitHelpers()
         TestDb.Fresh()
         For Each G As Object() In {New Object() {"풍량", 700, 7, 100}, New Object() {"정압", 160, 8, 20}, New Object() {"축동력", 12, 6, 2}, New Object() {"풍량_그래프", 1000, 10, 100}}
             TestDb.Sql("INSERT INTO GRAPH_GRID_LINE_DEFINE_T (GUBUN, MAX_VALUE, LINE_CNT, LINE_VALUE) VALUES (?, ?, ?, ?)", G)
@@ -116,11 +127,16 @@ Public Class QaTests
             Assert.Equal(0.074913564, Val(F.TBrho.Text), 9)
             Assert.Equal(29.9212524, Val(F.TBPb.Text), 6)
             Assert.Equal(20.0, Val(F.TBInletArea_dia_inch.Text))
-            AddRows(F.AMCA_TEST_PERFORMANCE_T, {{1, 121, 1, 120, 100, 4, 1, 49, 49}, {2, 118, 3, 115, 200, 5.5, 1, 70, 68},
-                    {3, 111, 6, 105, 300, 7, 1, 78, 74}, {4, 100, 10, 90, 400, 8.2, 1, 80, 72},
-                    {5, 86, 16, 70, 500, 9, 1, 78, 64}, {6, 68, 23, 45, 600, 9.4, 1, 71, 47}})
             F.TB풍량사용구간시작.Text = "200" : F.TB풍량사용구간종료.Text = "500"
-            F.BT_AUTO_CAL.PerformClick()
+            ' 붙여넣기 of the performance rows runs the auto calculation.
+            Clipboard.SetText(Sheet({{1, 121, 1, 120, 100, 4, 1, 49, 49}, {2, 118, 3, 115, 200, 5.5, 1, 70, 68},
+                    {3, 111, 6, 105, 300, 7, 1, 78, 74}, {4, 100, 10, 90, 400, 8.2, 1, 80, 72},
+                    {5, 86, 16, 70, 500, 9, 1, 78, 64}, {6, 68, 23, 45, 600, 9.4, 1, 71, 47}}))
+            F.ToolStripMenuItem2.PerformClick()
+            Assert.Equal(6, F.AMCA_TEST_PERFORMANCE_T.RowCount - 1)
+            Clipboard.SetText(Sheet({{1, 80, 82, 84, 83, 80, 76, 70, 62, 100, 120, 0}, {2, 81, 83, 85, 84, 81, 77, 71, 63, 300, 105, 0}}))
+            F.ToolStripMenuItem1.PerformClick()
+            Assert.Equal(2, F.AMCA_TEST_SOUND_T.RowCount - 1)
             ' The peak of the efficiency curve, near 400 CMM, and the five flows around it; the scales
             ' from the first grid lines above the maxima.
             Assert.InRange(Val(F.TB최고효율.Text), 80, 81)
