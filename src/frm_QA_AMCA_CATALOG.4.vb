@@ -96,12 +96,13 @@ ERROR_Renamed:
     ''' <summary>
     ''' Checks the inputs, takes the form into _AMCA_CAT_T_REC and MIN_MAX_AMCA_REC (RPM list, axes,
     ''' margins) and shows in the MIN/MAX boxes what the lowest and highest RPM reach in the use
-    ''' range; MSG_ also reports it in a message. False when the inputs or the test data are missing.
+    ''' range; MSG_ also reports it in a message. False when the inputs, the test data or the wheel
+    ''' diameter are missing.
     ''' </summary>
     Function MIN_MAX_CALCULATION(ByVal MSG_ As Boolean) As Boolean
         On Error GoTo ERROR_Renamed
         MIN_MAX_CALCULATION = False
-        If INPUT_CHEK("MIN_MAX_CALCULATION") = False Or _AMCA_CURVE_ARRAY Is Nothing Then Exit Function
+        If INPUT_CHEK("MIN_MAX_CALCULATION") = False Or _AMCA_CURVE_ARRAY Is Nothing Or Val(TB_WHEEL_DIA.Text) <= 0 Then Exit Function
         SAVE_DATA()
         Call AMCA_AXIS_SET(_AMCA_CAT_T_REC, MIN_MAX_AMCA_REC, pbGraph_VIEW.Width, pbGraph_VIEW.Height)
         Dim MIN_MAX As Double()() = AMCA_MIN_MAX(AMCA_성능, AMCA_소음, MIN_MAX_AMCA_REC.LIST_RPM, Val(TB_WHEEL_DIA.Text), _AMCA_CURVE_ARRAY, _AMCA_소음_ARRAY, False, TB_풍량시작_PT.Text, TB_풍량종료_PT.Text)
