@@ -261,6 +261,16 @@ Public Class QaTests
             ' The performance table (hidden group) by the fan laws: 400 CMM at 120 mmAq total.
             F.MAKE_GRID_CMM_MMAQ(True)
             Assert.InRange(Scalar("SELECT RPM FROM AMCA_CATALOG_CHART_T_NONE WHERE CMM = 400 AND MMAQ = 120"), 1000, 1200)
+            ' 출력 into the template workbook: at 800 rpm the flow 200 CMM listed for 1000 rpm gives 160.
+            App_Path = IO.Path.Combine(IO.Path.GetTempPath(), "qa_" & Guid.NewGuid().ToString("N"))
+            IO.Directory.CreateDirectory(App_Path & "/DOC")
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DOC/CATALOG-비AMCA.xlsx"), App_Path & "/DOC/CATALOG-비AMCA.xlsx")
+            F.TB_G_LIST_EFF_PT.Text = "200,300,400,450,500"
+            F.CB_PRINT_OPTION.SelectedIndex = 0
+            F.BT_PRINT.PerformClick()
+            Dim SAVED() As String = IO.File.ReadAllLines(App_Path & "/DOC/카다로그/" & Date.Now.ToString("yyyyMMdd") & "/" & Date.Now.ToString("yyyyMMdd") & "-0001.xlsx")
+            Assert.Contains("AF-5" & vbTab & "K53" & vbTab & "800", SAVED)
+            Assert.Contains("AF-5" & vbTab & "W53" & vbTab & "160", SAVED)
             ' 전체 소음커브생성 over the listed catalogues.
             F.BT_SEARCH.PerformClick()
             F.BT_SOUND_CAL_SAVE_ALL.PerformClick()
@@ -374,5 +384,24 @@ Public Class QaTests
         Assert.Equal("FEG90", FEG_CALCULATION(508, 80))
         Assert.Equal("FEG85", FEG_CALCULATION(508, 70))
         Assert.Equal("FEG50", FEG_CALCULATION(508, 40))
+    End Sub
+
+    <Fact>
+    Public Sub AmcaCatalog_PrintToWorkbook()
+        Using F As frm_QA_AMCA_CATALOG = NewCatalog()
+            App_Path = IO.Path.Combine(IO.Path.GetTempPath(), "qa_" & Guid.NewGuid().ToString("N"))
+            IO.Directory.CreateDirectory(App_Path & "/DOC")
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DOC/CATALOG-AMCA.xlsx"), App_Path & "/DOC/CATALOG-AMCA.xlsx")
+            F.CB_PRINT_OPTION.SelectedIndex = 0
+            F.BT_PRINT.PerformClick()
+            ' The sheet of the shown catalogue: its model, and the table at six speeds over the RPM list
+            ' (800 to 1400 by fifths), search point 6 (200 CMM at 1000 rpm) first.
+            Dim BOOK As String = App_Path & "/DOC/카다로그/" & Date.Now.ToString("yyyyMMdd") & "/" & Date.Now.ToString("yyyyMMdd") & "-0001.xlsx"
+            Dim SAVED() As String = IO.File.ReadAllLines(BOOK)
+            Assert.Contains("AF-5" & vbTab & "AE4" & vbTab & "AF-5", SAVED)
+            Assert.Contains("AF-5" & vbTab & "K53" & vbTab & "800", SAVED)
+            Assert.Contains("AF-5" & vbTab & "W53" & vbTab & "159.8", SAVED)
+            Assert.Contains("AF-5" & vbTab & "BE53" & vbTab & "1160", SAVED)
+        End Using
     End Sub
 End Class
