@@ -2811,8 +2811,8 @@ SUB_ERR_:
     ''' (total with PT_DRAWING, else static) in the MMAQ colour and the power line in the KW colour
     ''' between the use-range points 풍량시작_PT and 풍량종료_PT, the two use-range lines through
     ''' those points, the efficiency lines through the points G_LIST_EFF_PT lists (test point
-    ''' numbers; flows of the base curve without AMCA test), the dB(A) curves of DB_CURVE_, and the
-    ''' operating point (OPER_CMM, OPER_MMAQ) with its RPM line when OPER_POINT is set and the flow
+    ''' numbers; flows of the base curve SplineData without an AMCA test, NONE_AMCA or no
+    ''' CURVE_ARRAY), the dB(A) curves of DB_CURVE_, and the operating point (OPER_CMM, OPER_MMAQ) with its RPM line when OPER_POINT is set and the flow
     ''' is given. Colours come from COLOR_COMBO (MMAQ, KW, DBA, USE_RANGE, EFF) or the record.
     ''' With 카다로그_DWG_ every line also goes to the drawing.
     ''' </summary>
@@ -2826,7 +2826,8 @@ SUB_ERR_:
         Dim I As Integer, J As Integer, K As Integer
         Dim AMCA_성능_ As AMCA_MASTER, AMCA_소음_ As AMCA_MASTER
         If PB_SIZE Is Nothing Then PB_SIZE = PB
-        If Not NONE_AMCA And CURVE_ARRAY Is Nothing Then Exit Sub
+        ' Without an AMCA test the fan's base curve (GetBaseSPLINE) is drawn.
+        If CURVE_ARRAY Is Nothing Then NONE_AMCA = True
         If NONE_AMCA And SplineData Is Nothing Then Exit Sub
         If Not NONE_AMCA Then
             AMCA_성능_ = AMCA_MASTER_READ(AMCA_성능_NO)
