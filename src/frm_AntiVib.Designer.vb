@@ -389,6 +389,7 @@ Partial Class frm_MA_방진계산서
         Me.ISOL_QTY.Size = New System.Drawing.Size(80, 21)
         Me.ISOL_QTY.TabIndex = 9
         Me.ISOL_QTY.Tag = "5"
+        Me.ISOL_QTY.Text = "4"
         Me.ISOL_QTY.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         '_Label5_0
@@ -864,7 +865,7 @@ Partial Class frm_MA_방진계산서
         Me._Label1_6.Name = "_Label1_6"
         Me._Label1_6.Size = New System.Drawing.Size(246, 23)
         Me._Label1_6.TabIndex = 37
-        Me._Label1_6.Text = "Isolator Model & Q'ty (Motor축)"
+        Me._Label1_6.Text = "Isolator Model && Q'ty (Motor축)"
         Me._Label1_6.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         '_Label2_6
@@ -942,7 +943,7 @@ Partial Class frm_MA_방진계산서
         Me._Label1_7.Name = "_Label1_7"
         Me._Label1_7.Size = New System.Drawing.Size(246, 23)
         Me._Label1_7.TabIndex = 46
-        Me._Label1_7.Text = "Isolator Model & Q'ty (Fan축)"
+        Me._Label1_7.Text = "Isolator Model && Q'ty (Fan축)"
         Me._Label1_7.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         '_Label2_7
@@ -1325,7 +1326,7 @@ Partial Class frm_MA_방진계산서
         '
         Me.PrintPreviewDialog1.AutoScrollMargin = New System.Drawing.Size(0, 0)
         Me.PrintPreviewDialog1.AutoScrollMinSize = New System.Drawing.Size(0, 0)
-        Me.PrintPreviewDialog1.ClientSize = New System.Drawing.Size(400, 300)
+        Me.PrintPreviewDialog1.ClientSize = New System.Drawing.Size(700, 900)
         Me.PrintPreviewDialog1.Enabled = True
         Me.PrintPreviewDialog1.Name = "PrintPreviewDialog1"
         Me.PrintPreviewDialog1.Visible = False
@@ -1339,8 +1340,8 @@ Partial Class frm_MA_방진계산서
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(700, 602)
-        Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.Panel3)
+        Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.Panel2)
         Me.Font = New System.Drawing.Font("굴림", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
