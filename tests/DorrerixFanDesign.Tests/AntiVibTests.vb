@@ -62,4 +62,30 @@ Public Class AntiVibTests
         Assert.Equal("25.00", F.lbl_d.Text)
         F.Close()
     End Sub
+
+    <Fact>
+    Public Sub Excel_export_writes_the_figures_into_a_copy_of_the_template()
+        Dim F As frm_MA_방진계산서 = OpenSheet()
+        ' The unit lists the design screen loads, which the sheet's head reads.
+        For Each N As String In {"CMM_UNIT_UNIT", "CMM_UNIT", "PRESS_UNIT_UNIT", "PRESS_UNIT"}
+            Sql("INSERT INTO SYSTEM_DEF_DESIGN_T (TABLE_NAME, C_NAME, SEQ_NO, VALUE_00, VALUE_01) VALUES ('FAN_PRJ_DESIGN_T', ?, 1, 'CMM', '')", "DESIGN_OPER_AIR_" & N)
+        Next
+        _AHU_DEF_DESIGN_T_RECORD_INIT()
+        Dim EXE As String = App_EXE_Path
+        App_EXE_Path = IO.Path.Combine(IO.Path.GetTempPath(), "antivib_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(App_EXE_Path & "/DOC")
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DOC/DATA_SHEET_VIVRATION.XLS"), App_EXE_Path & "/DOC/DATA_SHEET_VIVRATION.XLS")
+        Try
+            ' The closing message box is answered by the curve tests' helper.
+            GetType(CurveTests).GetMethod("Answering", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, New Object() {New Action(AddressOf F.엑셀출력ToolStripMenuItem.PerformClick)})
+            Dim CELLS As String = IO.File.ReadAllText(IO.Directory.GetFiles(App_EXE_Path & "/WORK", "DATA_SHEET_VIVRATION_*_0001.xls", IO.SearchOption.AllDirectories)(0))
+            For Each C As String In {"C13" & vbTab & "ACME", "H13" & vbTab & "스프링마운트", "H24" & vbTab & "900", "J28" & vbTab & "SM - SM-300 (2 EA)", "H30" & vbTab & "18.75", "H35" & vbTab & "29.31"}
+                Assert.Contains("방진계산서" & vbTab & C, CELLS)
+            Next
+        Finally
+            IO.Directory.Delete(App_EXE_Path, True)
+            App_EXE_Path = EXE
+            F.Close()
+        End Try
+    End Sub
 End Class
