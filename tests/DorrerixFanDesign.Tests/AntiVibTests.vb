@@ -2,15 +2,6 @@
 ' _MAIN_FORM_TABLE_T_REC, the selected fan in SearchData, isolators in FAN_ISOLATION_T.
 Public Class AntiVibTests
 
-    Private Shared Sub Sql(ByVal SQL_TEXT As String, ParamArray VALUES() As Object)
-        Dim CMD As Object = SQL_CON().CreateCommand()
-        CMD.CommandText = SQL_TEXT
-        For Each V As Object In VALUES
-            CMD.Parameters.AddWithValue("?", V)
-        Next
-        CMD.ExecuteNonQuery()
-    End Sub
-
     ' Fan 300 + driver 200 kg, fan 1200 rpm on a 1750 rpm motor; the sheet is opened, the
     ' spring-mount type chosen and a 100 kg base entered.
     Private Shared Function OpenSheet() As frm_MA_방진계산서
