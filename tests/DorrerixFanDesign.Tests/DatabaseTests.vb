@@ -5,23 +5,23 @@ Public Class DatabaseTests
     <Fact>
     Public Sub Login_ReadsItsUserWithoutCase_AndGivesTheScreensMessages()
         TestDb.Fresh()
-        TestDb.Sql("INSERT INTO SYSTEM_USER_T (USER_ID, COMPANY, PASSWORD, USER_NAME, USE_FLAG, JOB_GUBUN, DB_USER, DB_ESTIMATE) VALUES ('kim', '태일송풍기', 'secret', '김철수', 1, 1, 1, 0)")
+        TestDb.Sql("INSERT INTO SYSTEM_USER_T (USER_ID, COMPANY, PASSWORD, USER_NAME, USE_FLAG, JOB_GUBUN, DB_USER, DB_ESTIMATE) VALUES ('admin', '태일송풍기', 'secret', '관리자', 1, 1, 1, 0)")
         Using F As New frm_Login
             ' The login screen's boxes are private: found by name.
             Dim Box = Function(NAME As String) F.Controls.Find(NAME, True)(0)
             Box("tb_UserID").Text = "nobody"
             F.ID_PW_CONFIRM()
             Assert.Equal("아이디가 없습니다.", Box("msg").Text)
-            Box("tb_UserID").Text = "KIM"
+            Box("tb_UserID").Text = "ADMIN"
             Box("tb_PWD").Text = "wrong"
             F.ID_PW_CONFIRM()
             Assert.Equal("암호를 다시 입력하세요.", Box("msg").Text)
             Box("tb_PWD").Text = "secret"
             F.ID_PW_CONFIRM()
             Assert.True(F.LoginOk)
-            Assert.Equal("김철수", USER_REC.USER_NAME)
+            Assert.Equal("관리자", USER_REC.USER_NAME)
             Assert.Equal(_사용자구분.태일, USER_REC.USER_GUBUN)
-            Assert.Equal("LOGIN", TestDb.Sql("SELECT LOG_TYPE FROM SYSTEM_USER_LOGIN_T WHERE USER_ID = 'kim'"))
+            Assert.Equal("LOGIN", TestDb.Sql("SELECT LOG_TYPE FROM SYSTEM_USER_LOGIN_T WHERE USER_ID = 'admin'"))
         End Using
     End Sub
 
