@@ -29,19 +29,24 @@ Public Class frm_MainForm
     Private Const DWG_OK As String = "표준을 사용한 도면작성을 완료하였습니다."
 
     Private Sub frm_MainForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        On Error GoTo ERR_LOAD
         M_Frm = Me
         DORRERIX_MARK_IMAGE = PB_LOGO.Image
 
-        ' The reference tables this screen, the estimate screen and the outputs read.
+        ' The reference tables this screen, the estimate screen and the outputs read. A table that
+        ' is missing or empty leaves its list empty; the screen still opens.
+        On Error Resume Next
         _AHU_DEF_REC_INIT()
         _AHU_DEF_DESIGN_T_RECORD_INIT()
+        If _AHU_DEF_COMBO_LIST_REC Is Nothing Then ReDim _AHU_DEF_COMBO_LIST_REC(-1)
         MAKE_UNIT_DISP_INIT()
         _FAN_INFO_REC_INIT()
         If _FAN_INFO_REC Is Nothing Then ReDim _FAN_INFO_REC(-1)
         FAN_AIR_SELECT_REC_INIT()
         COMMON_DATA_READ()
+        MOTOR_KW_COMBO_INIT(MOTOR_KW)
+        BEARING_COMBO_LIST_INIT(CONST_BEARING_POWER_SIDE, CONST_BEARING_POWER_SIDE_UN)
 
+        On Error GoTo ERR_LOAD
         COMBO_INIT()
         CLEA_SCREEN()
 
@@ -61,20 +66,18 @@ ERR_LOAD:
     End Sub
 
     ''' <summary>
-    ''' Fills the combos: the lists of SYSTEM_DEF_DESIGN_T for the field-named combos, the motor kW
-    ''' steps, the bearings and the fan types of _FAN_INFO_REC.
+    ''' Fills the field-named combos with their lists of SYSTEM_DEF_DESIGN_T and the fan types of
+    ''' _FAN_INFO_REC.
     ''' </summary>
     Private Sub COMBO_INIT()
-        If SYSTEM_DEF_DESIGN_REC Is Nothing Then SYSTEM_DEF_DESIGN_T_INIT()
+        If SYSTEM_DEF_DESIGN_REC Is Nothing Then SYSTEM_DEF_TABLE_T_INIT()
         For Each FI As FieldInfo In GetType(_MAIN_FORM_TABLE_T_RECORD).GetFields()
             Dim CTL() As Control = Me.Controls.Find(FI.Name, True)
-            If CTL.Length = 0 OrElse Not TypeOf CTL(0) Is ComboBox Then Continue For
+            If CTL.Length = 0 OrElse Not TypeOf CTL(0) Is ComboBox OrElse SYSTEM_DEF_DESIGN_REC Is Nothing Then Continue For
             If CType(CTL(0), ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then
                 LOAD_COMBO_BOX(CTL(0), "FAN_PRJ_DESIGN_T", FI.Name, False)
             End If
         Next
-        MOTOR_KW_COMBO_INIT(MOTOR_KW)
-        BEARING_COMBO_LIST_INIT(CONST_BEARING_POWER_SIDE, CONST_BEARING_POWER_SIDE_UN)
 
         FAN_TYPE.Items.Clear()
         For Each INFO As _FAN_INFO In _FAN_INFO_REC
@@ -169,7 +172,7 @@ ERR_LOAD:
     ''' and new sub records. Shows no message, since the estimate screen calls it for every line.
     ''' </summary>
     Public Sub CLEA_SCREEN()
-        Dim REC As Object = New _MAIN_FORM_TABLE_T_RECORD
+        Dim REC As ValueType = New _MAIN_FORM_TABLE_T_RECORD
         Dim INFO_NO As Integer = GET_FAN_INFO_NO()
 
         _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD = New TABLE_FAN_PRJ_SUB_ISOL_T_RECORD
@@ -214,7 +217,7 @@ ERR_LOAD:
     ''' nonzero field as checked; a fixed-list combo of an Integer field shows it as the item index.
     ''' </summary>
     Public Sub DISP_DATA()
-        Dim REC As Object = _MAIN_FORM_TABLE_T_REC
+        Dim REC As ValueType = _MAIN_FORM_TABLE_T_REC
         Dim CB As ComboBox
         Dim V As Object
         SCREEN_LOADING = True
@@ -243,7 +246,7 @@ ERR_LOAD:
     ''' False and it changes nothing here.
     ''' </summary>
     Public Sub SAVE_DATA(ByVal MSG_VIEW As Boolean)
-        Dim REC As Object = _MAIN_FORM_TABLE_T_REC
+        Dim REC As ValueType = _MAIN_FORM_TABLE_T_REC
         For Each FI As FieldInfo In REC.GetType().GetFields()
             Dim CTL() As Control = Me.Controls.Find(FI.Name, True)
             If CTL.Length = 0 Then Continue For
