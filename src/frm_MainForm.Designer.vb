@@ -1035,9 +1035,9 @@ Partial Class frm_MainForm
         '
         'GB_FAN_MOTOR
         '
-        Me.GB_FAN_MOTOR.Location = New System.Drawing.Point(768, 10)
+        Me.GB_FAN_MOTOR.Location = New System.Drawing.Point(768, 96)
         Me.GB_FAN_MOTOR.Name = "GB_FAN_MOTOR"
-        Me.GB_FAN_MOTOR.Size = New System.Drawing.Size(360, 200)
+        Me.GB_FAN_MOTOR.Size = New System.Drawing.Size(360, 160)
         Me.GB_FAN_MOTOR.TabIndex = 90
         Me.GB_FAN_MOTOR.TabStop = False
         Me.GB_FAN_MOTOR.Text = "Power Trans"

@@ -491,9 +491,14 @@ ERR_SEARCH:
                                     Math.Round(S.축동력, 2), Math.Round(S.정압효율, 1), Math.Round(S.전압효율, 1), S.모터KW, Math.Round(S.소음, 1),
                                     Math.Round(S.출구유속, 2), S.STD_DWG_NAME)
             Next
-            If SelectedModelIndex < DGV_RESULT.RowCount Then DGV_RESULT.Rows(SelectedModelIndex).Selected = True
         End If
+        RESULT_ROW_SELECT()
         SCREEN_LOADING = OLD_LOADING
+    End Sub
+
+    Private Sub RESULT_ROW_SELECT()
+        DGV_RESULT.ClearSelection()
+        If SelectedModelIndex < DGV_RESULT.RowCount Then DGV_RESULT.Rows(SelectedModelIndex).Selected = True
     End Sub
 
     ''' <summary>
@@ -515,7 +520,7 @@ ERR_SEARCH:
             LOADING_WEIGHT_FAN.Text = .FAN_DEFINE_REC.FAN_KG
             LOADING_WEIGHT_DRIVER.Text = GET_MOTORKW(Val(MOTOR_KW.Text), Val(MOTOR_POLE.Text), Val(MOTOR_FREQUENCY.Text), MOTOR_MANUFACTURE.Text)
         End With
-        If IDX < DGV_RESULT.RowCount Then DGV_RESULT.Rows(IDX).Selected = True
+        RESULT_ROW_SELECT()
         SAVE_DATA(False)
     End Sub
 
