@@ -112,7 +112,6 @@ Partial Class frm_Fan_DatManager
         '
         Me.DataGridView.AllowUserToAddRows = True
         Me.DataGridView.AllowUserToDeleteRows = True
-        Me.DataGridView.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.DataGridView.BackgroundColor = System.Drawing.Color.White
         Me.DataGridView.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView.Dock = System.Windows.Forms.DockStyle.Fill

@@ -26,7 +26,7 @@ Public Class frm_Fan_DatManager
 
     Private Sub DB삭제등록_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DB삭제등록.Click
         If DataGridView.CurrentRow Is Nothing OrElse DataGridView.CurrentRow.IsNewRow Then Exit Sub
-        DataGridView.Rows.Remove(DataGridView.CurrentRow)
+        CType(DataGridView.CurrentRow.DataBoundItem, DataRowView).Delete()
     End Sub
 
     Private Sub DB저장_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DB저장.Click
@@ -34,6 +34,7 @@ Public Class frm_Fan_DatManager
         If DA Is Nothing Then Exit Sub
         If MY_MSG_BOX(TABLE_NAME.Text & " 자료를 저장 하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         DataGridView.EndEdit()
+        Me.BindingContext(DATA_TABLE).EndCurrentEdit()
         DA.Update(DATA_TABLE)
         USER_LOGIN_HST("송풍기기초자료관리", TABLE_NAME.Text & " 저장")  '사용자 이력 등록
         DATA_DISP()
