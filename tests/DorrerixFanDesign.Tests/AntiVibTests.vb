@@ -68,7 +68,7 @@ Public Class AntiVibTests
         IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DOC/DATA_SHEET_VIVRATION.XLS"), App_EXE_Path & "/DOC/DATA_SHEET_VIVRATION.XLS")
         Try
             ' The closing message box is answered by the curve tests' helper.
-            GetType(CurveTests).GetMethod("Answering", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, New Object() {New Action(AddressOf F.엑셀출력ToolStripMenuItem.PerformClick)})
+            Answering(AddressOf F.엑셀출력ToolStripMenuItem.PerformClick)
             Dim CELLS As String = IO.File.ReadAllText(IO.Directory.GetFiles(App_EXE_Path & "/WORK", "DATA_SHEET_VIVRATION_*_0001.xls", IO.SearchOption.AllDirectories)(0))
             For Each C As String In {"C13" & vbTab & "ACME", "H13" & vbTab & "스프링마운트", "H24" & vbTab & "900", "J28" & vbTab & "SM - SM-300 (2 EA)", "H30" & vbTab & "18.75", "H35" & vbTab & "29.31"}
                 Assert.Contains("방진계산서" & vbTab & C, CELLS)

@@ -4,17 +4,6 @@ Imports System.Reflection
 ' Windows raises them, so the forms' Handles and AddHandler wiring run. Message boxes are
 ' answered with their default button.
 Public Class CurveTests
-    Implements IDisposable
-
-    ' The screens read the grid-line tables once into module arrays (GRID_LINE_정압 Nothing means
-    ' unread); each test reads its own database's and leaves them unread for the next.
-    Public Sub New()
-        GRID_LINE_정압 = Nothing
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        GRID_LINE_정압 = Nothing
-    End Sub
 
     Private Shared Function Scalar(ByVal SQL_TEXT As String) As Double
         Return CDbl(TestDb.Sql(SQL_TEXT))
@@ -46,24 +35,6 @@ Public Class CurveTests
         Mouse(C, "MouseMove", MouseButtons.Left, New PointF(P.X + DX, P.Y + DY))
         Mouse(C, "MouseUp", MouseButtons.Left, New PointF(P.X + DX, P.Y + DY))
     End Sub
-
-    ' Runs ACT while a timer presses the default button of any message box; returns how many it met.
-    Private Shared Function Answering(ByVal ACT As Action) As Integer
-        Dim T As New Timer With {.Interval = 200}
-        Dim BOXES As Integer = 0
-        AddHandler T.Tick, Sub()
-                               For Each F As Form In Application.OpenForms
-                                   If F.Modal AndAlso F.AcceptButton IsNot Nothing Then BOXES += 1 : F.AcceptButton.PerformClick() : Exit For
-                               Next
-                           End Sub
-        T.Start()
-        Try
-            ACT()
-        Finally
-            T.Dispose()
-        End Try
-        Return BOXES
-    End Function
 
     ' Copies the rows as a spreadsheet does (tab-separated lines) for the grid's 붙여넣기 item.
     Private Shared Sub Copy(ByVal ROWS As Double(,))

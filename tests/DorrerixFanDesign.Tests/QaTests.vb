@@ -278,22 +278,6 @@ Public Class QaTests
         End Using
     End Sub
 
-    ' Runs ACT while a timer presses the default button (Yes, OK) of any message box.
-    Private Shared Sub Answering(ByVal ACT As Action)
-        Dim T As New Timer With {.Interval = 200}
-        AddHandler T.Tick, Sub()
-                               For Each F As Form In Application.OpenForms
-                                   If F.Modal AndAlso F.AcceptButton IsNot Nothing Then F.AcceptButton.PerformClick() : Exit For
-                               Next
-                           End Sub
-        T.Start()
-        Try
-            ACT()
-        Finally
-            T.Dispose()
-        End Try
-    End Sub
-
     ' Three grades, efficiency (%) against wheel diameter (mm).
     Private Shared Sub SeedFeg()
         For Each R As Object() In {New Object() {"FEG90", 100, 70}, New Object() {"FEG90", 2000, 85}, New Object() {"FEG85", 100, 65},

@@ -11,6 +11,8 @@ Friend Module TestDb
         MY_CON = Open(MY_CON, "server")
         PJ_CON = Open(PJ_CON, "project")
         AUTODWG = True
+        ' The screens read the grid-line tables once into module arrays (Nothing means unread).
+        GRID_LINE_정압 = Nothing
         USER_REC = New USER_T_DEFINE With {.USER_GUBUN = _사용자구분.태일, .COMPANY = "태일송풍기", .USER_ID = "tester",
             .PASSWORD = "pw", .USER_NAME = "시험자", .POSITION = "대리", .DEPT_NAME = "설계", .USE_FLAG = 1, .DB_USER = 1,
             .DB_ESTIMATE = 1, .담당구분 = _담당자구분.전체}
@@ -42,6 +44,24 @@ Friend Module TestDb
         Dim CON As Object = Activator.CreateInstance(GetType(DataBase_Control).Assembly.GetType("System.Data.OleDb.OleDbConnection"), "Data Source=" & FILE)
         CON.Open()
         Return CON
+    End Function
+
+    ' Runs ACT while a timer presses the default button of any message box; returns how many it met.
+    Friend Function Answering(ByVal ACT As Action) As Integer
+        Dim T As New Timer With {.Interval = 200}
+        Dim BOXES As Integer = 0
+        AddHandler T.Tick, Sub()
+                               For Each F As Form In Application.OpenForms
+                                   If F.Modal AndAlso F.AcceptButton IsNot Nothing Then BOXES += 1 : F.AcceptButton.PerformClick() : Exit For
+                               Next
+                           End Sub
+        T.Start()
+        Try
+            ACT()
+        Finally
+            T.Dispose()
+        End Try
+        Return BOXES
     End Function
 
 End Module
