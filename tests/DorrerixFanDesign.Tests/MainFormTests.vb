@@ -126,6 +126,7 @@ Public Class MainFormTests
         Dim F As frm_MainForm = Screen()
         Dim PRJ As String = Save(F)
         Dim DWG As String = IO.Path.Combine(IO.Path.GetTempPath(), "mainform_work_" & Process.GetCurrentProcess().Id)
+        Dim OLD() As String = {App_EXE_Path, App_Path_WORK_AUTO_DWG, App_Path_STD_DWG}
         App_EXE_Path = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c)
         App_Path_WORK_AUTO_DWG = DWG
         App_Path_STD_DWG = DWG & "\STD"
@@ -141,5 +142,6 @@ Public Class MainFormTests
         Assert.True(IO.File.Exists(DWG & "/E1-0/E1_3_TFAN0450B10000CY.DWG"))
         Assert.True(IO.File.Exists(DWG & "/E1-0/E1_3_DATA_SHEET.XLS"))
         F.Close()
+        App_EXE_Path = OLD(0) : App_Path_WORK_AUTO_DWG = OLD(1) : App_Path_STD_DWG = OLD(2)
     End Sub
 End Class
