@@ -2833,6 +2833,13 @@ SUB_ERR_:
             AMCA_성능_ = AMCA_MASTER_READ(AMCA_성능_NO)
             AMCA_소음_ = AMCA_MASTER_READ(AMCA_소음_NO)
         End If
+        ' A fan without catalogue: its curve at the operating RPM, the axes up to the curve's maxima.
+        If If(CAT_REC.TB_G_LIST_RPM, "") = "" And OPER_RPM > 0 Then
+            If Val(CAT_REC.TB_WHEEL_DIA) = 0 Then CAT_REC.TB_WHEEL_DIA = FAN_DEFINE_REC.WING_DIA
+            Dim MAX As Double()() = AMCA_MIN_MAX(AMCA_성능_, AMCA_소음_, {OPER_RPM}, Val(CAT_REC.TB_WHEEL_DIA), CURVE_ARRAY, SOUND_ARRAY, NONE_AMCA, "", "")
+            CAT_REC.TB_G_LIST_RPM = OPER_RPM : CAT_REC.TB_G_CMM_E = MAX(0)(1) : CAT_REC.TB_G_MMAQ_E = MAX(1)(1) : CAT_REC.TB_G_KW_E = MAX(2)(1)
+            CAT_REC.TB_G_LIST_EFF = "" : CAT_REC.TB_G_LIST_EFF_PT = ""
+        End If
 
         ' Printing draws PRINT_W × PRINT_H, on the page (graphic_Print) when one is given.
         Dim BMP As New Bitmap(Math.Max(If(PRINT_NOW And PRINT_W > 0, PRINT_W, PB_SIZE.Width), 1), Math.Max(If(PRINT_NOW And PRINT_H > 0, PRINT_H, PB_SIZE.Height), 1))
