@@ -400,7 +400,7 @@ L0:
             USER_LOGIN_HST("견적서관리", "견적서열기")
         Else
             If MsgBox("견적서화일이 없습니다." & vbCrLf & "작성하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                My.Computer.FileSystem.CopyFile(Application.StartupPath & "\DOC\ESTIMATE_STD.xlsx", OPEN견적서화일)
+                My.Computer.FileSystem.CopyFile(App_Path & "\DOC\ESTIMATE_STD.xlsx", OPEN견적서화일)
                 '         엑셀작업문서가 없을경우 표준문서를 복사해온다..
                 '       사전에 화일을 복사해놓아야 쓸것아닌가?
 

@@ -277,7 +277,7 @@ ERROR_:
         MyCmd_CUSTOMER.Parameters.AddWithValue("@EST_REV_NO", EST_REV_NO.Text)
         MyCmd_CUSTOMER.ExecuteNonQuery()
 
-        OPEN견적서화일 = 견적서_FILE_(EST_FILE_NAME.Text, EST_REV_NO.Text)
+        OPEN견적서화일 = 견적서_FILE_(EST_NO.Text, EST_REV_NO.Text)
         OPEN_FILE_NAME = FileIO.FileSystem.GetFileInfo(OPEN견적서화일)
         If OPEN_FILE_NAME.Exists Then
             FileIO.FileSystem.DeleteFile(OPEN견적서화일)

@@ -96,7 +96,7 @@ Partial Public Class frm_SA_ESTIMATE
         If 복사생성 = False Then
             If FileIO.FileSystem.GetFileInfo(OPEN견적서화일).Exists = True Then FileIO.FileSystem.DeleteFile(OPEN견적서화일)
             If CBRevision.Checked = False Then    '리비젼은 원본화일을 복사하고 일반작성은 STD화일을 복사한다
-                FileIO.FileSystem.CopyFile(Application.StartupPath & "\DOC\ESTIMATE_STD.xlsx", OPEN견적서화일)
+                FileIO.FileSystem.CopyFile(App_Path & "\DOC\ESTIMATE_STD.xlsx", OPEN견적서화일)
             Else
                 FileIO.FileSystem.CopyFile(원본화일명, OPEN견적서화일)
             End If

@@ -1246,3 +1246,29 @@ CREATE VIEW f_SALE_LIST AS
   SELECT CASE WHEN 출고일자 < 납기일자 THEN '이전출고' WHEN 출고일자 > 납기일자 THEN '이후출고' ELSE '출고일자' END,
          출고일자, 거래처명, 프로젝트명, 단가, 출고수량, 출고수량 * 단가, 영업부담당자, 계약관리번호
   FROM _계약_출고_View WHERE 출고일자 IS NOT NULL;
+
+-- Column descriptions (grid headers and tooltips) of the tables the screens label.
+INSERT INTO SYSTEM_DEF_TABLE_T (TABLE_NAME, SEQ_NO, C_NAME, C_DESC) VALUES
+  ('SALE_ESTIMATE_T', 1, 'EST_NO', '견적서번호'), ('SALE_ESTIMATE_T', 2, 'EST_REV_NO', 'REV'),
+  ('SALE_ESTIMATE_T', 3, 'CUST_NAME', '거래처'), ('SALE_ESTIMATE_T', 4, 'EST_DATE', '견적일자'),
+  ('SALE_ESTIMATE_T', 5, 'EST_PROJECT_NAME', '현장명'), ('SALE_ESTIMATE_T', 6, 'CUST_PRODUCT', '대표제품'),
+  ('SALE_ESTIMATE_T', 7, 'EST_USER', '영업담당자'), ('SALE_ESTIMATE_T', 8, 'CUST_USER_NAME', '고객담당자'),
+  ('SALE_ESTIMATE_T', 9, 'EST_AMT', '견적금액'), ('SALE_ESTIMATE_T', 10, 'EST_AMT_NEGO', '네고금액'),
+  ('SALE_ESTIMATE_T', 11, 'EST_CONFIRM', '수주여부'), ('SALE_ESTIMATE_T', 12, 'EST_PRODUCT', '품명및규격'),
+  ('SALE_ESTIMATE_T', 13, 'EST_QTY', '수량'), ('SALE_ESTIMATE_T', 14, 'EST_REMARK', '견적이력'),
+  ('SALE_ESTIMATE_T', 15, 'EST_COMPUTER', '작성컴퓨터'), ('SALE_ESTIMATE_T', 16, 'EST_DATE_UPDATE', '수정일자'),
+  ('SALE_ESTIMATE_T', 17, 'EST_FILE_NAME', '견적서화일'), ('SALE_ESTIMATE_T', 18, 'EST_VAT', '부가세포함'),
+  ('SALE_ESTIMATE_T', 19, 'EST_IMPOTANT', '중요견적'), ('SALE_ESTIMATE_T', 20, 'EST_MOTOR_PURCHAGE', '모터구입방법'),
+  ('SALE_ESTIMATE_T', 21, 'EST_MOTOR_HZ', 'Hz'), ('SALE_ESTIMATE_T', 22, 'EST_DELIVERY', '납기'),
+  ('SALE_ESTIMATE_T', 23, 'EST_DELIVERY_PLACE', '납품장소'), ('SALE_ESTIMATE_T', 24, 'EST_DELIVERY_TYPE', '납품방법'),
+  ('SALE_ESTIMATE_T', 25, 'EST_TRIAL_RUN', '시운전포함'), ('SALE_ESTIMATE_T', 26, 'EST_TRIAL_RUN_AMT', '시운전유보금'),
+  ('SALE_ESTIMATE_T', 27, 'EST_PAYMENT', '결재조건'), ('SALE_ESTIMATE_T', 28, 'EST_PAYMENT_TYPE', '결재방법'),
+  ('SALE_ESTIMATE_T', 29, 'EST_PAYMENT_DEADLINE', '계산서 마감후 결재조건'), ('SALE_ESTIMATE_T', 30, 'EST_INSURE_CONT', '계약이행증권'),
+  ('SALE_ESTIMATE_T', 31, 'EST_INSURE_PRE_PAY', '선급이행증권'), ('SALE_ESTIMATE_T', 32, 'EST_INSURE_AFTER_PAY', '하자이행증권'),
+  ('SALE_ESTIMATE_T', 33, 'EST_INSURE_AFTER_PAY_PERCENT', '하자이행기간'), ('SALE_ESTIMATE_T', 34, 'EST_PRICE_TYPE', '견적적용'),
+  ('SALE_ESTIMATE_T', 35, 'EST_PRICE_PERCENT', '적용비율'), ('SALE_ESTIMATE_T', 36, 'EST_CONT_EXPECT', '수주예상'),
+  ('SALE_ESTIMATE_T', 37, 'CUST_GROUP', '거래처구분'), ('SALE_ESTIMATE_T', 38, 'EST_MOTOR_MAKER_1', '단상모터'),
+  ('SALE_ESTIMATE_T', 39, 'EST_MOTOR_MAKER_3', '3상모터'), ('SALE_ESTIMATE_T', 40, 'EST_MOTOR_PROTECTION_1', '단상보호등급'),
+  ('SALE_ESTIMATE_T', 41, 'EST_MOTOR_PROTECTION_3', '3상보호등급'), ('SALE_ESTIMATE_T', 42, 'EST_VOLT_1', '단상Volt'),
+  ('SALE_ESTIMATE_T', 43, 'EST_VOLT_3', '3상Volt'), ('SALE_ESTIMATE_T', 44, 'SPECIAL_MOTOR', '모터특수사양'),
+  ('SALE_ESTIMATE_T', 45, 'SPECIAL_MOTOR_PRICE_UP', '% 단가 UP'), ('SALE_ESTIMATE_T', 46, 'EST_REMARK_1', '견적이력2');

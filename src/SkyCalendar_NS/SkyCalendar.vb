@@ -1122,6 +1122,10 @@ L0:
             Next
 
         Next
+        ' With all 42 cells shown Last_Date is still the last cell; Date_T is then the first date
+        ' past the grid (after an early stop it equals Last_Date), so Back_Last_Date always gives
+        ' the last visible day.
+        Last_Date = Left(Date_T.ToString, 10)
 
     End Sub
 End Class
