@@ -176,7 +176,7 @@ L0:
         ' There is nothing to copy when the grid is empty or has no current row.
         If _보증증권_T.RowCount <= 0 Or (_보증증권_T.CurrentRow Is Nothing) Then Exit Sub
         Call Grid_Data(_보증증권_T, TB_보증번호.Text, "보증번호", -1)
-        Call Grid_Data(_보증증권_T, TB_주문서번호.Text, "계약번호", -1)
+        Call Grid_Data(_보증증권_T, TB_주문서번호.Text, "주문서번호", -1)
         Call Grid_Data(_보증증권_T, TB_거래처.Text, "거래처", -1)
         Call Grid_Data(_보증증권_T, TB_현장명.Text, "현장명", -1)
         Call Grid_Data(_보증증권_T, TB_보증종류.Text, "보증종류", -1)

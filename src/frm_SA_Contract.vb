@@ -150,9 +150,8 @@ End Sub
             WHERE = WHERE & "계약번호 like '%' + ? + '%' "
             검색값.Add(계약번호검색.Text)
         End If
-        ' Any text other than 전체 adds a term, including empty text. Empty text gives like '%%',
-        ' which matches every non-null 담당자.
-        If 담당자검색.Text <> "전체" Then
+        ' A chosen name adds a term; 전체 and the blank the list starts with add none.
+        If 담당자검색.Text <> "전체" And 담당자검색.Text <> "" Then
             If WHERE <> "" Then WHERE = WHERE & AndOr검색
             WHERE = WHERE & "담당자 like '%' + ? + '%' "
             검색값.Add(담당자검색.Text)

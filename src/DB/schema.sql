@@ -825,8 +825,7 @@ CREATE TABLE SALE_ASSURANCE_T (
   보험료 TEXT,
   시작일 TEXT,
   종료일 TEXT,
-  비고 TEXT,
-  계약번호 TEXT COLLATE NOCASE
+  비고 TEXT
 );
 
 CREATE TABLE MANAGER_SCHEDULE_T (
@@ -1234,8 +1233,7 @@ CREATE VIEW _계약_출하_SUM_View AS
   GROUP BY 년월, 영업부담당자, 제품구분;
 
 -- The table function f_SALE_LIST(from, to): the stand-in reads it as this view filtered on 일자.
--- Due dates (납기일자), requested due dates (요청납기) and shipments, a shipment marked by when it
--- left against the due date (이전출고 before, 이후출고 after, 출고일자 on the day).
+-- Due dates (납기일자), requested due dates (요청납기) and shipments (출고일자, on the day they left).
 CREATE VIEW f_SALE_LIST AS
   SELECT '납기일자' AS 구분, 납기일자 AS 일자, 거래처명, 프로젝트명, 단가, 수량 AS 출고수량, 수량 * 단가 AS 총고객금액, 영업부담당자, 계약관리번호
   FROM 계약품목_View JOIN 계약마스터_View USING (계약관리번호) WHERE 납기일자 <> ''
@@ -1243,8 +1241,7 @@ CREATE VIEW f_SALE_LIST AS
   SELECT '요청납기', 요청납기, 거래처명, 프로젝트명, 단가, 수량, 수량 * 단가, 영업부담당자, 계약관리번호
   FROM 계약품목_View JOIN 계약마스터_View USING (계약관리번호) WHERE 요청납기 <> ''
   UNION ALL
-  SELECT CASE WHEN 출고일자 < 납기일자 THEN '이전출고' WHEN 출고일자 > 납기일자 THEN '이후출고' ELSE '출고일자' END,
-         출고일자, 거래처명, 프로젝트명, 단가, 출고수량, 출고수량 * 단가, 영업부담당자, 계약관리번호
+  SELECT '출고일자', 출고일자, 거래처명, 프로젝트명, 단가, 출고수량, 출고수량 * 단가, 영업부담당자, 계약관리번호
   FROM _계약_출고_View WHERE 출고일자 IS NOT NULL;
 
 -- Column descriptions (grid headers and tooltips) of the tables the screens label.

@@ -7,7 +7,7 @@ Public Class SalesTests
     Private Shared ReadOnly YM As String = Format(Now, "yyMM")
 
     ' Runs ACT while a timer answers every message box with its default button (Yes, OK) and hands
-    ' any other modal form to ON_FORM once.
+    ' any other modal form to ON_FORM once (posted, so that the timer answers the boxes it shows).
     Private Shared Sub Answering(ByVal ACT As Action, Optional ByVal ON_FORM As Action(Of Form) = Nothing)
         Dim DONE As New List(Of Form)
         Dim T As New Timer With {.Interval = 200}
@@ -15,7 +15,8 @@ Public Class SalesTests
                                For Each F As Form In Application.OpenForms
                                    If Not F.Modal Or DONE.Contains(F) Then Continue For
                                    DONE.Add(F)
-                                   If F.AcceptButton IsNot Nothing Then F.AcceptButton.PerformClick() Else ON_FORM(F)
+                                   Dim FORM As Form = F
+                                   If F.AcceptButton IsNot Nothing Then F.AcceptButton.PerformClick() Else F.BeginInvoke(Sub() ON_FORM(FORM))
                                    Exit For
                                Next
                            End Sub
@@ -247,6 +248,249 @@ Public Class SalesTests
         F.BT_CUST_SEARCH.PerformClick()
         Assert.Equal({"새한공조", "한빛건설"}, F.Cb거래처_검색.Items.Cast(Of String).OrderBy(Function(S) S))
         Assert.Equal(2, F.CUST_NAME.Items.Count)
+        F.Close()
+    End Sub
+#End Region
+
+#Region "입찰및현설일정관리"
+    ' A bid on the 3rd and a site briefing on the 10th of this month; customer 한빛건설.
+    Private Shared Function Bids() As String
+        TestDb.Fresh()
+        Dim YMD As String = Format(Now, "yyyyMM")
+        TestDb.Sql("INSERT INTO SALE_PROJECT_View (계약번호, 거래처명) VALUES ('C1', '한빛건설'), ('C2', '두리건설')")
+        TestDb.Sql("INSERT INTO SALE_BIDDING_T (등록번호, 날짜, 시간, 담당자, 거래처, 업무구분, 현장명, 업무내용) VALUES (?, ?, '10', '시험자', '한빛건설', '입찰 ( 현장투찰 )', '물류센터', '투찰'), (?, ?, '14', '시험자', '두리건설', '현설 ( 현장방문 )', '공장', '방문')",
+                   YMD & "001", YMD & "03", YMD & "002", YMD & "10")
+        Return YMD
+    End Function
+
+    <Fact>
+    Public Sub BidCalendar_ShowsBidsRedBriefingsBlueAndTheClickedDay()
+        Dim YMD As String = Bids()
+        Dim F As New frm_SA_BIDDING_Manager_Clander
+        F.Show()
+        Dim CAL As SkyCalendar_NS.SkyCalendar = Field(F, "MyCalendar")
+        Dim SCH As Label(,) = Field(CAL, "Schedule")
+        Dim C1 As Integer = CAL.GetDateCellNo(YMD & "03"), C2 As Integer = CAL.GetDateCellNo(YMD & "10")
+        Assert.Equal({"한빛건설", "두리건설"}, {SCH(C1, 0).Text, SCH(C2, 0).Text})
+        Assert.Equal({Color.Red.ToArgb, Color.Blue.ToArgb}, {SCH(C1, 0).ForeColor.ToArgb, SCH(C2, 0).ForeColor.ToArgb})
+        CAL.Label_Day_Click(CAL.Label_Day(C2), EventArgs.Empty)
+        Assert.Equal({YMD & "002"}, Column(Ctl(F, "DataGridView"), "등록번호"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BidCalendar_DoubleClickEditsARowOrAddsOnTheDay()
+        Dim YMD As String = Bids()
+        Dim F As New frm_SA_BIDDING_Manager_Clander
+        F.Show()
+        DoubleClick(Ctl(F, "DataGridView"), 1)
+        Dim EDIT As frm_SA_BIDDING_Manager = Application.OpenForms.OfType(Of frm_SA_BIDDING_Manager).Single()
+        Assert.Equal({YMD & "002"}, Column(EDIT.DataGridView, "등록번호"))
+        EDIT.Close()
+        Dim CAL As SkyCalendar_NS.SkyCalendar = Field(F, "MyCalendar")
+        Dim DAY As Integer = CAL.GetDateCellNo(YMD & "20")
+        Answering(Sub() CAL.Label_Day_DoubleClick(CAL.Label_Day(DAY), EventArgs.Empty),
+                  Sub(B As frm_SA_BIDDING_Manager)
+                      Assert.Equal(YMD & "20", B.TB날짜.Text)
+                      B.CB거래처.Text = "두리건설"
+                      B.CB담당자.Text = "시험자"
+                      B.TB업무구분.Text = "입찰 ( 전자입찰 )"
+                      B.BT신규등록.PerformClick()
+                      B.Close()
+                  End Sub)
+        Assert.Equal("두리건설", CType(Field(CAL, "Schedule"), Label(,))(DAY, 0).Text)
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BidCalendar_SixWeekMonthQueriesItsLastShownDay()
+        Bids()
+        TestDb.Sql("INSERT INTO SALE_BIDDING_T (등록번호, 날짜, 담당자, 거래처, 업무구분) VALUES ('202609001', '20260905', '시험자', '한빛건설', '입찰')")
+        Dim F As New frm_SA_BIDDING_Manager_Clander
+        F.Show()
+        Dim CAL As SkyCalendar_NS.SkyCalendar = Field(F, "MyCalendar")
+        CAL.YEAR = 2026 : CAL.MONTH = 8
+        CAL.DATE_REFRESH()
+        F.Button5.PerformClick()
+        Assert.Equal({"20260726", "20260905"}, {CAL.Back_First_Date, CAL.Back_Last_Date})
+        Assert.Equal("한빛건설", CAL.DATA_Schedule("20260905"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Bidding_SearchesByCustomerStaffAndDatesAndShowsTheRow()
+        Dim YMD As String = Bids()
+        Dim F As New frm_SA_BIDDING_Manager
+        F.Show()
+        F.Cb거래처_검색.Text = "두리"
+        F.bt검색.PerformClick()
+        Assert.Equal({YMD & "002"}, Column(F.DataGridView, "등록번호"))
+        F.Cb거래처_검색.Text = ""
+        F.TB일정시작일.Text = YMD & "01" : F.TB일정종료일.Text = YMD & "05"
+        F.bt검색.PerformClick()
+        Assert.Equal({YMD & "001"}, Column(F.DataGridView, "등록번호"))
+        Assert.Equal({YMD & "001", YMD & "03", "한빛건설", "투찰"}, {F.TB_등록번호.Text, F.TB날짜.Text, F.CB거래처.Text, F.TB업무내용.Text})
+        F.화면정리.PerformClick()
+        Assert.Equal({"", "", ""}, {F.TB_등록번호.Text, F.CB거래처.Text, F.TB업무내용.Text})
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Bidding_NewAndCopyTakeTheNextNumbersUpdateAndDeleteTheirRow()
+        Dim YMD As String = Bids()
+        Dim F As New frm_SA_BIDDING_Manager
+        F.Show()
+        F.CB거래처.Text = "한빛건설" : F.CB담당자.Text = "시험자" : F.TB날짜.Text = YMD & "20" : F.TB업무내용.Text = "서류 제출"
+        Answering(Sub() F.BT신규등록.PerformClick())
+        Answering(Sub() F.복사생성.PerformClick())
+        Assert.Equal({YMD & "004", YMD & "003", YMD & "002", YMD & "001"}, Column(F.DataGridView, "등록번호"))
+        Assert.Equal(2L, TestDb.Sql("SELECT COUNT(*) FROM SALE_BIDDING_T WHERE 업무내용 = '서류 제출' AND 날짜 = ?", YMD & "20"))
+        F.DataGridView.CurrentCell = F.DataGridView(0, 1)
+        F.TB업무내용.Text = "입찰 취소"
+        Answering(Sub() F.DB등록.PerformClick())
+        Assert.Equal("입찰 취소", TestDb.Sql("SELECT 업무내용 FROM SALE_BIDDING_T WHERE 등록번호 = ?", YMD & "003"))
+        Answering(Sub() F.BTN_DELETE.PerformClick())
+        Assert.Equal({YMD & "004", YMD & "002", YMD & "001"}, Column(F.DataGridView, "등록번호"))
+        Assert.Equal(0L, TestDb.Sql("SELECT COUNT(*) FROM SALE_BIDDING_T WHERE 등록번호 = ?", YMD & "003"))
+        Assert.True(F.CHANGE_DATA)
+        F.Close()
+    End Sub
+#End Region
+
+#Region "수주출하현황 / 계약현황검색"
+    ' Contract C-1 of this month (김영업): two 축류 fans at 1,500,000 due on the 12th and shipped on the
+    ' 14th, with its BOM, order, inspection, collection and tax invoice; C-2 of January 2024 (이영업).
+    Private Shared Function Orders() As String
+        TestDb.Fresh()
+        Dim YMD As String = Format(Now, "yyyyMM")
+        TestDb.Sql("INSERT INTO SALE_PROJECT_View (계약번호, 계약일, 거래처명, 프로젝트명, 담당자, 계약금액, 계약수량) VALUES ('C-1', ?, '한빛건설', '물류센터', '김영업', 3000000, 2), ('C-2', '20240105', '두리건설', '공장', '이영업', 500000, 1)", YMD & "01")
+        TestDb.Sql("INSERT INTO SALE_PROJECT_ITEM_View (계약번호, 제조번호, 제품구분, 수량, 단가, 납기일자) VALUES ('C-1', 'M-1', '축류', 2, 1500000, ?), ('C-2', 'M-2', '원심', 1, 500000, '20240110')", YMD & "12")
+        TestDb.Sql("INSERT INTO SALE_TRAN_MASTER_View (계약번호, 출고번호, 출고일자) VALUES ('C-1', 'T-1', ?)", YMD & "14")
+        TestDb.Sql("INSERT INTO SALE_TRAN_DETAIL_View (계약번호, 출고번호, 제조번호, 수량, 금액) VALUES ('C-1', 'T-1', 'M-1', 2, 1500000)")
+        TestDb.Sql("INSERT INTO SALE_QM_WORK_TEST_View (제조번호, 검사일, 수량, 검사결과) VALUES ('M-1', ?, 2, '합격')", YMD & "11")
+        TestDb.Sql("INSERT INTO SALE_COLLECT_View (계약번호, 수금일, 수금액, 수금방법) VALUES ('C-1', ?, 1000000, '현금')", YMD & "13")
+        TestDb.Sql("INSERT INTO SALE_TAX_MASTER_View (계약번호, 발행번호, 발행일) VALUES ('C-1', 'X-1', ?)", YMD & "12")
+        TestDb.Sql("INSERT INTO SALE_TAX_DETAIL_View (계약번호, 발행번호, 수량, 전체금액) VALUES ('C-1', 'X-1', 2, 3300000)")
+        TestDb.Sql("INSERT INTO T_BOM_LIST (i_cont_no, I_je_id, I_item_name, I_qty) VALUES ('C-1', 'M-1', '임펠러', 2)")
+        TestDb.Sql("INSERT INTO T_MAT_POR_DETAIL (I_po_no, i_cont_no, I_item_name, I_qty) VALUES ('P-1', 'C-1', '모터', 2)")
+        TestDb.Sql("INSERT INTO T_MAT_POR (I_po_no, I_po_date, I_vendor, I_amount) VALUES ('P-1', ?, '효성', 800000)", YMD & "05")
+        Return YMD
+    End Function
+
+    <Fact>
+    Public Sub Shipments_MonthShowsDueAndShippedWithDayAndYearTotals()
+        Dim YMD As String = Orders()
+        Dim F As New frm_SA_수주출하관리
+        F.Show()
+        Assert.Equal({"전체", "김영업", "이영업"}, F.CB작성자.Items.Cast(Of String))
+        Assert.Equal({"납기일자", "출고일자"}, Column(Ctl(F, "DataGridView"), "구분"))
+        Dim CAL As SkyCalendar_NS.SkyCalendar = Field(F, "MyCalendar")
+        Dim DAY As Integer = CAL.GetDateCellNo(YMD & "12")
+        Dim SCH As Label(,) = Field(CAL, "Schedule")
+        Assert.Equal({"한빛건설-물류센터", "한빛건설-물류센터"}, {SCH(DAY, 0).Text, SCH(DAY + 2, 0).Text})
+        Assert.Equal({Color.Red.ToArgb, Color.Black.ToArgb}, {SCH(DAY, 0).ForeColor.ToArgb, SCH(DAY + 2, 0).ForeColor.ToArgb})
+        Assert.Equal({"1,500 2", "", "1,500 2"}, {CAL.DAY_COMMENT_SET(DAY), CAL.DAY_COMMENT_SET(DAY + 1), CAL.DAY_COMMENT_SET(DAY + 2)})
+        Assert.Equal("계약 : 300/300(년/월), 출하 : 300/300 단위 만원", F.Label계약.Text)
+        Assert.Equal({Format(Now, "yyyyMM")}, Column(Ctl(F, "DataGridViewSum"), "년월"))
+        Assert.Equal({"축류"}, Column(Ctl(F, "DataGridView2"), "제품구분"))
+        ' The day view lists that day alone, without its date column.
+        CAL.Label_Day_Click(CAL.Label_Day(DAY + 2), EventArgs.Empty)
+        Assert.Equal({"출고일자"}, Column(Ctl(F, "DataGridView"), "구분"))
+        Assert.False(CType(Ctl(F, "DataGridView"), DataGridView).Columns("일자").Visible)
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Shipments_DoubleClickOpensThatContract()
+        Orders()
+        TestDb.Sql("INSERT INTO SALE_PROJECT_View (계약번호, 계약일, 거래처명, 담당자) VALUES ('C-9', '20250101', '새한공조', '김영업')")
+        Dim F As New frm_SA_수주출하관리
+        F.Show()
+        DoubleClick(Ctl(F, "DataGridView"), 0)
+        Dim K As frm_SA_Contract = Application.OpenForms.OfType(Of frm_SA_Contract).Single()
+        Assert.Equal({"C-1"}, Column(K.DataGridView, "계약번호"))
+        K.Close()
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Contract_SearchListsThisMonthAndTheRowShowsItemsShipmentsBomAndOrders()
+        Orders()
+        Dim F As New frm_SA_Contract
+        F.Show()
+        F.bt검색.PerformClick()
+        Assert.Equal({"C-1"}, Column(F.DataGridView, "계약번호"))
+        Assert.Equal({"M-1"}, Column(F.DataGridView_ProjectItem, "제조번호"))
+        Assert.Equal({"합격"}, Column(F.DataGridView_QM, "검사결과"))
+        Assert.Equal({"임펠러"}, Column(F.DataGridViewBOM, "I_item_name"))
+        Assert.Equal({"효성"}, Column(F.DataGridViewMAT_POR, "I_vendor"))
+        Assert.Equal({"T-1"}, Column(F.DataGridView_Trans, "출고번호"))
+        Assert.Equal({"2", "3,000,000", "1,000,000", "3,300,000", "3,000,000"}, {F.Label6.Text, F.Label9.Text, F.Label15.Text, F.Label20.Text, F.LabelSumAmt.Text})
+        ' Customer or salesperson: either matches when "and" is off.
+        F.TB견적시작일.Text = ""
+        F.Cb거래처_검색.Text = "두리"
+        F.담당자검색.Text = "김영업"
+        F.bt검색.PerformClick()
+        Assert.Equal({"C-2", "C-1"}, Column(F.DataGridView, "계약번호"))
+        F.cbAND검색.Checked = True
+        F.bt검색.PerformClick()
+        Assert.Empty(Column(F.DataGridView, "계약번호"))
+        F.Close()
+    End Sub
+#End Region
+
+#Region "매출증권관리 / 내용증명관리"
+    <Fact>
+    Public Sub Bond_AddShowUpdateDeleteExportAndAttachments()
+        TestDb.Fresh()
+        Dim YMD As String = Format(Now, "yyyyMM")
+        TestDb.Sql("INSERT INTO SALE_ASSURANCE_T (보증번호, 주문서번호, 거래처, 현장명, 보증종류) VALUES (?, 'S-7', '두리건설', '공장', '하자이행')", YMD & "001")
+        TestDb.Sql("INSERT INTO SYSTEM_UPLOAD_FILE_T (FILE_TYPE, FILE_NO, REVISION, SEQ_NO, FILE_NAME) VALUES ('SALE_ASSURANCE', ?, '', 0, '증권.pdf')", YMD & "001")
+        Dim F As New frm_SA_ASSURANCE_Manager
+        F.Show()
+        F.TB_주문서번호.Text = "S-8" : F.TB_거래처.Text = "한빛건설" : F.TB_보증종류.Text = "계약이행" : F.TB_계약금액.Text = "30,000,000"
+        Answering(Sub() F.btADD.PerformClick())
+        Assert.Equal({YMD & "002", YMD & "001"}, Column(F._보증증권_T, "보증번호"))
+        Assert.Equal({YMD & "002", "S-8", "계약이행"}, {F.TB_보증번호.Text, F.TB_주문서번호.Text, F.TB_보증종류.Text})
+        ' Shown then saved again, the bond keeps its order number.
+        F.TB_비고.Text = "연장"
+        Answering(Sub() F.BT_UPDATE.PerformClick())
+        Assert.Equal("S-8|연장", TestDb.Sql("SELECT 주문서번호 || '|' || 비고 FROM SALE_ASSURANCE_T WHERE 보증번호 = ?", YMD & "002"))
+        F.TB주문서번호검색.Text = "S-7"
+        F.bt검색.PerformClick()
+        Assert.Equal({YMD & "001"}, Column(F._보증증권_T, "보증번호"))
+        Assert.Equal({"증권.pdf"}, F.My_UPLOAD_FILE.LB_첨부화일.Items.Cast(Of String))
+        F.TOEXCELL.PerformClick()
+        Assert.Equal("S-7", COMMON_ExcelApp.ActiveSheet.Range("B2").Value)
+        Answering(Sub() F.BTN_DELETE.PerformClick())
+        Assert.Equal({YMD & "002"}, Column(F._보증증권_T, "보증번호"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Letter_AddShowUpdateSearchDeleteExportAndAttachments()
+        TestDb.Fresh()
+        Dim YMD As String = Format(Now, "yyyyMM")
+        TestDb.Sql("INSERT INTO SALE_PROJECT_View (계약번호, 거래처명) VALUES ('C1', '한빛건설')")
+        TestDb.Sql("INSERT INTO SALE_INFOMATION_T (등록번호, 거래처, 담당자, 발행일) VALUES (?, '두리건설', '최과장', '20240105')", YMD & "001")
+        TestDb.Sql("INSERT INTO SYSTEM_UPLOAD_FILE_T (FILE_TYPE, FILE_NO, REVISION, SEQ_NO, FILE_NAME) VALUES ('SALE_INFOMATION', ?, '', 0, '증명.pdf')", YMD & "001")
+        Dim F As New frm_SA_INFOMATION_Manager
+        F.Show()
+        F.TB거래처.Text = "한빛건설" : F.TB담당자.Text = "이고객" : F.TB_발행일.Text = YMD & "15"
+        Answering(Sub() F.btADD.PerformClick())
+        Assert.Equal({YMD & "002", YMD & "001"}, Column(F._내용증명_T, "등록번호"))
+        Assert.Equal({YMD & "002", "이고객"}, {F.TB_등록번호.Text, F.TB담당자.Text})
+        F.TB_비고.Text = "회신 없음"
+        Answering(Sub() F.BT_UPDATE.PerformClick())
+        Assert.Equal("회신 없음", TestDb.Sql("SELECT 비고 FROM SALE_INFOMATION_T WHERE 등록번호 = ?", YMD & "002"))
+        F.Cb발주처_검색.Text = "두리"
+        F.bt검색.PerformClick()
+        Assert.Equal({"최과장"}, Column(F._내용증명_T, "담당자"))
+        Assert.Equal({"증명.pdf"}, F.My_UPLOAD_FILE.LB_첨부화일.Items.Cast(Of String))
+        F.TOEXCELL.PerformClick()
+        Assert.Equal("두리건설", COMMON_ExcelApp.ActiveSheet.Range("B2").Value)
+        Answering(Sub() F.BTN_DELETE.PerformClick())
+        Assert.Equal({YMD & "002"}, Column(F._내용증명_T, "등록번호"))
         F.Close()
     End Sub
 #End Region
