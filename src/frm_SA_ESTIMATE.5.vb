@@ -5,19 +5,17 @@ Partial Public Class frm_SA_ESTIMATE
         If DataGridView.RowCount > 0 Then
             For i = 0 To DataGridView.RowCount - 1
                 '중요자료 색상표시
-                Call Grid_Data(EST_IMPOTANT, DataGridView, "EST_IMPOTANT", i)
-                ' Each row is read through the EST_IMPOTANT checkbox, so this loop changes the
-                ' checkbox's state.
-                If EST_IMPOTANT.Checked Then
+                ' The same buffer is reused for each column, so the form's EST_IMPOTANT box keeps the
+                ' selected row's flag; Val treats blank or non-numeric text as 0, which leaves the
+                ' cell white.
+                Dim TMP_VAL As String = 0
+                Call Grid_Data(TMP_VAL, DataGridView, "EST_IMPOTANT", i)
+                If Val(TMP_VAL) > 0 Then
                     DataGridView.Item(DataGridView.Columns("EST_IMPOTANT").Index, i).Style.BackColor = Color.Red
                 Else
                     DataGridView.Item(DataGridView.Columns("EST_IMPOTANT").Index, i).Style.BackColor = Color.White
                 End If
 
-
-                ' The same buffer is reused for each column below; Val treats blank or non-numeric
-                ' text as 0, which leaves the cell white.
-                Dim TMP_VAL As String = 0
 
                 '개정자료 색상표시
                 Call Grid_Data(TMP_VAL, DataGridView, "EST_REV_NO", i)

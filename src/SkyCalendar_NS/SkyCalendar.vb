@@ -19,7 +19,8 @@ Public Class SkyCalendar
     '   클릭한 날짜
     '==========================================================
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
-    Private CLICK_DAY As String
+    ' Today's cell starts as the selected one, so until a day is clicked the clicked day is today.
+    Private CLICK_DAY As String = Format(Date.Today, "yyyy-MM-dd")
     Private CLICK_DAY_ As String
     '=========================================================
     ' 문자열 설명

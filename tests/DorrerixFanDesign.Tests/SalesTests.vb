@@ -162,12 +162,18 @@ Public Class SalesTests
 
     <Fact>
     Public Sub Estimate_UpdateWritesTheFormToItsRow()
-        Dim F As frm_SA_ESTIMATE = Found(Estimate(), "2402")
+        Dim F As frm_SA_ESTIMATE = Estimate()
+        TestDb.Sql("UPDATE SALE_ESTIMATE_T SET EST_IMPOTANT = 1 WHERE EST_NO = '2401-007'")
+        F.EST_PROJECT_NAME_SEARCH.Text = "환기"
+        F.bt검색.PerformClick()
         F.EST_AMT.Text = "2,000,000"
         F.EST_REMARK.Text = "가격 재협의"
         Answering(Sub() F.DB등록.PerformClick())
-        Assert.Equal("2,000,000|가격 재협의|20240210", TestDb.Sql("SELECT EST_AMT || '|' || EST_REMARK || '|' || EST_DATE FROM SALE_ESTIMATE_T WHERE EST_NO = '2402-001'"))
+        Assert.Equal("2,000,000|가격 재협의|20240210|0", TestDb.Sql("SELECT EST_AMT || '|' || EST_REMARK || '|' || EST_DATE || '|' || EST_IMPOTANT FROM SALE_ESTIMATE_T WHERE EST_NO = '2402-001'"))
         Assert.Equal("2,000,000", F.DataGridView.CurrentRow.Cells("EST_AMT").Value)
+        ' Colouring the list leaves the row's own importance on the form.
+        Assert.Equal(Color.Red, F.DataGridView.Rows(1).Cells("EST_IMPOTANT").Style.BackColor)
+        Assert.False(F.EST_IMPOTANT.Checked)
         F.Close()
     End Sub
 
@@ -286,6 +292,11 @@ Public Class SalesTests
         DoubleClick(Ctl(F, "DataGridView"), 1)
         Dim EDIT As frm_SA_BIDDING_Manager = Application.OpenForms.OfType(Of frm_SA_BIDDING_Manager).Single()
         Assert.Equal({YMD & "002"}, Column(EDIT.DataGridView, "등록번호"))
+        EDIT.Close()
+        ' The menu adds on the selected day, today until another is clicked.
+        F.입찰일정등록ToolStripMenuItem.PerformClick()
+        EDIT = Application.OpenForms.OfType(Of frm_SA_BIDDING_Manager).Single()
+        Assert.Equal(Format(Now, "yyyyMMdd"), EDIT.TB날짜.Text)
         EDIT.Close()
         Dim CAL As SkyCalendar_NS.SkyCalendar = Field(F, "MyCalendar")
         Dim DAY As Integer = CAL.GetDateCellNo(YMD & "20")
