@@ -1,4 +1,4 @@
-Imports System.ComponentModel
+﻿Imports System.ComponentModel
 Imports System.Data
 Imports System.Data.OleDb
 Imports System.Drawing
@@ -29,13 +29,13 @@ Module 영업공통모듈
 
             ' Replace removes every occurrence of the size text and then all dashes, leaving the
             ' digits for Val. Example: size "A1" with last number "A1-0041" gives 41, so the
-            ' result is "A1-42". With no matching row the counter stays 0 and the result is
-            ' "A1-0".
+            ' result is "A1-0042" (four digits keep the text order above the number order). With no
+            ' matching row the counter stays 0 and the result is "A1-0000".
             If (DWG_SIZE <> "") Then SQL_STR = SQL_STR.Replace(DWG_SIZE, "")
             SQL_STR = SQL_STR.Replace("-", "")
             다음번호 = Val(SQL_STR) + 1
         End If
-        결과번호 = DWG_SIZE & "-" & 다음번호
+        결과번호 = DWG_SIZE & "-" & Format(다음번호, "0000")
         SQL_READ.Close()
         Return 결과번호
     End Function

@@ -464,6 +464,23 @@ ERRO_RTN:
 
     End Sub
 
+    ''' <summary>
+    ''' A direction button puts its outlet letter (ALPHABET at the button's Tag) into the selected
+    ''' line's FAN_DIRECTION, a motor button its letter into FAN_MOTOR_DIR; 장비별 개별저장 saves them.
+    ''' </summary>
+    Private Sub cmdCW360_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        cmdCW225.Click, cmdCW45.Click, cmdCW135.Click, cmdCW180.Click, cmdCCW225.Click, cmdCCW45.Click, cmdCCW315.Click, cmdCW315.Click, _
+        cmdCCW180.Click, cmdCCW360.Click, cmdCCW135.Click, cmdCW360.Click, cmdCCW270.Click, cmdCW270.Click, cmdCW90.Click, cmdCCW90.Click
+        If DataGridViewList.RowCount <= 0 Then Exit Sub
+        Grid_Set_Data(ALPHABET(Val(CType(sender, Button).Tag)), DataGridViewList, "FAN_DIRECTION", -1)
+    End Sub
+
+    Private Sub FAN_MOTOR_DIR_W_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        FAN_MOTOR_DIR_W.Click, FAN_MOTOR_DIR_X.Click, FAN_MOTOR_DIR_Y.Click, FAN_MOTOR_DIR_Z.Click
+        If DataGridViewList.RowCount <= 0 Then Exit Sub
+        Grid_Set_Data(CType(sender, Button).Text, DataGridViewList, "FAN_MOTOR_DIR", -1)
+    End Sub
+
     Private Sub BT_WORK_FOLDER_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_WORK_FOLDER.Click
 
         Dim WORKING_FOLDER_NAME As String
