@@ -378,6 +378,11 @@ L0:
 
         Dim SPEC_CODE As String = ""
         Dim SPEC_NAME As String = ""
+        For Each ROW As DataRow In table.Rows
+            SPEC_CODE = SPEC_CODE & IIf(SPEC_CODE = "", "", "@") & ROW("CODE")
+            SPEC_NAME = SPEC_NAME & IIf(SPEC_NAME = "", "", "@") & ROW("코드명칭")
+            Me.TB모델.Items.Add(ROW("CODE"))
+        Next
 
         ' Needs TB모델 to have at least one item; otherwise the error jumps to L0 and the
         ' bearing lists are not filled.

@@ -308,6 +308,24 @@ L0:
 
     End Function
 
+    ''' <summary>
+    ''' This register's numbers, on its own columns (the module's GET_도면번호 numbers DWG_NO): with no
+    ''' number, the next one of this month, yyMM and four digits (2403 → "24030001", "24030002", ...);
+    ''' with a number, its next revision.
+    ''' </summary>
+    Function GET_도면번호(ByVal DWG_NO As String) As String
+        Dim CMD As OleDbCommand
+        Dim 년월 As String = Format(Today.Year Mod 100, "00") & Format(Today.Month, "00")
+        If DWG_NO = "" Then
+            CMD = New OleDbCommand("SELECT MAX([도면번호]) FROM " & TABLE_DWG_WORK_T & " WHERE [도면번호] LIKE ?", SQL_CON())
+            CMD.Parameters.AddWithValue("?", 년월 & "____")
+            Return 년월 & Format(Val(Mid(CMD.ExecuteScalar() & "", 5)) + 1, "0000")
+        End If
+        CMD = New OleDbCommand("SELECT MAX([REVISION]) FROM " & TABLE_DWG_WORK_T & " WHERE [도면번호] = ?", SQL_CON())
+        CMD.Parameters.AddWithValue("?", DWG_NO)
+        Return CStr(Val(CMD.ExecuteScalar() & "") + 1)
+    End Function
+
     Private Sub REVISION_ADD_SAVE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles REVISION_ADD_SAVE.Click
         On Error GoTo L0
 

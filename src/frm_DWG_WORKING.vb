@@ -445,7 +445,9 @@ Public Class frm_DWG_WORKING
     End Sub
 #End Region
 
-    Private Sub TB_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TB_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DWG_NO.GotFocus, OWNER_.GotFocus, PROJECT_NAME.GotFocus, EQUIP_NO.GotFocus, EQUIP_NAME.GotFocus, _
+        DWG_SPEC.GotFocus, DWG_MATERIAL.GotFocus, JEPOOM_NO.GotFocus, EST_NO.GotFocus, CHUL_0.GotFocus, CHUL_1.GotFocus, CHUL_2.GotFocus, CHUL_3.GotFocus, _
+        QTY_0.GotFocus, QTY_1.GotFocus, QTY_2.GotFocus, QTY_3.GotFocus, RE_0.GotFocus, RE_1.GotFocus, RE_2.GotFocus, RE_3.GotFocus
 
         Dim TB As TextBox = sender
         If TB.Text <> "" Then TB.SelectAll()

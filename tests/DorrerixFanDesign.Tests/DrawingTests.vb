@@ -4,6 +4,11 @@ Imports System.IO
 ' boxes and the file dialog are answered by a timer.
 Public Class DrawingTests
 
+    Public Sub New()
+        TestDb.Fresh()
+        IMAGE_PATH = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "IMAGE") & "\"
+    End Sub
+
     Private Shared Function TempDir() As String
         Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "drawing_" & Guid.NewGuid().ToString("N"))).FullName
     End Function
@@ -19,8 +24,13 @@ Public Class DrawingTests
     End Sub
 
     Private Shared Sub Answer(ByVal FILE As String)
-        Dim F As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(W) W.Modal AndAlso W.AcceptButton IsNot Nothing)
-        If F Is Nothing Then Exit Sub
+        Dim F As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(W) W.Modal)
+        If TypeOf F Is frm_Fan_Dir_Select Then
+            ' The direction picker: the third direction, then OK.
+            F.Controls.OfType(Of Button).First(Function(B) CStr(B.Tag) = "3").PerformClick()
+            CType(F, frm_Fan_Dir_Select).cmdOK.PerformClick()
+        End If
+        If F Is Nothing OrElse F.AcceptButton Is Nothing Then Exit Sub
         For Each C As Control In F.Controls
             If C.GetType() Is GetType(ComboBox) AndAlso CType(C, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then C.Text = FILE
         Next
@@ -29,7 +39,6 @@ Public Class DrawingTests
 
     <Fact>
     Public Sub ProductionRegister_NumbersChangesRegistersAndDeletesTheLast()
-        TestDb.Fresh()
         App_Path_WORK_DWG = TempDir()
         Dim SRC As String = Path.Combine(TempDir(), "made.dwg")
         File.WriteAllText(SRC, "drawing")
@@ -62,8 +71,6 @@ Public Class DrawingTests
 
     <Fact>
     Public Sub AutoRequests_ListedSetPerLineAndForAll_AndAProjectOpensInTheDesignScreen()
-        TestDb.Fresh()
-        IMAGE_PATH = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "IMAGE") & "\"
         TestDb.Sql("INSERT INTO SYSTEM_DEF_TABLE_T (TABLE_NAME, SEQ_NO, C_NAME, C_DESC) VALUES ('SALE_ESTIMATE_AUTO_T', 1, 'FAN_DIRECTION', '토출방향')")
         TestDb.Sql("INSERT INTO SALE_PROJECT_View (계약번호, 거래처명) VALUES ('C-1', '한빛건설')")
         TestDb.Sql("INSERT INTO CUST_MANAGER_T (거래처명, 담당자명, 직급) VALUES ('한빛건설', '김철수', '과장')")
@@ -101,6 +108,83 @@ Public Class DrawingTests
         Finally
             FORM.Close()
             DESIGN.Close()
+        End Try
+    End Sub
+
+    ' A part drawing is copied in beside the drawing; the long-shaft drawing is the SHAFT template
+    ' with its DATA texts filled from [_송풍기_장축_T] and the screen.
+    <Fact>
+    Public Sub OlderRegister_PartDrawingAndLongShaftDrawing()
+        App_Path = TempDir()
+        Directory.CreateDirectory(App_Path & "/STD_DWG/SHAFT")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "STD_DWG/SHAFT/AF_12.5.DWG"), App_Path & "/STD_DWG/SHAFT/AF_12.5.DWG")
+        TestDb.Sql("INSERT INTO ERPCODE (코드그룹, CODE, 코드명칭) VALUES ('FAN', 'AFS', 'AIR FOIL 분리형')")
+        TestDb.Sql("INSERT INTO _송풍기_장축_T VALUES ('AF', 12.5, 100, 10, 20, 30, 40, 50, 60, 70, 80, 90, 100, 5, 6, 7)")
+        Dim SRC As String = Path.Combine(TempDir(), "part.dwg"), NO As String = Today.ToString("yyMM") & "0001"
+        File.WriteAllText(SRC, "part")
+        Dim FORM As New frm_DWG_WORK
+        Try
+            FORM.Show()
+            Answering(Sub() FORM.BT신규등록.PerformClick(), SRC)
+            Answering(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(FORM.TB케이싱도면, {EventArgs.Empty}), SRC)
+            Assert.Equal("part", File.ReadAllText(Path.Combine(App_Path, "DOC/DWG", NO.Substring(0, 4), NO & "_C.DWG")))
+            FORM.TB모델.Text = "AFS"
+            FORM.TB규격.Text = "AF-12.5"
+            FORM.TBEQUIP.Text = "EF-1"
+            Answering(Sub() FORM.Button1.PerformClick())
+            Dim SAVED() As String = File.ReadAllLines(Path.Combine(App_Path, "DOC/DWG", NO.Substring(0, 4), NO & "_S.DWG"))
+            ' A = 500, B = A + 100 - 10 - 20, T the drawing's name.
+            Assert.Contains("AcDbText" & vbTab & "DATA" & vbTab & "500" & vbTab & "210,190,0" & vbTab & "Height=3.5", SAVED)
+            Assert.Contains("AcDbText" & vbTab & "DATA" & vbTab & "570" & vbTab & "120,120,0" & vbTab & "Height=3.5", SAVED)
+            Assert.Contains("AcDbText" & vbTab & "DATA" & vbTab & "EF-1" & vbTab & "300,30,0" & vbTab & "Height=3.5", SAVED)
+            Assert.Contains("AcDbText" & vbTab & "DATA" & vbTab & NO & "_S" & vbTab & "300,10,0" & vbTab & "Height=3.5", SAVED)
+        Finally
+            FORM.Close()
+        End Try
+    End Sub
+
+    ' The older register numbers its drawings yyMM and four digits, revisions -Rnn, in DOC\DWG.
+    <Fact>
+    Public Sub OlderRegister_NewRevisionChangeBulkCopyDirectionAndDeleteTheLast()
+        App_Path = TempDir()
+        TestDb.Sql("INSERT INTO ERPCODE (코드그룹, CODE, 코드명칭) VALUES ('FAN', 'AFS', 'AIR FOIL 분리형')")
+        TestDb.Sql("INSERT INTO FAN_BEARING_T (Number) VALUES ('UCP210')")
+        Dim SRC As String = Path.Combine(TempDir(), "fan.dwg"), NO As String = Today.ToString("yyMM")
+        File.WriteAllText(SRC, "drawing")
+        Dim FORM As New frm_DWG_WORK
+        Try
+            FORM.Show()
+            Assert.Equal({"AFS"}, FORM.TB모델.Items.Cast(Of String))
+            Assert.Equal(2, FORM.TBF_BEARING.Items.Count)
+            FORM.TB거래처.Text = "한빛건설"
+            Answering(Sub() FORM.BT신규등록.PerformClick(), SRC)
+            Assert.Equal(NO & "0001", FORM.TB도면번호.Text)
+            Assert.Equal("drawing", File.ReadAllText(Path.Combine(App_Path, "DOC/DWG", NO, NO & "0001.DWG")))
+            FORM.bt검색.PerformClick()
+            Answering(Sub() FORM.TB도면선택.PerformClick(), SRC)
+            Answering(Sub() FORM.REVISION_ADD_SAVE.PerformClick())
+            Assert.True(File.Exists(Path.Combine(App_Path, "DOC/DWG", NO, NO & "0001-R01.DWG")))
+            FORM.DataGridView.CurrentCell = FORM.DataGridView.Rows(0).Cells(0)
+            Assert.Equal("1", FORM.TBREVISION.Text)
+            FORM.TB비고1.Text = "수정"
+            Answering(Sub() FORM.BT_EXIT.PerformClick())
+            Assert.Equal("3", FORM.TB방향.Text)
+            Answering(Sub() FORM.BT수정등록.PerformClick())
+            Assert.Equal("수정 3", TestDb.Sql("SELECT 비고1 || ' ' || 방향 FROM DWG_WORK_T WHERE REVISION = 1"))
+
+            FORM.TB도면선등록.Text = "2"
+            Answering(Sub() FORM.도면선등록.PerformClick())
+            FORM.bt검색.PerformClick()
+            Assert.Equal(NO & "0003", FORM.DataGridView.Rows(0).Cells("도면번호").Value)
+            FORM.DataGridView.CurrentCell = FORM.DataGridView.Rows(3).Cells(0)
+            FORM.내용복사BTN.PerformClick()
+            Assert.Equal("수정", FORM.TB비고1.Text)
+            FORM.BT엑셀로.PerformClick()
+            Assert.Equal("도면번호", COMMON_ExcelApp.ActiveSheet.Range("A3").Value)
+            Answering(Sub() FORM.BT도면삭제.PerformClick())
+            Assert.Equal(0L, TestDb.Sql("SELECT COUNT(*) FROM DWG_WORK_T WHERE 도면번호 = ?", NO & "0003"))
+        Finally
+            FORM.Close()
         End Try
     End Sub
 End Class
