@@ -44,8 +44,8 @@ Public Class frm_Dwg_Upload
         Dim STR_조립코드 As String
         MOTOR_BASE.Items.Clear()
         For iCount As Integer = 0 To _AHU_DEF_COMBO_LIST_REC.GetUpperBound(0)
-            ' The loop stops at the first record that is not a named 모터베이스 row, so only the rows
-            ' before it are listed. A default is selected only on that exit path.
+            ' Records before the 모터베이스 rows are passed over; the first record after them ends the
+            ' loop.
             If _AHU_DEF_COMBO_LIST_REC(iCount).TABLE_NAME = "모터베이스" And _AHU_DEF_COMBO_LIST_REC(iCount).C_NAME <> "" Then
                 ' The 6P rating is shown only when VALUE(1) is positive.
                 If Val(_AHU_DEF_COMBO_LIST_REC(iCount).VALUE(1)) > 0 Then
@@ -54,15 +54,14 @@ Public Class frm_Dwg_Upload
                     STR_조립코드 = _AHU_DEF_COMBO_LIST_REC(iCount).C_NAME & " - 4P" & _AHU_DEF_COMBO_LIST_REC(iCount).VALUE(1) & " kW"
                 End If
                 MOTOR_BASE.Items.Add(STR_조립코드)
-            Else
-                If MOTOR_BASE.Items.Count > 0 Then
-                    MOTOR_BASE.SelectedIndex = 0
-                End If
+            ElseIf MOTOR_BASE.Items.Count > 0 Then
                 Exit For
             End If
         Next
-        ' The external base is always added last, even when no motor base rows were found.
+        ' The external base is always added last, even when no motor base rows were found; the first
+        ' base is the default.
         MOTOR_BASE.Items.Add("0000 - 외장형")
+        MOTOR_BASE.SelectedIndex = 0
 
         Dim th_Control As System.Windows.Forms.Control
         Dim th_Button As System.Windows.Forms.Button

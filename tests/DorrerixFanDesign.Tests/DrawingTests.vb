@@ -13,6 +13,18 @@ Public Class DrawingTests
         Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "drawing_" & Guid.NewGuid().ToString("N"))).FullName
     End Function
 
+    ' Debian's FTP server (python3-pyftpdlib) over ROOT on a free loopback port, where FTPSITE points.
+    Private Shared Function FtpServer(ByVal ROOT As String) As System.Diagnostics.Process
+        Dim L As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, 0)
+        L.Start()
+        Dim PORT As Integer = CType(L.LocalEndpoint, System.Net.IPEndPoint).Port
+        L.Stop()
+        FTPSITE = "127.0.0.1:" & PORT : FTP_USER = "u" : FTP_PW = "p"
+        Dim P = System.Diagnostics.Process.Start(New System.Diagnostics.ProcessStartInfo("/usr/bin/python3", "-m pyftpdlib -i 127.0.0.1 -p " & PORT & " -u u -P p -w -d " & ROOT) With {.UseShellExecute = False})
+        Threading.SpinWait.SpinUntil(Function() New System.Net.Sockets.TcpClient().ConnectAsync("127.0.0.1", PORT).ContinueWith(Function(T) Not T.IsFaulted).Result, 5000)
+        Return P
+    End Function
+
     ' Runs ACT while a timer answers each modal window: a file dialog takes FILE, a message box its
     ' default button (Yes, OK).
     Private Shared Sub Answering(ByVal ACT As Action, Optional ByVal FILE As String = "")
@@ -185,6 +197,61 @@ Public Class DrawingTests
             Assert.Equal(0L, TestDb.Sql("SELECT COUNT(*) FROM DWG_WORK_T WHERE 도면번호 = ?", NO & "0003"))
         Finally
             FORM.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ContractDrawings_ContractItemsAndEachItemsAttachments()
+        TestDb.Sql("INSERT INTO SALE_PROJECT_View (계약번호, 거래처명, 프로젝트명) VALUES ('K-1', '한빛건설', '물류센터'), ('K-2', '대한기계', '공장')")
+        TestDb.Sql("INSERT INTO SALE_PROJECT_ITEM_View (계약번호, 제조번호, 모델) VALUES ('K-1', 'J-11', 'AF'), ('K-1', 'J-12', 'SF')")
+        TestDb.Sql("INSERT INTO SYSTEM_UPLOAD_FILE_T (FILE_TYPE, FILE_NO, REVISION, SEQ_NO, FILE_NAME) VALUES ('JEJO_DWG', 'J-12', '0', 1, 'casing.dwg')")
+        Dim FORM As New frm_Dwg_Manager
+        Try
+            FORM.Show()
+            FORM.PROJECT_NAME.Text = "물류"
+            FORM.bt검색.PerformClick()
+            Assert.Equal(1, FORM.DataGridView.RowCount)
+            Assert.Equal(2, FORM.DataGridView_Detail.RowCount)
+            FORM.DataGridView_Detail.CurrentCell = FORM.DataGridView_Detail.Rows(1).Cells("제조번호")
+            Assert.Equal("J-12", FORM.I_JE_ID.Text)
+            Assert.Equal({"casing.dwg"}, FORM.My_UPLOAD_FILE.LB_첨부화일.Items.Cast(Of Object).Select(Function(I) I.ToString()))
+        Finally
+            FORM.Close()
+        End Try
+    End Sub
+
+    ' Fan type TF (initial TFAN, bearing B1, outlet A, motor W) in size 450 and one motor base M100.
+    <Fact>
+    Public Sub StandardDrawings_CodeBuiltFromTheChoices_UploadedDownloadedAndDeleted()
+        TestDb.Sql("INSERT INTO FAN_DATA_MENU_INFO_T (DISP_SEQ, FanInitial, FAN_DEFINE_NO, FanName, FanDName, FanAsmName, FanDefaultDName, FanAsmNameDefault, Fan_DType, MOTOR, TOCHUL, USE_OK) VALUES (1, 'TFAN', 7, 'TF', 'STD', '벨트', 1, 1, 'B1', 'W', 'A', 1)")
+        TestDb.Sql("INSERT INTO FAN_DATA_DEFINE_T (FAN_TYPE_NO, FAN_SIZE, FAN_USE) VALUES (7, 450, 1)")
+        TestDb.Sql("INSERT INTO SYSTEM_DEF_DESIGN_T (TABLE_NAME, C_NAME, SEQ_NO, VALUE_01, VALUE_02) VALUES ('FAN_PRJ_DESIGN_T', 'X', 1, '', ''), ('모터베이스', 'M100', 1, '7.5', '5.5')")
+        _FAN_INFO_REC_INIT()
+        _AHU_DEF_DESIGN_T_RECORD_INIT()
+        Dim ROOT As String = TempDir(), FTP = FtpServer(ROOT)
+        App_Path = TempDir()
+        App_Path_STD_DWG = App_Path & "/STD"
+        Dim DWG As String = Path.Combine(TempDir(), "TFAN0450B1M100BY.dwg")
+        File.WriteAllText(DWG, "standard")
+        Dim FORM As New frm_Dwg_Upload
+        Try
+            FORM.Show()
+            FORM.cmdCW90.PerformClick()
+            FORM.btnMotorY.PerformClick()
+            Assert.Equal("TFAN0450B1M100BY", FORM.TB표준도면코드.Text)
+
+            Answering(Sub() FORM.BT_STD_DWG_UPLOAD.PerformClick(), DWG)
+            Assert.Equal("standard", File.ReadAllText(ROOT & "/DORRERIX_FAN/STD_DWG/TFAN0450B1M100BY.ZIP"))
+            Assert.Equal("standard", File.ReadAllText(App_Path & "/STD/FAN0/0450/TFAN0450B1M100BY.DWG"))
+            Assert.Equal("TF 0450 M100 B Y", TestDb.Sql("SELECT FAN_TYPE || ' ' || FAN_SIZE || ' ' || MOTOR_BASE || ' ' || DIRECTION_FAN || ' ' || DIRECTION_MOTOR FROM FAN_STD_DWG_T"))
+            ' Opening the folder after the download fails under Mono; the message is answered.
+            Answering(Sub() FORM.BT_STD_DWG_DOWNLOAD.PerformClick())
+            Assert.Equal("standard", File.ReadAllText(App_Path & "/STD_DWG/" & Today.ToString("yyyyMMdd") & "/TFAN0450B1M100BY.DWG"))
+            Answering(Sub() FORM.BT_DELETE.PerformClick())
+            Assert.Equal(0L, TestDb.Sql("SELECT COUNT(*) FROM FAN_STD_DWG_T"))
+        Finally
+            FORM.Close()
+            FTP.Kill()
         End Try
     End Sub
 End Class
