@@ -254,4 +254,26 @@ Public Class DrawingTests
             FTP.Kill()
         End Try
     End Sub
+
+    ' The texts on layer 내용변경 that name a field take the project's value, the rest stay.
+    <Fact>
+    Public Sub StandardDrawingForAProject_TakesTheProjectsValuesInItsMarkedTexts()
+        Dim DIR As String = TempDir()
+        File.WriteAllLines(DIR & "/STD.DWG", {"AcDbLine" & vbTab & "FRAME" & vbTab & vbTab & "0,0,0 420,0,0" & vbTab,
+            "AcDbText" & vbTab & "내용변경" & vbTab & "b" & vbTab & "10,10,0" & vbTab, "AcDbText" & vbTab & "내용변경" & vbTab & "SE" & vbTab & "10,20,0" & vbTab,
+            "AcDbText" & vbTab & "내용변경" & vbTab & "SP" & vbTab & "10,30,0" & vbTab, "AcDbText" & vbTab & "내용변경" & vbTab & "MG" & vbTab & "10,40,0" & vbTab,
+            "AcDbText" & vbTab & "TITLE" & vbTab & "SP" & vbTab & "10,50,0" & vbTab})
+        With _MAIN_FORM_TABLE_T_REC
+            .STD_DWG_FULL_NAME = DIR & "/STD.DWG"
+            .STD_DWG_NAME = "TFAN0450B1M100BY"
+            .PRJ_CUSTOMER = "한빛건설"
+            .DESIGN_OPER_AIR_CMM_UNIT = "㎥/min"
+        End With
+        SearchData = {New 검색정보 With {.회전수 = 1250}}
+        SelectedModelIndex = 0
+
+        Assert.Equal("표준을 사용한 도면작성을 완료하였습니다.", MAKE_STD_DWG_DIRECT(DIR & "/EF-1.DWG"))
+        Assert.Equal({"TFAN0450B1M100BY", "1250", "한빛건설", "", "SP"}, File.ReadAllLines(DIR & "/EF-1.DWG").Where(Function(L) L.StartsWith("AcDbText")).Select(Function(L) L.Split(vbTab(0))(2)))
+        Assert.False(File.Exists(DIR & "/EF-1.BAK"))
+    End Sub
 End Class
