@@ -109,9 +109,8 @@ Public Class frm_LogSearch
         If sqlWhere <> "" Then
             sqlWhere = " WHERE " & sqlWhere
         Else
-            ' With no filter, only a lower bound of the current two-digit year and month is
-            ' applied.
-            sqlWhere = " WHERE ( LOG_DATE >= '" & Format(Now, "yyMM") & "' ) "
+            ' With no filter, only a lower bound of the current year and month is applied.
+            sqlWhere = " WHERE ( LOG_DATE >= '" & Format(Now, "yyyyMM") & "' ) "
         End If
 
         sqlString = sqlString & sqlWhere & " ORDER BY LOG_DATE desc, USER_ID, LOG_TYPE "

@@ -1246,3 +1246,26 @@ CREATE VIEW f_SALE_LIST AS
   SELECT CASE WHEN 출고일자 < 납기일자 THEN '이전출고' WHEN 출고일자 > 납기일자 THEN '이후출고' ELSE '출고일자' END,
          출고일자, 거래처명, 프로젝트명, 단가, 출고수량, 출고수량 * 단가, 영업부담당자, 계약관리번호
   FROM _계약_출고_View WHERE 출고일자 IS NOT NULL;
+
+-- Definition rows the screens read to work (the plainest working form): the unit lists of the
+-- design screen (a code row and its display row, MAKE_UNIT_DISP_INIT), the schedules' job types
+-- and their colours (_업무구분, _업무구분_색상 by position), those colours by name, and the motor
+-- kW steps with their HP (the design screen's kW list).
+INSERT INTO SYSTEM_DEF_DESIGN_T (TABLE_NAME, C_NAME, SEQ_NO, VALUE_00, VALUE_01, VALUE_02) VALUES
+  ('FAN_PRJ_DESIGN_T', 'DESIGN_OPER_AIR_CMM_UNIT', 1, 'CMM', 'CMH', 'CMS'),
+  ('FAN_PRJ_DESIGN_T', 'DESIGN_OPER_AIR_CMM_UNIT_UNIT', 2, '㎥/min', '㎥/h', '㎥/s'),
+  ('FAN_PRJ_DESIGN_T', 'DESIGN_OPER_AIR_PRESS_UNIT', 3, 'MMAQ', 'PA', 'KPA'),
+  ('FAN_PRJ_DESIGN_T', 'DESIGN_OPER_AIR_PRESS_UNIT_UNIT', 4, 'mmAq', 'Pa', 'kPa');
+INSERT INTO SYSTEM_DEF_DESIGN_T (TABLE_NAME, C_NAME, SEQ_NO, VALUE_00, VALUE_01, VALUE_02, VALUE_03) VALUES
+  ('_변수_정의', '_업무구분', 1, '영업', '기술', '지원', '생산'),
+  ('_변수_정의', '_업무구분_색상', 2, 'Blue', 'Red', 'Green', 'Orange');
+INSERT INTO SYSTEM_WINDOWS_COLOR_T (COLOR_NAME, COLOR_CODE, R, G, B, RGB) VALUES
+  ('Black', '#000000', 0, 0, 0, 0),
+  ('Blue', '#0000FF', 0, 0, 255, 16711680),
+  ('Green', '#008000', 0, 128, 0, 32768),
+  ('Orange', '#FFA500', 255, 165, 0, 42495),
+  ('Red', '#FF0000', 255, 0, 0, 255);
+INSERT INTO MOTOR_KW_HP_T (KW, HP) VALUES
+  (0.75, 1), (1.5, 2), (2.2, 3), (3.7, 5), (5.5, 7.5), (7.5, 10), (11, 15), (15, 20), (18.5, 25),
+  (22, 30), (30, 40), (37, 50), (45, 60), (55, 75), (75, 100), (90, 125), (110, 150), (132, 175),
+  (160, 215), (200, 270);
