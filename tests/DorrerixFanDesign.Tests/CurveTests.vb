@@ -4,17 +4,6 @@ Imports System.Reflection
 ' Windows raises them, so the forms' Handles and AddHandler wiring run. Message boxes are
 ' answered with their default button.
 Public Class CurveTests
-    Implements IDisposable
-
-    ' The screens read the grid-line tables once into module arrays (GRID_LINE_정압 Nothing means
-    ' unread); each test reads its own database's and leaves them unread for the next.
-    Public Sub New()
-        GRID_LINE_정압 = Nothing
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        GRID_LINE_정압 = Nothing
-    End Sub
 
     Private Shared Function Scalar(ByVal SQL_TEXT As String) As Double
         Return CDbl(TestDb.Sql(SQL_TEXT))
@@ -45,23 +34,6 @@ Public Class CurveTests
         If WAIT Then Threading.Thread.Sleep(1100)
         Mouse(C, "MouseMove", MouseButtons.Left, New PointF(P.X + DX, P.Y + DY))
         Mouse(C, "MouseUp", MouseButtons.Left, New PointF(P.X + DX, P.Y + DY))
-    End Sub
-
-    ' Runs ACT while a timer presses the default button of any message box (under Mono, disposing a
-    ' form's grid raises its SelectionChanged, whose redraw on the half-disposed form reports errors).
-    Private Shared Sub Answering(ByVal ACT As Action)
-        Dim T As New Timer With {.Interval = 200}
-        AddHandler T.Tick, Sub()
-                               For Each F As Form In Application.OpenForms
-                                   If F.Modal AndAlso F.AcceptButton IsNot Nothing Then F.AcceptButton.PerformClick() : Exit For
-                               Next
-                           End Sub
-        T.Start()
-        Try
-            ACT()
-        Finally
-            T.Dispose()
-        End Try
     End Sub
 
     ' Copies the rows as a spreadsheet does (tab-separated lines) for the grid's 붙여넣기 item.
@@ -194,13 +166,33 @@ Public Class CurveTests
     End Sub
 
     <Fact>
-    Public Sub FanCurve_RpmGraph_ScalesByFanLaws()
+    Public Sub FanCurve_WindowClosed_ShowsNoMessage()
+        TestDb.Fresh()
+        SeedFanType()
+        Assert.Equal(0, Answering(Sub()
+                                      Dim F As New frm_Fan_Curve_Manager
+                                      F.Show()
+                                      Application.DoEvents()
+                                      F.Close()
+                                      Application.DoEvents()
+                                  End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub FanCurve_CopyPasteAndRpmGraph_KeepRowsAndScaleByFanLaws()
         TestDb.Fresh()
         SeedFanType()
         Answering(Sub()
             Using F As New frm_Fan_Curve_Manager
                 F.Show()
                 Application.DoEvents()
+                ' 복사하기 then 붙여넣기 gives the same rows back and redraws them.
+                F.복사하기ToolStripMenuItem.PerformClick()
+                F.CurveDataGrid.Item(1, 2).Value = 1
+                F.ToolStripMenuItem1.PerformClick()
+                Assert.Equal(78, CDbl(F.CurveDataGrid.Item(1, 2).Value))
+                Assert.Equal(5, Points(F).Count)
+
                 F.TB_RPMTEST.Text = "2000"
                 F.Button2.PerformClick()
                 Assert.Equal(New PointF(200, 320), Points(F)(0).LogicalPT)
