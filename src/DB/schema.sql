@@ -1249,8 +1249,7 @@ CREATE VIEW f_SALE_LIST AS
 
 -- Definition rows the screens read to work (the plainest working form): the unit lists of the
 -- design screen (a code row and its display row, MAKE_UNIT_DISP_INIT), the schedules' job types
--- and their colours (_업무구분, _업무구분_색상 by position), those colours by name, and the motor
--- kW steps with their HP (the design screen's kW list).
+-- and their colours (_업무구분, _업무구분_색상 by position), and those colours by name.
 INSERT INTO SYSTEM_DEF_DESIGN_T (TABLE_NAME, C_NAME, SEQ_NO, VALUE_00, VALUE_01, VALUE_02) VALUES
   ('FAN_PRJ_DESIGN_T', 'DESIGN_OPER_AIR_CMM_UNIT', 1, 'CMM', 'CMH', 'CMS'),
   ('FAN_PRJ_DESIGN_T', 'DESIGN_OPER_AIR_CMM_UNIT_UNIT', 2, '㎥/min', '㎥/h', '㎥/s'),
@@ -1265,7 +1264,3 @@ INSERT INTO SYSTEM_WINDOWS_COLOR_T (COLOR_NAME, COLOR_CODE, R, G, B, RGB) VALUES
   ('Green', '#008000', 0, 128, 0, 32768),
   ('Orange', '#FFA500', 255, 165, 0, 42495),
   ('Red', '#FF0000', 255, 0, 0, 255);
-INSERT INTO MOTOR_KW_HP_T (KW, HP) VALUES
-  (0.75, 1), (1.5, 2), (2.2, 3), (3.7, 5), (5.5, 7.5), (7.5, 10), (11, 15), (15, 20), (18.5, 25),
-  (22, 30), (30, 40), (37, 50), (45, 60), (55, 75), (75, 100), (90, 125), (110, 150), (132, 175),
-  (160, 215), (200, 270);
