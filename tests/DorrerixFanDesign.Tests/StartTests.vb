@@ -4,20 +4,6 @@ Imports System.Reflection
 ' department schedule calendar and its entry screen, through the forms' own handlers.
 Public Class StartTests
 
-    ' Runs ACT while a timer presses the default button (Yes, OK) of any message box and hands any
-    ' other modal form to ON_FORM.
-    Private Shared Sub Answering(ByVal ACT As Action, Optional ByVal ON_FORM As Action(Of Form) = Nothing)
-        Using T As New Timer With {.Interval = 200}
-            AddHandler T.Tick, Sub()
-                                   Dim M As Form = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(F) F.Modal)
-                                   If M Is Nothing Then Return
-                                   If M.AcceptButton IsNot Nothing Then M.AcceptButton.PerformClick() Else If ON_FORM IsNot Nothing Then T.Stop() : ON_FORM(M)
-                               End Sub
-            T.Start()
-            ACT()
-        End Using
-    End Sub
-
     Private Shared Function Box(ByVal F As Form, ByVal NAME As String) As Control
         Return F.Controls.Find(NAME, True)(0)
     End Function
@@ -45,9 +31,6 @@ Public Class StartTests
             My.Computer.Registry.SetValue(KEY, "AUTODWG", OLD)
             F.MdiChildren.Single().Close()
             F.Dispose()
-            ' The design screen loaded this empty database's graph grid lines; later screens load their own.
-            GRID_LINE_정압 = Nothing
-            GRID_LINE_풍량_그래프 = Nothing
         End Try
     End Sub
 
@@ -59,12 +42,12 @@ Public Class StartTests
             F.Show()
             Box(F, "tb_UserID").Text = "off"
             Box(F, "tb_PWD").Text = "pw"
-            Answering(Sub() CType(Box(F, "btn_LogIn"), Button).PerformClick())
+            TestDb.Answering(Sub() CType(Box(F, "btn_LogIn"), Button).PerformClick())
             Assert.Equal("사용불가 아이디입니다.", Box(F, "msg").Text)
             Box(F, "tb_UserID").Text = "tester"
             Box(F, "tb_PWD").Text = "bad"
             For I As Integer = 1 To 3
-                Answering(Sub() CType(Box(F, "btn_LogIn"), Button).PerformClick())
+                TestDb.Answering(Sub() CType(Box(F, "btn_LogIn"), Button).PerformClick())
             Next
             Assert.False(F.Visible)
         End Using
@@ -74,7 +57,7 @@ Public Class StartTests
             Box(F, "tb_UserID").Text = "TESTER"
             Box(F, "tb_PWD").Text = "pw"
             Box(F, "PWD_CHANGE").Text = "new"
-            Answering(Sub() CType(Box(F, "BT_ChangePW"), Button).PerformClick())
+            TestDb.Answering(Sub() CType(Box(F, "BT_ChangePW"), Button).PerformClick())
             Box(F, "tb_PWD").Text = "NEW"
             F.ID_PW_CONFIRM()
             Assert.True(F.LoginOk)
@@ -175,11 +158,17 @@ Public Class StartTests
             CAL.MonthYear_Click(New Button With {.Tag = 0}, EventArgs.Empty)
             Assert.Single(Shown("영업-갑-견적"))
 
+            ' 일정등록 opens the entry screen on the clicked day.
             Dim OPENED As String = ""
-            Answering(Sub() F.BT_SCHEDULE.PerformClick(), Sub(E As Form)
-                                                                OPENED = CType(E, frm_Schedule_Manager_Input).S_DATE.Value.ToString("yyyyMMdd")
-                                                                E.Close()
-                                                            End Sub)
+            Using T As New Timer With {.Interval = 200}
+                AddHandler T.Tick, Sub()
+                                       Dim E = Application.OpenForms.OfType(Of frm_Schedule_Manager_Input)().FirstOrDefault()
+                                       If E Is Nothing Then Return
+                                       T.Stop() : OPENED = E.S_DATE.Value.ToString("yyyyMMdd") : E.Close()
+                                   End Sub
+                T.Start()
+                F.BT_SCHEDULE.PerformClick()
+            End Using
             Assert.Equal(YM & "11", OPENED)
         End Using
     End Sub
@@ -195,22 +184,22 @@ Public Class StartTests
             F.S_DATE.Value = New Date(2026, 3, 30)
             F.E_DATE.Value = New Date(2026, 4, 2)
             F.PROJECT_NAME.Text = "현장"
-            Answering(Sub() F.btADD.PerformClick())
-            Answering(Sub() F.btADD.PerformClick())
+            TestDb.Answering(Sub() F.btADD.PerformClick())
+            TestDb.Answering(Sub() F.btADD.PerformClick())
             Dim NO As String = Format(Now, "yyyyMM") & "0002"
             Assert.Equal(NO, F.SCHEDUL_NO.Text)
             Assert.Equal("기술/20260330/20260402/시험자/현장", TestDb.Sql("SELECT JOB_GUBUN || '/' || S_DATE || '/' || E_DATE || '/' || USER_NAME || '/' || PROJECT_NAME FROM MANAGER_SCHEDULE_T WHERE SCHEDUL_NO = ?", NO))
             Assert.True(F.CHANGE_DATA)
 
             F.CONTENTS.Text = "변경"
-            Answering(Sub() F.BT_UPDATE.PerformClick())
+            TestDb.Answering(Sub() F.BT_UPDATE.PerformClick())
             Assert.Equal("변경", TestDb.Sql("SELECT CONTENTS FROM MANAGER_SCHEDULE_T WHERE SCHEDUL_NO = ?", NO))
 
             F.SCHEDUL_NO_SEARCH = NO
             F.bt검색.PerformClick()
             Assert.Equal(1, F.DataGridView.RowCount)
             Assert.Equal("2026-03-30", F.S_DATE.Text)
-            Answering(Sub() F.BTN_DELETE.PerformClick())
+            TestDb.Answering(Sub() F.BTN_DELETE.PerformClick())
             Assert.Equal(1L, TestDb.Sql("SELECT COUNT(*) FROM MANAGER_SCHEDULE_T"))
         End Using
     End Sub
