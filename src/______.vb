@@ -1,4 +1,4 @@
-﻿Imports System.ComponentModel
+Imports System.ComponentModel
 Imports System.Data
 Imports System.Data.OleDb
 Imports System.Drawing
