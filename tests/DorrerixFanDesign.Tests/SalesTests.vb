@@ -215,7 +215,6 @@ Public Class SalesTests
         TestDb.Sql("INSERT INTO FAN_PER_SEARCH_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, CMM, MMAQ, BKW, DBA) VALUES (7, 450, 0, 100, 100, 3, 80), (7, 450, 0, 200, 90, 4, 80), (7, 450, 0, 300, 70, 5, 80), (7, 450, 0, 400, 40, 5.5, 80)")
         TestDb.Sql("INSERT INTO MOTOR_KW_HP_T (KW, HP) VALUES (3.7, 5), (5.5, 7.5)")
         MOTOR_KW_HP_REC = Nothing
-        TestDb.Sql("INSERT INTO SYSTEM_DEF_DESIGN_T (TABLE_NAME, C_NAME, SEQ_NO, VALUE_00, VALUE_01, VALUE_02) VALUES ('FAN_PRJ_DESIGN_T', 'DESIGN_OPER_AIR_CMM_UNIT', 1, 'CMM', 'CMH', ''), ('FAN_PRJ_DESIGN_T', 'DESIGN_OPER_AIR_CMM_UNIT_UNIT', 1, '㎥/min', '㎥/h', ''), ('FAN_PRJ_DESIGN_T', 'DESIGN_OPER_AIR_PRESS_UNIT', 1, 'MMAQ', 'PA', ''), ('FAN_PRJ_DESIGN_T', 'DESIGN_OPER_AIR_PRESS_UNIT_UNIT', 1, 'mmAq', 'Pa', '')")
         Dim DESIGN As New frm_MainForm
         DESIGN.Show()
         F.BT견적서열기.PerformClick()
