@@ -217,7 +217,7 @@ Public Class HelpersTests
     <Fact>
     Public Sub EstimateScreen_TakesColumnDescriptionsAsTooltips()
         TestDb.Fresh()
-        Sql("INSERT INTO " & TABLE_SYSTEM_DEF_TABLE_T & " ([TABLE_NAME],[SEQ_NO],[C_NAME],[C_DESC]) VALUES (?,?,?,?)", TABLE_SALE_ESTIMATE_T, 1, "EST_USER", "견적 담당자")
+        Sql("UPDATE " & TABLE_SYSTEM_DEF_TABLE_T & " SET C_DESC = ? WHERE TABLE_NAME = ? AND C_NAME = ?", "견적 담당자", TABLE_SALE_ESTIMATE_T, "EST_USER")
         Dim FORM As New frm_SA_ESTIMATE
         Try
             FORM.Show()
