@@ -48,6 +48,14 @@ Public Class MainWindowTests
         Return Nothing
     End Function
 
+    ' The menu item opens a screen of that type (closed again after).
+    Private Shared Sub AssertOpens(ByVal ITEM As String, ByVal T As Type)
+        Click(ITEM)
+        Dim F = Opened(T)
+        Assert.NotNull(F)
+        F.Dispose()
+    End Sub
+
     <Fact>
     Public Sub WindowMenu_CascadesAndTilesTheOpenScreens()
         Using M = Start()
@@ -68,12 +76,9 @@ Public Class MainWindowTests
     <Fact>
     Public Sub DrawingAndCurveEntries_OpenTheirScreens()
         Using M = Start()
-            Click("도면대장관리ToolStripMenuItem")
-            Assert.NotNull(Opened(GetType(frm_DWG_WORK)))
-            Click("계약도면관리ToolStripMenuItem")
-            Assert.NotNull(Opened(GetType(frm_Dwg_Manager)))
-            Click("외부커브복사하기직교2ToolStripMenuItem")
-            Assert.NotNull(Opened(GetType(frm_Curve_Manager)))
+            AssertOpens("도면대장관리ToolStripMenuItem", GetType(frm_DWG_WORK))
+            AssertOpens("계약도면관리ToolStripMenuItem", GetType(frm_Dwg_Manager))
+            AssertOpens("외부커브복사하기직교2ToolStripMenuItem", GetType(frm_Curve_Manager))
         End Using
     End Sub
 
@@ -93,6 +98,7 @@ Public Class MainWindowTests
             MOTOR_KW_HP_INIT()
             Assert.Equal({5.5, 7.5, 7.5, 10}, {MOTOR_KW_HP_REC(0).KW, MOTOR_KW_HP_REC(0).HP, MOTOR_KW_HP_REC(1).KW, MOTOR_KW_HP_REC(1).HP})
             Assert.Equal(1L, TestDb.Sql("SELECT COUNT(*) FROM SYSTEM_USER_LOGIN_T WHERE REMARK = 'MOTOR_KW_HP_T 저장'"))
+            F.Dispose()
         End Using
     End Sub
 
