@@ -19,7 +19,8 @@ Public Class SkyCalendar
     '   클릭한 날짜
     '==========================================================
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
-    Private CLICK_DAY As String
+    ' Today's cell starts as the selected one, so until a day is clicked the clicked day is today.
+    Private CLICK_DAY As String = Format(Date.Today, "yyyy-MM-dd")
     Private CLICK_DAY_ As String
     '=========================================================
     ' 문자열 설명
@@ -1122,6 +1123,10 @@ L0:
             Next
 
         Next
+        ' With all 42 cells shown Last_Date is still the last cell; Date_T is then the first date
+        ' past the grid (after an early stop it equals Last_Date), so Back_Last_Date always gives
+        ' the last visible day.
+        Last_Date = Left(Date_T.ToString, 10)
 
     End Sub
 End Class
