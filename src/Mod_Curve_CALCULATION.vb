@@ -2260,7 +2260,8 @@ SUB_ERR_:
             STR_UNIT(1, 1) = "㎥/h"
             STR_UNIT(2, 1) = "L/h"
             STR_UNIT_index = 0
-        ElseIf AIR_VOLUME_UNIT = "㎥/h" Or AIR_VOLUME_UNIT = "㎥/m" Or AIR_VOLUME_UNIT = "㎥/s" Then
+            ' The design record's unit codes CMH, CMM and CMS are these units (UNIT_CHANGE).
+        ElseIf AIR_VOLUME_UNIT = "㎥/h" Or AIR_VOLUME_UNIT = "㎥/m" Or AIR_VOLUME_UNIT = "㎥/s" Or UCase(AIR_VOLUME_UNIT) Like "CM[HMS]" Then
             STR_UNIT(0, 0) = "㎥/s"
             STR_UNIT(1, 0) = "㎥/m"
             STR_UNIT(2, 0) = "㎥/h"

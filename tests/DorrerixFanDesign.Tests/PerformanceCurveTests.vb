@@ -28,8 +28,11 @@ Public Class PerformanceCurveTests
         Return F
     End Function
 
-    ' The QA catalogue of TF-450 (frm_QA_AMCA_NONE_CATALOG): curves at 800, 1000 and 1200 rpm in blue.
+    ' The QA catalogue of TF-450 (frm_QA_AMCA_NONE_CATALOG): curves at 800, 1000 and 1200 rpm in
+    ' blue; the flow scale's grid lines.
     Private Shared Sub Catalogue()
+        Sql("INSERT INTO GRAPH_GRID_LINE_DEFINE_T (GUBUN, MAX_VALUE, LINE_CNT, LINE_VALUE) VALUES ('풍량_그래프', 10, 5, 2), ('풍량_그래프', 1000, 5, 200), ('풍량_그래프', 100000, 5, 20000)")
+        GRID_LINE_풍량_그래프 = Nothing
         Sql("INSERT INTO AMCA_CATALOG_T_NONE (CAT_NO, FANTYPE, FANSIZE, FAN_ANGLE, FAN_TYPE_DETAIL, G_LIST_RPM, G_CMM_S, G_CMM_E, G_CMM_Q, G_MMAQ_S, G_MMAQ_E, G_MMAQ_Q, G_KW_S, G_KW_E, G_KW_Q, MARGINE_DOWN, MARGINE_UP, MARGINE_LR, COLOR_MMAQ, COLOR_KW) VALUES ('1', 'TF', 450, 0, 'STD', '800,1000,1200', 0, 500, 5, 0, 200, 4, 0, 10, 5, 50, 30, 60, 'blue', 'blue')")
     End Sub
 
@@ -52,7 +55,9 @@ Public Class PerformanceCurveTests
         Assert.NotNull(C.pbGraph_VIEW.BackgroundImage)
         Assert.Equal(0, RedPixels(C.pbGraph_VIEW.BackgroundImage))
         Catalogue()
-        C.Drawing_Curve()
+        ' The design screen's flow unit (CMM) labels the flow scales without an error box.
+        AUTODWG = False
+        Assert.Equal(0, TestDb.Answering(Sub() C.Drawing_Curve()))
         Assert.True(RedPixels(C.pbGraph_VIEW.BackgroundImage) > 20)
         C.Dispose()
         F.Close()
