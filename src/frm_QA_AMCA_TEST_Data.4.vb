@@ -221,7 +221,7 @@ Partial Public Class frm_QA_AMCA_TEST_Data
         For I = 0 To S_CNT
             Dim Q As Single = IIf(I = S_CNT, pt정압(MAX_PT - 1).X, pt정압(0).X + (pt정압(MAX_PT - 1).X - pt정압(0).X) * I / S_CNT)
             Dim PT As PointF? = CURVE_정압(0).GetPointOnCurve(Q * ScaleX + 120)
-            ptSEARCH(I) = New PointF(Q, IIf(PT.HasValue, (pbGraph.Height - 40 - PT.Value.Y) / GVar.정압배율, pt정압(IIf(I = 0, 0, MAX_PT - 1)).Y))
+            ptSEARCH(I) = New PointF(Q, If(PT.HasValue, (pbGraph.Height - 40 - PT.Value.Y) / GVar.정압배율, pt정압(IIf(I = 0, 0, MAX_PT - 1)).Y))
         Next
         Call 커브생성(ptSEARCH, _SEARCHSupportPoints, GVar.정압배율, Color.Yellow, CURVE_SEARCH, False)
 
