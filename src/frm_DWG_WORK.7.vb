@@ -80,10 +80,6 @@ Partial Public Class frm_DWG_WORK
             Exit Sub
         End If
 
-        W_SIZE = 500
-        C_SIZE = 75
-        B_SIZE = 50
-        '설명 :  값을 입력하시면 됩니다.
         Dim A1 As Double = W_SIZE + WW0 - WW1 - WW2
         Dim B1 As Double = W_SIZE - XB0 - XB1
         Dim C1 As Double = C_SIZE / 2 + (XE0 + B_SIZE) + XE1

@@ -143,11 +143,15 @@ Public Class DrawingTests
             FORM.TB모델.Text = "AFS"
             FORM.TB규격.Text = "AF-12.5"
             FORM.TBEQUIP.Text = "EF-1"
+            FORM.TB외장_A.Text = "630"
+            FORM.TB외장_D1.Text = "90"
+            FORM.TB외장_D2.Text = "60"
             Answering(Sub() FORM.Button1.PerformClick())
             Dim SAVED() As String = File.ReadAllLines(Path.Combine(App_Path, "DOC/DWG", NO.Substring(0, 4), NO & "_S.DWG"))
-            ' A = 500, B = A + 100 - 10 - 20, T the drawing's name.
-            Assert.Contains("AcDbText" & vbTab & "DATA" & vbTab & "500" & vbTab & "210,190,0" & vbTab & "Height=3.5", SAVED)
-            Assert.Contains("AcDbText" & vbTab & "DATA" & vbTab & "570" & vbTab & "120,120,0" & vbTab & "Height=3.5", SAVED)
+            ' A as typed, B = A + 100 - 10 - 20, D = D1 / 2 + 50 + D2 + 60, T the drawing's name.
+            Assert.Contains("AcDbText" & vbTab & "DATA" & vbTab & "630" & vbTab & "210,190,0" & vbTab & "Height=3.5", SAVED)
+            Assert.Contains("AcDbText" & vbTab & "DATA" & vbTab & "700" & vbTab & "120,120,0" & vbTab & "Height=3.5", SAVED)
+            Assert.Contains("AcDbText" & vbTab & "DATA" & vbTab & "215" & vbTab & "280,120,0" & vbTab & "Height=3.5", SAVED)
             Assert.Contains("AcDbText" & vbTab & "DATA" & vbTab & "EF-1" & vbTab & "300,30,0" & vbTab & "Height=3.5", SAVED)
             Assert.Contains("AcDbText" & vbTab & "DATA" & vbTab & NO & "_S" & vbTab & "300,10,0" & vbTab & "Height=3.5", SAVED)
         Finally
