@@ -81,6 +81,28 @@ Public Class DrawingTests
         End Try
     End Sub
 
+    ' Two drawings made today: the label's yyMMdd range lists both, and DB수정 of the 제작용 one after
+    ' showing it keeps its 도면구분.
+    <Fact>
+    Public Sub ProductionRegister_TodaysDateRangeListsTodaysDrawings_AndAChangeKeepsItsType()
+        Dim FORM As New frm_DWG_WORKING
+        Try
+            FORM.Show()
+            Answering(Sub() FORM.BT신규등록.PerformClick())
+            FORM.DWG_TYPE.Text = "견적용"
+            Answering(Sub() FORM.BT신규등록.PerformClick())
+            FORM.TB작성시작일.Text = Today.ToString("yyMMdd")
+            FORM.TB작성종료일.Text = Today.ToString("yyMMdd")
+            FORM.bt검색.PerformClick()
+            Assert.Equal(2, FORM.DataGridView.RowCount)
+            FORM.DataGridView.CurrentCell = FORM.DataGridView.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells("DWG_NO").Value = "A-0000").Cells(0)
+            Answering(Sub() FORM.BT수정등록.PerformClick())
+            Assert.Equal("제작용 " & Today.ToString("yyMMdd"), TestDb.Sql("SELECT DWG_TYPE || ' ' || U_DATE FROM DWG_WORK_T WHERE DWG_NO = 'A-0000'"))
+        Finally
+            FORM.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub AutoRequests_ListedSetPerLineAndForAll_AndAProjectOpensInTheDesignScreen()
         TestDb.Sql("INSERT INTO SYSTEM_DEF_TABLE_T (TABLE_NAME, SEQ_NO, C_NAME, C_DESC) VALUES ('SALE_ESTIMATE_AUTO_T', 1, 'FAN_DIRECTION', '토출방향')")
