@@ -287,8 +287,11 @@ ERROR_:
 
         ' The grid row is removed only after both deletes succeed, so on error the grid still
         ' shows the row.
+        현장명_검색중 = True
         Data_table.Rows(DataGridView.CurrentRow.Index).Delete()
+        현장명_검색중 = False
         DataGridView.DataSource = Data_table
+        DataGridView_SelectionChanged(Nothing, Nothing)
         Exit Sub
 ERROR_:
         If Err.Number <> 0 Then

@@ -178,12 +178,15 @@ Public Class SalesTests
     End Sub
 
     <Fact>
-    Public Sub Estimate_DeleteRemovesRowWorkbookAndListEntry()
-        Dim F As frm_SA_ESTIMATE = Found(Estimate(), "2401")
+    Public Sub Estimate_DeleteRemovesRowWorkbookAndListEntryAndShowsTheNext()
+        Dim F As frm_SA_ESTIMATE = Estimate()
+        F.EST_PROJECT_NAME_SEARCH.Text = "환기"
+        F.bt검색.PerformClick()
         Answering(Sub() F.BTN_DELETE.PerformClick())
-        Assert.Equal(0L, TestDb.Sql("SELECT COUNT(*) FROM SALE_ESTIMATE_T WHERE EST_NO = '2401-007'"))
-        Assert.False(File.Exists(Book("2401-007")))
-        Assert.Empty(Column(F.DataGridView, "EST_NO"))
+        Assert.Equal(0L, TestDb.Sql("SELECT COUNT(*) FROM SALE_ESTIMATE_T WHERE EST_NO = '2402-001'"))
+        Assert.False(File.Exists(Book("2402-001")))
+        Assert.Equal({"2401-007"}, Column(F.DataGridView, "EST_NO"))
+        Assert.Equal("2401-007", F.EST_NO.Text)
         F.Close()
     End Sub
 
