@@ -128,8 +128,8 @@ Partial Public Class frm_SA_ESTIMATE
 
             If _ESTIMATE_AUTO_SEARCH_REC_TMP.장비번호 = "" Then Exit Do
             _ESTIMATE_AUTO_SEARCH_REC_TMP.품명 = CELL_VALUE(_ESTIMATE_AUTO_SEARCH_REC_TMP.LINE_NO, 2)
-            ' Data columns are fixed: 2 name, 3 model, 4 motor spec, 5 airflow, 6 pressure, then 8
-            ' to 12 for prices, use, location and accessory. Column 7 is not read.
+            ' Data columns are fixed: 2 name, 3 model, 4 motor spec, 5 airflow, 6 pressure, 7
+            ' quantity, then 8 to 12 for prices, use, location and accessory.
             _ESTIMATE_AUTO_SEARCH_REC_TMP.규격_모델 = CELL_VALUE(_ESTIMATE_AUTO_SEARCH_REC_TMP.LINE_NO, 3)
             _ESTIMATE_AUTO_SEARCH_REC_TMP.규격_모터 = CELL_VALUE(_ESTIMATE_AUTO_SEARCH_REC_TMP.LINE_NO, 4)
 
@@ -296,6 +296,7 @@ Partial Public Class frm_SA_ESTIMATE
                 _ESTIMATE_AUTO_SEARCH_REC_TMP.INPUT_MMAQ(0) = Val(_ESTIMATE_AUTO_SEARCH_REC_TMP.정압)
             End If
 
+            _ESTIMATE_AUTO_SEARCH_REC_TMP.수량 = Val(CELL_VALUE(_ESTIMATE_AUTO_SEARCH_REC_TMP.LINE_NO, 7))
             _ESTIMATE_AUTO_SEARCH_REC_TMP.단가 = CELL_VALUE(_ESTIMATE_AUTO_SEARCH_REC_TMP.LINE_NO, 8)
             _ESTIMATE_AUTO_SEARCH_REC_TMP.금액 = CELL_VALUE(_ESTIMATE_AUTO_SEARCH_REC_TMP.LINE_NO, 9)
 

@@ -222,7 +222,7 @@ Public Class SalesTests
         DESIGN.Show()
         F.BT견적서열기.PerformClick()
         Dim SHEET As Object = Field(F, "ExcelApp").Sheets("견적서을지")
-        For Each C As String() In {New String() {"A2", "EF-1"}, New String() {"B2", "TF 송풍기"}, New String() {"E2", "200"}, New String() {"F2", "90"}, New String() {"J2", "배기"},
+        For Each C As String() In {New String() {"A2", "EF-1"}, New String() {"B2", "TF 송풍기"}, New String() {"E2", "200"}, New String() {"F2", "90"}, New String() {"G2", "2"}, New String() {"J2", "배기"},
                                    New String() {"A3", "EF-2"}, New String() {"B3", "TF 송풍기"}, New String() {"E3", "2000"}, New String() {"F3", "5000"}}
             SHEET.Range(C(0)).Value = C(1)
         Next
@@ -232,7 +232,7 @@ Public Class SalesTests
         Assert.Null(SHEET.Range("C3").Value)
         Assert.NotEqual("검색완료", SHEET.Range("N3").Value)
         Dim PRJ As String = TestDb.Sql("SELECT PRJ_NO FROM SALE_ESTIMATE_AUTO_T WHERE EST_NO = '2401-007' AND LINE_NO = 2")
-        Assert.Equal("EF-1|배기|한빛건설", TestDb.Sql("SELECT PRJ_EQUIP_NO || '|' || PRJ_EQUIP_NAME || '|' || PRJ_CUSTOMER FROM FAN_PRJ_DESIGN_T WHERE PRJ_NO = ?", PRJ))
+        Assert.Equal("EF-1|배기|한빛건설|2", TestDb.Sql("SELECT PRJ_EQUIP_NO || '|' || PRJ_EQUIP_NAME || '|' || PRJ_CUSTOMER || '|' || PRJ_QTY_OPERRATE FROM FAN_PRJ_DESIGN_T WHERE PRJ_NO = ?", PRJ))
         DESIGN.Close()
         F.Close()
     End Sub
