@@ -178,12 +178,15 @@ Public Class SalesTests
     End Sub
 
     <Fact>
-    Public Sub Estimate_DeleteRemovesRowWorkbookAndListEntry()
-        Dim F As frm_SA_ESTIMATE = Found(Estimate(), "2401")
+    Public Sub Estimate_DeleteRemovesRowWorkbookAndListEntryAndShowsTheNext()
+        Dim F As frm_SA_ESTIMATE = Estimate()
+        F.EST_PROJECT_NAME_SEARCH.Text = "환기"
+        F.bt검색.PerformClick()
         Answering(Sub() F.BTN_DELETE.PerformClick())
-        Assert.Equal(0L, TestDb.Sql("SELECT COUNT(*) FROM SALE_ESTIMATE_T WHERE EST_NO = '2401-007'"))
-        Assert.False(File.Exists(Book("2401-007")))
-        Assert.Empty(Column(F.DataGridView, "EST_NO"))
+        Assert.Equal(0L, TestDb.Sql("SELECT COUNT(*) FROM SALE_ESTIMATE_T WHERE EST_NO = '2402-001'"))
+        Assert.False(File.Exists(Book("2402-001")))
+        Assert.Equal({"2401-007"}, Column(F.DataGridView, "EST_NO"))
+        Assert.Equal("2401-007", F.EST_NO.Text)
         F.Close()
     End Sub
 
@@ -219,7 +222,7 @@ Public Class SalesTests
         DESIGN.Show()
         F.BT견적서열기.PerformClick()
         Dim SHEET As Object = Field(F, "ExcelApp").Sheets("견적서을지")
-        For Each C As String() In {New String() {"A2", "EF-1"}, New String() {"B2", "TF 송풍기"}, New String() {"E2", "200"}, New String() {"F2", "90"}, New String() {"J2", "배기"},
+        For Each C As String() In {New String() {"A2", "EF-1"}, New String() {"B2", "TF 송풍기"}, New String() {"E2", "200"}, New String() {"F2", "90"}, New String() {"G2", "2"}, New String() {"J2", "배기"},
                                    New String() {"A3", "EF-2"}, New String() {"B3", "TF 송풍기"}, New String() {"E3", "2000"}, New String() {"F3", "5000"}}
             SHEET.Range(C(0)).Value = C(1)
         Next
@@ -229,7 +232,7 @@ Public Class SalesTests
         Assert.Null(SHEET.Range("C3").Value)
         Assert.NotEqual("검색완료", SHEET.Range("N3").Value)
         Dim PRJ As String = TestDb.Sql("SELECT PRJ_NO FROM SALE_ESTIMATE_AUTO_T WHERE EST_NO = '2401-007' AND LINE_NO = 2")
-        Assert.Equal("EF-1|배기|한빛건설", TestDb.Sql("SELECT PRJ_EQUIP_NO || '|' || PRJ_EQUIP_NAME || '|' || PRJ_CUSTOMER FROM FAN_PRJ_DESIGN_T WHERE PRJ_NO = ?", PRJ))
+        Assert.Equal("EF-1|배기|한빛건설|2", TestDb.Sql("SELECT PRJ_EQUIP_NO || '|' || PRJ_EQUIP_NAME || '|' || PRJ_CUSTOMER || '|' || PRJ_QTY_OPERRATE FROM FAN_PRJ_DESIGN_T WHERE PRJ_NO = ?", PRJ))
         DESIGN.Close()
         F.Close()
     End Sub
