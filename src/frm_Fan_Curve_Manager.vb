@@ -980,7 +980,7 @@ ERR_RTN:
     End Sub
 
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
-        Dim CNT As Integer, HEAD_INCLUDE As Integer = 0
+        Dim CNT As Integer
         Dim I, K As Integer
         On Error GoTo ERR_RTN
         Dim ClipTxt As String
@@ -1029,8 +1029,8 @@ ERR_RTN:
             '분해한 데이터를 행단위로 데이터 그리드뷰에 넣는다. 
 
             For I = 0 To LookStrs.GetUpperBound(0)
-                ' Blank lines are counted in CNT so that I - CNT maps each data line to the next
-                ' grid row.
+                ' Blank and header lines are counted in CNT so that I - CNT maps each data line to
+                ' the next grid row.
                 If LookStrs(I) = "" Then
                     CNT = CNT + 1
                 Else
@@ -1053,12 +1053,10 @@ ERR_RTN:
                         ' After the loop, K is one past the last column written. K = 2 therefore
                         ' means the line had only CMM and MMAQ, and BKW is set to 1.
                         If K = 2 Then
-                            CurveDataGrid.Item(K, I).Value = 1
+                            CurveDataGrid.Item(K, I - CNT).Value = 1
                         End If
                     Else
-                        If LineStrs(0).Contains("NO") Then
-                            HEAD_INCLUDE = 1
-                        End If
+                        CNT = CNT + 1
                     End If
 
                     Application.DoEvents()

@@ -156,16 +156,16 @@ Public Class frm_Fan_Curve_Manager_Batch
             Dim GAIN_CMM As Double, GAIN_MMAQ As Double, GAIN_BKW As Double
 
             If CB_RPM.Checked = True And CB_WING.Checked = True Then
-                ' Both checked: the RPM ratio is applied once and the diameter ratio raised to 3,
-                ' 2 and 5. For example, RPM 1200 to 1800 and diameter 500 to 1000 give gains of
-                ' 1.5×8 = 12, 1.5×4 = 6 and 1.5×32 = 48.
+                ' Both checked: the fan laws, the RPM ratio raised to 1, 2 and 3 and the diameter
+                ' ratio to 3, 2 and 5. For example, RPM 1200 to 1800 and diameter 500 to 1000 give
+                ' gains of 1.5×8 = 12, 2.25×4 = 9 and 3.375×32 = 108.
                 GAIN_CMM = _RPM_SET(1) / _RPM_SET(0) * (_WING_DIA(1) / _WING_DIA(0)) ^ 3
-                GAIN_MMAQ = _RPM_SET(1) / _RPM_SET(0) * (_WING_DIA(1) / _WING_DIA(0)) ^ 2
-                GAIN_BKW = _RPM_SET(1) / _RPM_SET(0) * (_WING_DIA(1) / _WING_DIA(0)) ^ 5
+                GAIN_MMAQ = (_RPM_SET(1) / _RPM_SET(0)) ^ 2 * (_WING_DIA(1) / _WING_DIA(0)) ^ 2
+                GAIN_BKW = (_RPM_SET(1) / _RPM_SET(0)) ^ 3 * (_WING_DIA(1) / _WING_DIA(0)) ^ 5
             ElseIf CB_RPM.Checked = True Then
                 GAIN_CMM = _RPM_SET(1) / _RPM_SET(0)
-                GAIN_MMAQ = _RPM_SET(1) / _RPM_SET(0)
-                GAIN_BKW = _RPM_SET(1) / _RPM_SET(0)
+                GAIN_MMAQ = (_RPM_SET(1) / _RPM_SET(0)) ^ 2
+                GAIN_BKW = (_RPM_SET(1) / _RPM_SET(0)) ^ 3
             ElseIf CB_WING.Checked = True Then
                 GAIN_CMM = (_WING_DIA(1) / _WING_DIA(0)) ^ 3
                 GAIN_MMAQ = (_WING_DIA(1) / _WING_DIA(0)) ^ 2

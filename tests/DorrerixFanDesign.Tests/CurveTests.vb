@@ -37,8 +37,8 @@ Public Class CurveTests
     End Sub
 
     ' Copies the rows as a spreadsheet does (tab-separated lines) for the grid's 붙여넣기 item.
-    Private Shared Sub Copy(ByVal ROWS As Double(,))
-        Dim TEXT As String = ""
+    Private Shared Sub Copy(ByVal ROWS As Double(,), Optional ByVal HEAD As String = "")
+        Dim TEXT As String = HEAD
         For R As Integer = 0 To ROWS.GetUpperBound(0)
             For C As Integer = 0 To ROWS.GetUpperBound(1)
                 TEXT &= ROWS(R, C) & IIf(C < ROWS.GetUpperBound(1), vbTab, vbCrLf)
@@ -197,6 +197,12 @@ Public Class CurveTests
                 F.Button2.PerformClick()
                 Assert.Equal(New PointF(200, 320), Points(F)(0).LogicalPT)
                 Assert.Equal(24, Points(F)(0).SHAFT_PT.Y, 3)
+
+                ' A copy with a header line pastes each data line into its own row (BKW 1 without one).
+                Copy({{100, 80}, {200, 85}, {300, 78}, {400, 60}, {500, 35}}, "NO" & vbTab & "CMM" & vbTab & "MMAQ" & vbCrLf)
+                F.ToolStripMenuItem1.PerformClick()
+                Assert.Equal(35, CDbl(F.CurveDataGrid.Item(1, 4).Value))
+                Assert.Equal(1, CDbl(F.CurveDataGrid.Item(2, 4).Value))
             End Using
                   End Sub)
     End Sub
@@ -209,17 +215,22 @@ Public Class CurveTests
             Using F As New frm_Fan_Curve_Manager_Batch
                 F.Show()
                 Application.DoEvents()
-                F.DataGridView.CurrentCell = F.DataGridView.Rows(1).Cells(0)
-                F.DataGridView.ClearSelection()
-                F.DataGridView.Rows(1).Selected = True
-                F.CB_RPM.Checked = True
-                F.CB_WING.Checked = True
-                F.표준특성작성ToolStripMenuItem.PerformClick()
+                ' The reference point 200 CMM / 85 mmAq / 4.5 kW by N·D³, N²·D², N³·D⁵ with N = 1200 / 1000
+                ' and D = 600 / 400, then with RPM alone (D = 1).
+                For Each D As Double In {1.5, 1}
+                    F.DataGridView.CurrentCell = F.DataGridView.Rows(1).Cells(0)
+                    F.DataGridView.ClearSelection()
+                    F.DataGridView.Rows(1).Selected = True
+                    F.CB_RPM.Checked = True
+                    F.CB_WING.Checked = D > 1
+                    F.표준특성작성ToolStripMenuItem.PerformClick()
+                    Dim AT As String = " FROM FAN_PER_CURVE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 3 AND CMM = " & 200 * 1.2 * D ^ 3
+                    Assert.Equal(5, Scalar("SELECT COUNT(*) FROM FAN_PER_CURVE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 3"))
+                    Assert.Equal(85 * 1.2 ^ 2 * D ^ 2, Scalar("SELECT MMAQ" & AT), 3)
+                    Assert.Equal(4.5 * 1.2 ^ 3 * D ^ 5, Scalar("SELECT BKW" & AT), 3)
+                Next
             End Using
                   End Sub)
-        ' N·D³, N·D², N·D⁵ with N = 1200 / 1000 and D = 600 / 400.
-        Assert.Equal(5, Scalar("SELECT COUNT(*) FROM FAN_PER_CURVE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 3"))
-        Assert.Equal(300 * 1.2 * 1.5 ^ 3, Scalar("SELECT CMM FROM FAN_PER_CURVE_T WHERE FAN_TYPE_NO = 7 AND FAN_SIZE = 3 AND MMAQ > 210 AND MMAQ < 211"), 3)
     End Sub
 
     <Fact>
