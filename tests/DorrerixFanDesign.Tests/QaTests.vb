@@ -83,6 +83,16 @@ Public Class QaTests
             Assert.Equal(250, Val(F.TB풍량사용구간시작.Text), 0)
             Assert.InRange(Val(F.LB정압.Text), 105, 115)
             Assert.InRange(Val(F.LB축동력.Text), 5.5, 7)
+            ' A last flow whose pixel (in single precision) lies past the end of the drawn curve:
+            ' 커브확인 shows no error box and the range follows the click (250 CMM: search point 9);
+            ' 수정등록 saves search points up to that flow.
+            CType(F.AMCA_TEST_PERFORMANCE_T.DataSource, DataTable).Rows(5)("Q") = 601.3
+            AUTODWG = False
+            Assert.Equal(0, Answering(Sub() F.BT_CURVE확인.PerformClick()))
+            AUTODWG = True
+            Assert.Equal("9", F.TB풍량시작_PT.Text)
+            F.Button1.PerformClick()
+            Assert.Equal(601.3 / 60, Scalar("SELECT MAX(풍량) FROM AMCA_SEARCH_T"), 4)
         End Using
     End Sub
 
