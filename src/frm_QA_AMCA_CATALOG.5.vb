@@ -188,6 +188,8 @@ Partial Public Class frm_QA_AMCA_CATALOG
 
 
     Private Sub CATGRID_T_SelectionChanged(sender As Object, e As System.EventArgs) Handles CATGRID_T.SelectionChanged
+        ' Under Mono the grid also raises this while the closing form disposes it.
+        If Disposing Then Exit Sub
         ' FORM_LOADING stays False while the boxes are filled from the new row, then goes back to
         ' True.
         FORM_LOADING = False

@@ -568,6 +568,8 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
     End Sub
 
     Private Sub CATGRID_T_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CATGRID_T.SelectionChanged
+        ' Under Mono the grid also raises this while the closing form disposes it.
+        If Disposing Then Exit Sub
         ' FORM_LOADING stays False for the whole time CATALOG_DISP refills the controls and is set
         ' True only once every field is loaded.
         FORM_LOADING = False

@@ -275,6 +275,8 @@ Public Class QaTests
             F.BT_SEARCH.PerformClick()
             F.BT_SOUND_CAL_SAVE_ALL.PerformClick()
             Assert.True(Scalar("SELECT COUNT(DISTINCT DBA) FROM AMCA_CATALOG_LWA_CURVE_T_NONE") > 2)
+            AUTODWG = False
+            Assert.Equal(0, Answering(Sub() F.Close()))
         End Using
     End Sub
 
@@ -386,6 +388,8 @@ Public Class QaTests
             Assert.Contains("AF-5" & vbTab & "K53" & vbTab & "800", SAVED)
             Assert.Contains("AF-5" & vbTab & "W53" & vbTab & "159.8", SAVED)
             Assert.Contains("AF-5" & vbTab & "BE53" & vbTab & "1160", SAVED)
+            AUTODWG = False
+            Assert.Equal(0, Answering(Sub() F.Close()))
         End Using
     End Sub
 End Class
