@@ -2840,6 +2840,9 @@ SUB_ERR_:
             Dim MAX As Double()() = AMCA_MIN_MAX(AMCA_성능_, AMCA_소음_, {OPER_RPM}, Val(CAT_REC.TB_WHEEL_DIA), CURVE_ARRAY, SOUND_ARRAY, NONE_AMCA, "", "")
             CAT_REC.TB_G_LIST_RPM = OPER_RPM : CAT_REC.TB_G_CMM_E = MAX(0)(1) : CAT_REC.TB_G_MMAQ_E = MAX(1)(1) : CAT_REC.TB_G_KW_E = MAX(2)(1)
             CAT_REC.TB_G_LIST_EFF = "" : CAT_REC.TB_G_LIST_EFF_PT = ""
+            ' The axis steps and margins a new catalogue gets on the catalogue screens.
+            CAT_REC.TB_G_CMM_Q = 8 : CAT_REC.TB_G_MMAQ_Q = 8 : CAT_REC.TB_G_KW_Q = 4
+            CAT_REC.MARGINE_DOWN = 60 : CAT_REC.MARGINE_UP = 25 : CAT_REC.MARGINE_LR = 50 : CAT_REC.MARGINE_LRLEFT = 20 : CAT_REC.MARGINE_LRRIGHT = 20
         End If
 
         ' Printing draws PRINT_W × PRINT_H, on the page (graphic_Print) when one is given.

@@ -54,6 +54,10 @@ Public Class PerformanceCurveTests
         C.Drawing_Curve()
         Assert.NotNull(C.pbGraph_VIEW.BackgroundImage)
         Assert.Equal(0, RedPixels(C.pbGraph_VIEW.BackgroundImage))
+        ' Its grid and margins are a new catalogue's: 8 flow and pressure steps, 4 power steps, labels
+        ' in the 50 px left of the plot.
+        Dim AXES As MIN_MAX_AMCA_STRUCT = GetType(frm_Fan_Perfomance_Curve).GetField("MIN_MAX_AMCA_REC", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(C)
+        Assert.Equal({8, 8, 4, 50}, {AXES.G_LIST_CMM.Length - 1, AXES.G_LIST_MMAQ.Length - 1, AXES.G_LIST_KW.Length - 1, CInt(AXES.GX)})
         Catalogue()
         ' The design screen's flow unit (CMM) labels the flow scales without an error box.
         AUTODWG = False
