@@ -853,7 +853,7 @@ Partial Class frm_QA_AMCA_NONE_CATALOG
         Me.TB_G_LIST_EFF_PT.Size = New System.Drawing.Size(252, 21)
         Me.TB_G_LIST_EFF_PT.TabIndex = 235
         Me.TB_G_LIST_EFF_PT.Tag = "5"
-        Me.TB_G_LIST_EFF_PT.Text = "76,74,70"
+        Me.TB_G_LIST_EFF_PT.Text = ""
         Me.ToolTip1.SetToolTip(Me.TB_G_LIST_EFF_PT, "기초자료에 입력한 표시할 효율 입니다." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "AMCA 성능을 선택하시면 자동 표시됩니다.")
         '
         'Label42

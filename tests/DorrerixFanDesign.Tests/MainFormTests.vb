@@ -61,6 +61,23 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub Search_finds_the_same_fans_after_a_catalogue_was_made()
+        Dim F As frm_MainForm = Screen()
+        ' 비암카 카다로그생성 for TF-500 as the screen opens it: speeds, MAX확인, 신규저장.
+        Using N As New frm_QA_AMCA_NONE_CATALOG
+            N.Show()
+            N.TB_FANSIZE.SelectedIndex = 1
+            N.TB_G_LIST_RPM.Text = "600,800,1000"
+            N.BT_MAX.PerformClick()
+            N.BT_SAVE_INSERT.PerformClick()
+        End Using
+        Assert.Equal(1L, Sql("SELECT COUNT(*) FROM AMCA_CATALOG_T_NONE WHERE FANSIZE = 500"))
+        Search(F, "200", "90")
+        Assert.Equal(2, F.DGV_RESULT.RowCount)
+        F.Close()
+    End Sub
+
+    <Fact>
     Public Sub Saved_design_reopens_as_it_was_and_new_clears_it()
         Dim F As frm_MainForm = Screen()
         F.DESIGN_OPER_PURPOSE.SelectedIndex = 2
