@@ -2889,7 +2889,7 @@ SUB_ERR_:
         Next
 
         ' Lines across the RPMs through one curve point: the use range, then the efficiencies.
-        Dim EFF_PT() As Double = STRING_SPLIT(CAT_REC.TB_G_LIST_EFF_PT, False)
+        Dim EFF_PT() As Double = STRING_SPLIT(If(CAT_REC.TB_G_LIST_EFF_PT, ""), False)
         Dim THROUGH As New List(Of Integer)
         THROUGH.Add(S_PT) : THROUGH.Add(E_PT)
         For Each V As Double In EFF_PT

@@ -3,13 +3,16 @@
 ' duty of 200 ㎥/min at 90 mmAq found at 1000 rpm.
 Public Class PerformanceCurveTests
 
-    Private Shared Function Searched() As frm_MainForm
-        TestDb.Fresh()
-        Sql("INSERT INTO FAN_DATA_MENU_INFO_T (DISP_SEQ, FanInitial, FAN_DEFINE_NO, FanName, FanDName, FanAsmName, FanDefaultDName, FanAsmNameDefault, Fan_DType, MOTOR, TOCHUL, USE_OK) VALUES (1, 'TFAN', 7, 'TF', 'STD', '벨트', 1, 1, 'B1', 'W', 'A', 1)")
-        Sql("INSERT INTO FAN_DATA_DEFINE_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, FAN_NAME, SEARCHRPM, WING_DIA, FAN_KG, IN_LET_DIA, OUT_LET_X, OUT_LET_Y, FAN_USE) VALUES (7, 450, 0, 'TF', 1000, 450, 150, 500, 500, 400, 1)")
-        For Each P As Double() In {New Double() {100, 100, 3}, New Double() {200, 90, 4}, New Double() {300, 70, 5}, New Double() {400, 40, 5.5}}
-            Sql("INSERT INTO FAN_PER_SEARCH_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, CMM, MMAQ, BKW, DBA) VALUES (7, 450, 0, ?, ?, ?, 80)", P(0), P(1), P(2))
-        Next
+    ' TF_FAN False keeps the fan already in the database.
+    Private Shared Function Searched(Optional ByVal TF_FAN As Boolean = True) As frm_MainForm
+        If TF_FAN Then
+            TestDb.Fresh()
+            Sql("INSERT INTO FAN_DATA_MENU_INFO_T (DISP_SEQ, FanInitial, FAN_DEFINE_NO, FanName, FanDName, FanAsmName, FanDefaultDName, FanAsmNameDefault, Fan_DType, MOTOR, TOCHUL, USE_OK) VALUES (1, 'TFAN', 7, 'TF', 'STD', '벨트', 1, 1, 'B1', 'W', 'A', 1)")
+            Sql("INSERT INTO FAN_DATA_DEFINE_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, FAN_NAME, SEARCHRPM, WING_DIA, FAN_KG, IN_LET_DIA, OUT_LET_X, OUT_LET_Y, FAN_USE) VALUES (7, 450, 0, 'TF', 1000, 450, 150, 500, 500, 400, 1)")
+            For Each P As Double() In {New Double() {100, 100, 3}, New Double() {200, 90, 4}, New Double() {300, 70, 5}, New Double() {400, 40, 5.5}}
+                Sql("INSERT INTO FAN_PER_SEARCH_T (FAN_TYPE_NO, FAN_SIZE, FAN_ANGLE, CMM, MMAQ, BKW, DBA) VALUES (7, 450, 0, ?, ?, ?, 80)", P(0), P(1), P(2))
+            Next
+        End If
         Sql("INSERT INTO SYSTEM_WINDOWS_COLOR_T (COLOR_NAME, COLOR_CODE, R, G, B, RGB) VALUES ('blue', '', 0, 0, 255, 0)")
         _WINDOWS_COLOR_ = Nothing
         Sql("INSERT INTO MOTOR_KW_HP_T (KW, HP) VALUES (5.5, 7.5)")
@@ -60,6 +63,21 @@ Public Class PerformanceCurveTests
         Assert.Equal({8, 8, 4, 50}, {AXES.G_LIST_CMM.Length - 1, AXES.G_LIST_MMAQ.Length - 1, AXES.G_LIST_KW.Length - 1, CInt(AXES.GX)})
         Catalogue()
         ' The design screen's flow unit (CMM) labels the flow scales without an error box.
+        AUTODWG = False
+        Assert.Equal(0, TestDb.Answering(Sub() C.Drawing_Curve()))
+        Assert.True(RedPixels(C.pbGraph_VIEW.BackgroundImage) > 20)
+        C.Dispose()
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Curve_of_an_AMCA_fan_is_drawn_from_its_AMCA_catalogue_with_its_operating_point()
+        ' AF-5 (508 mm) on the test made in 암카타입 기초자료관리, with the catalogue of 암카타입 카다로그생성.
+        QaTests.NewCatalog().Close()
+        Sql("UPDATE FAN_DATA_DEFINE_T SET AMCA_NO_PERFOMANCE = (SELECT AMCA_NO FROM AMCA_TEST_MASTER_T), FAN_USE = 1")
+        Dim F As frm_MainForm = Searched(False)
+        Catalogue()
+        Dim C As New frm_Fan_Perfomance_Curve
         AUTODWG = False
         Assert.Equal(0, TestDb.Answering(Sub() C.Drawing_Curve()))
         Assert.True(RedPixels(C.pbGraph_VIEW.BackgroundImage) > 20)

@@ -176,7 +176,7 @@ Public Class QaTests
         Next
     End Sub
 
-    Private Shared Function NewCatalog() As frm_QA_AMCA_CATALOG
+    Friend Shared Function NewCatalog() As frm_QA_AMCA_CATALOG
         TestDb.Fresh()
         SeedFan()
         Using T As New frm_QA_AMCA_TEST_Data
