@@ -241,6 +241,7 @@ L20:
         CMD = New System.Data.OleDb.OleDbCommand(SRC, SQL_CON())
         CMD.Parameters.AddWithValue("@CAT_NO", Me.TB_CAT_NO.Text)
         CMD.ExecuteNonQuery()
+        If DB_CURVE Is Nothing Then Exit Sub
 
         For I = 0 To DB_CURVE.GetUpperBound(0)
             If DB_CURVE(I).DB_DATA Is Nothing Then Continue For

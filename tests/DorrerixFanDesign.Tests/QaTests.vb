@@ -209,6 +209,9 @@ Public Class QaTests
             Assert.InRange(Val(F.TB_MAX_MMAQ.Text), 118 * 1.96 - 5, 118 * 1.96 + 5)
             F.BT_GRAPH.PerformClick()
             Assert.NotNull(F.pbGraph_VIEW.BackgroundImage)
+            ' 신규저장 before any sound curve: its question and its done message, no error box.
+            AUTODWG = False
+            Assert.Equal(2, Answering(Sub() F.BT_SAVE_INSERT.PerformClick()))
         End Using
     End Sub
 
