@@ -186,7 +186,7 @@ Public Class QaTests
         Next
     End Sub
 
-    Private Shared Function NewCatalog() As frm_QA_AMCA_CATALOG
+    Friend Shared Function NewCatalog() As frm_QA_AMCA_CATALOG
         TestDb.Fresh()
         SeedFan()
         Using T As New frm_QA_AMCA_TEST_Data
@@ -219,6 +219,9 @@ Public Class QaTests
             Assert.InRange(Val(F.TB_MAX_MMAQ.Text), 118 * 1.96 - 5, 118 * 1.96 + 5)
             F.BT_GRAPH.PerformClick()
             Assert.NotNull(F.pbGraph_VIEW.BackgroundImage)
+            ' 신규저장 before any sound curve: its question and its done message, no error box.
+            AUTODWG = False
+            Assert.Equal(2, Answering(Sub() F.BT_SAVE_INSERT.PerformClick()))
         End Using
     End Sub
 
@@ -285,6 +288,8 @@ Public Class QaTests
             F.BT_SEARCH.PerformClick()
             F.BT_SOUND_CAL_SAVE_ALL.PerformClick()
             Assert.True(Scalar("SELECT COUNT(DISTINCT DBA) FROM AMCA_CATALOG_LWA_CURVE_T_NONE") > 2)
+            AUTODWG = False
+            Assert.Equal(0, Answering(Sub() F.Close()))
         End Using
     End Sub
 
@@ -396,6 +401,8 @@ Public Class QaTests
             Assert.Contains("AF-5" & vbTab & "K53" & vbTab & "800", SAVED)
             Assert.Contains("AF-5" & vbTab & "W53" & vbTab & "159.8", SAVED)
             Assert.Contains("AF-5" & vbTab & "BE53" & vbTab & "1160", SAVED)
+            AUTODWG = False
+            Assert.Equal(0, Answering(Sub() F.Close()))
         End Using
     End Sub
 End Class
