@@ -35,6 +35,12 @@ Public Class frm_Fan_DatManager
         If MY_MSG_BOX(TABLE_NAME.Text & " 자료를 저장 하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         DataGridView.EndEdit()
         Me.BindingContext(DATA_TABLE).EndCurrentEdit()
+        ' A row entered from the new row but left empty (Enter moves into it) is not saved.
+        DataGridView.AllowUserToAddRows = False
+        For Each R As DataRow In DATA_TABLE.Select("", "", DataViewRowState.Added)
+            If String.Join("", R.ItemArray) = "" Then R.Delete()
+        Next
+        DataGridView.AllowUserToAddRows = True
         DA.Update(DATA_TABLE)
         USER_LOGIN_HST("송풍기기초자료관리", TABLE_NAME.Text & " 저장")  '사용자 이력 등록
         DATA_DISP()
@@ -42,6 +48,18 @@ ERR_점검:
         If Err.Number <> 0 Then
             MY_MSG_BOX("자료 저장에 실패하였습니다." & vbCrLf & Err.Description, DLG_TITLE)
         End If
+    End Sub
+
+    ' Under Mono the grid's own new row adds stray, split rows to its bound table, so a row entered
+    ' there is added to the table directly, with the new row off while the table changes.
+    Private Sub DataGridView_CellEnter(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGridView.CellEnter
+        If e.RowIndex <> DataGridView.NewRowIndex Then Exit Sub
+        DataGridView.AllowUserToAddRows = False
+        Dim R As DataRow = DATA_TABLE.Rows.Add()
+        DataGridView.AllowUserToAddRows = True
+        For Each G As DataGridViewRow In DataGridView.Rows
+            If G.DataBoundItem IsNot Nothing AndAlso G.DataBoundItem.Row Is R Then DataGridView.CurrentCell = G.Cells(e.ColumnIndex)
+        Next
     End Sub
 
     Private Sub Cancel_B_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_B.Click

@@ -102,4 +102,30 @@ Public Class MainWindowTests
         End Using
     End Sub
 
+    ' Rows typed into the grid's new row as the user does (the cell, its text, Tab, end of edit), and
+    ' the new row entered once more as Enter leaves it, save as typed and without an empty row.
+    <Fact>
+    Public Sub BaseDataScreen_SavesRowsTypedIntoTheNewRow()
+        Using M = Start()
+            Click("송풍기기초자료관리ToolStripMenuItem")
+            Dim F As frm_Fan_DatManager = Opened(GetType(frm_Fan_DatManager))
+            F.TABLE_NAME.SelectedItem = TABLE_MOTOR_KW_HP_T
+            Dim G = F.DataGridView
+            For Each ROW In {({"3.7", "5"}), ({"5.5", "7.5"})}
+                For C = 0 To 1
+                    G.CurrentCell = If(C = 0, G.Item(0, G.NewRowIndex), G.Item(1, G.CurrentCell.RowIndex))
+                    G.BeginEdit(True)
+                    G.EditingControl.Text = ROW(C)
+                Next
+                G.EndEdit()
+            Next
+            G.CurrentCell = G.Item(0, G.NewRowIndex)
+            F.DB저장.PerformClick()
+            MOTOR_KW_HP_INIT()
+            Assert.Equal(2, MOTOR_KW_HP_REC.Length)
+            Assert.Equal({3.7, 5, 5.5, 7.5}, {MOTOR_KW_HP_REC(0).KW, MOTOR_KW_HP_REC(0).HP, MOTOR_KW_HP_REC(1).KW, MOTOR_KW_HP_REC(1).HP})
+            F.Dispose()
+        End Using
+    End Sub
+
 End Class
