@@ -49,6 +49,15 @@ Public Class PerformanceCurveTests
         Next
     End Function
 
+    ' The catalogue chart is drawn without an error box, with its operating point in red.
+    Private Shared Sub DrawsOperatingPoint(ByVal C As frm_Fan_Perfomance_Curve, ByVal F As frm_MainForm)
+        AUTODWG = False
+        Assert.Equal(0, TestDb.Answering(Sub() C.Drawing_Curve()))
+        Assert.True(RedPixels(C.pbGraph_VIEW.BackgroundImage) > 20)
+        C.Dispose()
+        F.Close()
+    End Sub
+
     <Fact>
     Public Sub Curve_of_a_fan_without_AMCA_test_is_drawn_with_its_operating_point_from_its_catalogue()
         Dim F As frm_MainForm = Searched()
@@ -63,11 +72,7 @@ Public Class PerformanceCurveTests
         Assert.Equal({8, 8, 4, 50}, {AXES.G_LIST_CMM.Length - 1, AXES.G_LIST_MMAQ.Length - 1, AXES.G_LIST_KW.Length - 1, CInt(AXES.GX)})
         Catalogue()
         ' The design screen's flow unit (CMM) labels the flow scales without an error box.
-        AUTODWG = False
-        Assert.Equal(0, TestDb.Answering(Sub() C.Drawing_Curve()))
-        Assert.True(RedPixels(C.pbGraph_VIEW.BackgroundImage) > 20)
-        C.Dispose()
-        F.Close()
+        DrawsOperatingPoint(C, F)
     End Sub
 
     <Fact>
@@ -77,12 +82,7 @@ Public Class PerformanceCurveTests
         Sql("UPDATE FAN_DATA_DEFINE_T SET AMCA_NO_PERFOMANCE = (SELECT AMCA_NO FROM AMCA_TEST_MASTER_T), FAN_USE = 1")
         Dim F As frm_MainForm = Searched(False)
         Catalogue()
-        Dim C As New frm_Fan_Perfomance_Curve
-        AUTODWG = False
-        Assert.Equal(0, TestDb.Answering(Sub() C.Drawing_Curve()))
-        Assert.True(RedPixels(C.pbGraph_VIEW.BackgroundImage) > 20)
-        C.Dispose()
-        F.Close()
+        DrawsOperatingPoint(New frm_Fan_Perfomance_Curve, F)
     End Sub
 
     <Fact>
