@@ -26,7 +26,10 @@ Public Class frm_Fan_DatManager
 
     Private Sub DB삭제등록_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DB삭제등록.Click
         If DataGridView.CurrentRow Is Nothing OrElse DataGridView.CurrentRow.IsNewRow Then Exit Sub
+        ' With the new row off, the current cell does not fall onto it (CellEnter would add a row there).
+        DataGridView.AllowUserToAddRows = False
         CType(DataGridView.CurrentRow.DataBoundItem, DataRowView).Delete()
+        DataGridView.AllowUserToAddRows = True
     End Sub
 
     Private Sub DB저장_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DB저장.Click

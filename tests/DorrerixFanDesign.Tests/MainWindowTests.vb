@@ -103,7 +103,8 @@ Public Class MainWindowTests
     End Sub
 
     ' Rows typed into the grid's new row as the user does (the cell, its text, Tab, end of edit), and
-    ' the new row entered once more as Enter leaves it, save as typed and without an empty row.
+    ' the new row entered once more as Enter leaves it, save as typed and without an empty row; the
+    ' last row deleted adds no empty row, saves, and another table shows.
     <Fact>
     Public Sub BaseDataScreen_SavesRowsTypedIntoTheNewRow()
         Using M = Start()
@@ -124,6 +125,13 @@ Public Class MainWindowTests
             MOTOR_KW_HP_INIT()
             Assert.Equal(2, MOTOR_KW_HP_REC.Length)
             Assert.Equal({3.7, 5, 5.5, 7.5}, {MOTOR_KW_HP_REC(0).KW, MOTOR_KW_HP_REC(0).HP, MOTOR_KW_HP_REC(1).KW, MOTOR_KW_HP_REC(1).HP})
+            G.CurrentCell = G.Item(0, 1)
+            F.DB삭제등록.PerformClick()
+            Assert.Equal(2, G.Rows.Count)
+            F.DB저장.PerformClick()
+            F.TABLE_NAME.SelectedItem = TABLE_FAN_BEARING_T
+            MOTOR_KW_HP_INIT()
+            Assert.Equal(1, MOTOR_KW_HP_REC.Length)
             F.Dispose()
         End Using
     End Sub
