@@ -51,9 +51,13 @@ Module DataBase_Control
         Dim record As OleDbDataReader = com.ExecuteReader()
 ERROR_PRC:
         If Err.Number <> 0 Then
+            If com Is Nothing OrElse com.Connection Is Nothing Then
+                Return Nothing
+            End If
             ' CNT = 0 marks the first attempt. The recursive call passes 1, so this branch runs at
             ' most once per query.
             If (com.Connection.State() = ConnectionState.Closed) And CNT = 0 Then
+                If CON_ Is MY_CON Then CON_ = Nothing
                 MY_CON = Nothing
                 Return SELECT_QUERY(SQL, 1, CON_)
             End If
@@ -675,6 +679,9 @@ ERROR_PRC:
         End If
     End Sub
     Public Sub UPDATE_MAKE(ByRef SQL As String, ByVal FIELD As String, ByVal VALUE As String, Optional ByVal END_SQL As Boolean = False)
+        If VALUE Is Nothing Then
+            VALUE = ""
+        End If
         ' Unlike INSERT_MAKE, UPDATE_DATE is filled only when empty. The field match also runs
         ' before Trim, so a padded name is not matched.
         If VALUE = "" And FIELD = "CREATE_DATE" Then
@@ -715,9 +722,8 @@ ERROR_PRC:
 
             Dim DATA_TABLE As System.Data.DataTable = New System.Data.DataTable
             DATA_TABLE = DATA_GRID.DataSource
-            ' The first column written is RowCount - 2, floored at 0. A grid with two or fewer
-            ' rows is filled from column 0.
-            Dim COL_START As Integer = Math.Max(0, DATA_GRID.RowCount - 2)
+            ' The first column written is column 0.
+            Dim COL_START As Integer = 0
             Dim COL_LINE As Integer = 0
             Dim REC_CNT As Integer = 0
 
@@ -792,7 +798,7 @@ ERROR_PRC:
 
             Dim DATA_TABLE As System.Data.DataTable = New System.Data.DataTable
             DATA_TABLE = DATA_GRID.DataSource
-            Dim COL_START As Integer = Math.Max(0, DATA_GRID.RowCount - 2)
+            Dim COL_START As Integer = 0
             Dim COL_LINE As Integer = 0
             Dim REC_CNT As Integer = 0
 
@@ -932,7 +938,8 @@ ERROR_PRC:
                UCase(SETTING_OBJ.GetType().Name.ToString()).Contains("SINGLE") Or _
                UCase(SETTING_OBJ.GetType().Name.ToString()).Contains("INTEGER") Or _
                UCase(SETTING_OBJ.GetType().Name.ToString()).Contains("INT32") Or _
-               UCase(SETTING_OBJ.GetType().Name.ToString()).Contains("LONG") Then
+               UCase(SETTING_OBJ.GetType().Name.ToString()).Contains("LONG") Or _
+               UCase(SETTING_OBJ.GetType().Name.ToString()).Contains("INT64") Then
             DataGridView.Item(Col, Row).Value = SETTING_OBJ
         End If
 
@@ -1032,7 +1039,8 @@ ERROR_PRC:
                UCase(RETURN_OBJ.GetType().Name.ToString()).Contains("SINGLE") Or _
                UCase(RETURN_OBJ.GetType().Name.ToString()).Contains("INTEGER") Or _
                UCase(RETURN_OBJ.GetType().Name.ToString()).Contains("INT32") Or _
-               UCase(RETURN_OBJ.GetType().Name.ToString()).Contains("LONG") Then
+               UCase(RETURN_OBJ.GetType().Name.ToString()).Contains("LONG") Or _
+               UCase(RETURN_OBJ.GetType().Name.ToString()).Contains("INT64") Then
             If DataGridView.Item(Col, Row).Value Is System.DBNull.Value Then
                 RET_STR = 0
             Else
@@ -1096,10 +1104,11 @@ ERROR_PRC:
 
         If DIGIT >= 0 Then
             Dim SETTING As String = "0."
+            Dim DEC_VALUE As Decimal = CDec(VALUE)
             For I = 0 To DIGIT - 1
-                VALUE = VALUE * 10
+                DEC_VALUE = DEC_VALUE * 10
             Next
-            VALUE = Math.Ceiling(VALUE)
+            VALUE = Math.Ceiling(DEC_VALUE)
 
             For I = 0 To DIGIT - 1
                 VALUE = VALUE / 10
@@ -1130,10 +1139,11 @@ ERROR_PRC:
 
         If DIGIT >= 0 Then
             Dim SETTING As String = "0."
+            Dim DEC_VALUE As Decimal = CDec(VALUE)
             For I = 0 To DIGIT - 1
-                VALUE = VALUE * 10
+                DEC_VALUE = DEC_VALUE * 10
             Next
-            VALUE = Math.Floor(VALUE)
+            VALUE = Math.Floor(DEC_VALUE)
 
             For I = 0 To DIGIT - 1
                 VALUE = VALUE / 10
@@ -1226,7 +1236,7 @@ ERROR_PRC:
     ''' There is no error handler, so a missing sheet raises to the caller. If no workbook matches,
     ''' nothing happens.
     ''' </summary>
-    Sub GET_MYSHEET(ByVal SAVE_FILE As String, ByVal SHEET_NAME As String, Optional ByVal xlBook_ As Object = Nothing, Optional ByVal mysheet_ As Object = Nothing)
+    Sub GET_MYSHEET(ByVal SAVE_FILE As String, ByVal SHEET_NAME As String, Optional ByVal xlBook_ As Object = Nothing, Optional ByRef mysheet_ As Object = Nothing)
         Dim FILE_NAME As String
         Dim I As Integer
 
@@ -1248,6 +1258,7 @@ ERROR_PRC:
             If xlBook.Item(I).NAME = FILE_NAME Then
                 xlBook.Item(I).Sheets(SHEET_NAME).Select()
                 mysheet = xlBook.Item(I).ActiveSheet
+                If mysheet_ Is Nothing Then COMMON_mysheet = mysheet Else mysheet_ = mysheet
                 Exit Sub
             End If
         Next

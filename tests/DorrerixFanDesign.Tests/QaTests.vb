@@ -155,6 +155,10 @@ Public Class QaTests
             Assert.InRange(Val(EFF(2)), 360, 420)
             Assert.Equal("100", F.TB풍량단위.Text)
             Assert.Equal("20", F.TB정압단위.Text)
+            ' A paste into the filled grid writes its rows from the first column too.
+            Clipboard.SetText(Sheet({{1, 122, 1, 121, 100, 4, 1, 49, 49}, {2, 119, 3, 116, 200, 5.5, 1, 70, 68}}))
+            F.ToolStripMenuItem2.PerformClick()
+            Assert.Equal({"122", "119"}, {CStr(F.AMCA_TEST_PERFORMANCE_T.Item(1, 0).Value), CStr(F.AMCA_TEST_PERFORMANCE_T.Item(1, 1).Value)})
         End Using
     End Sub
 
