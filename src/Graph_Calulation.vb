@@ -191,9 +191,6 @@ Module Graph_Calulation
             Exit Function
         End If
         Call SetPandU()
-        For i As Integer = 1 To U_PT.GetUpperBound(0) - 1
-            U_PT(i) = VgaPoint(i).풍량 - VgaPoint(i - 1).풍량
-        Next i
         getCurvePt__1 = getCurvePoint__11(j, v)
 EXIT_HAN:
         If Err.Number <> 0 Then
@@ -207,6 +204,8 @@ EXIT_HAN:
         Dim GPT As Integer = x.GetLength(0) - 1 '점 갯수(길이 - 1)
         ReDim X_PT(GPT)
         ReDim Y_PT(GPT)
+        ReDim U_PT(GPT)
+        ReDim P_PT(GPT)
         X_PT = x
         Y_PT = y
         Dim i As Integer = -1
@@ -234,6 +233,8 @@ EXIT_HAN:
         Dim GPT As Integer = xy.GetLength(0) - 1 '점 갯수(길이 - 1)
         ReDim X_PT(GPT)
         ReDim Y_PT(GPT)
+        ReDim U_PT(GPT)
+        ReDim P_PT(GPT)
         For i As Integer = 0 To GPT
             X_PT(i) = xy(i).X
             Y_PT(i) = xy(i).Y
@@ -1775,7 +1776,7 @@ EXIT_HAN:
             Ret_SplineData.전압 = Ret_SplineData.정압 + sTEMP
             Ret_SplineData.전압효율 = Ret_SplineData.풍량 * Ret_SplineData.전압 / 6120 / Ret_SplineData.축동력 * 100
             Ret_SplineData.정압효율 = Ret_SplineData.풍량 * Ret_SplineData.정압 / 6120 / Ret_SplineData.축동력 * 100
-            GetSearchSPLINE = False
+            GetSearchSPLINE = True
         Else
             GetSearchSPLINE = False
         End If
@@ -1834,6 +1835,8 @@ EXIT_HAN:
                 pts(KK).X = TEMP_PTS(KK).X
                 pts(KK).Y = TEMP_PTS(KK).Y
             Next
+            ReDim IMSI_pts(pts.Length)
+            ReDim IMSI_Ypts(pts.Length)
         End If
 
         ' Copied from index 1, leaving index 0 as the zero padding getCurvePt expects.
@@ -2009,6 +2012,7 @@ EXITAN:
         myBrush = New SolidBrush(aPen.Color)
         ' Printed labels are black; on screen they take the curve's colour.
         If PRTMode Then
+            myBrush.Dispose()
             myBrush = New SolidBrush(Color.Black)
         End If
 
@@ -2078,6 +2082,8 @@ EXITAN:
 
             Case -1
         End Select
+        myBrush.Dispose()
+        myFont.Dispose()
     End Sub
 
     ''' <summary>
@@ -2109,7 +2115,9 @@ EXITAN:
         ' False, so any earlier cursor is cleared.
         MBITMAP = New Bitmap(Picture.Width, Picture.Height)
         Graphic = Graphics.FromImage(MBITMAP)
+        Dim oldImage As Image = Picture.Image
         Picture.Image = MBITMAP
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         ' Filled from index 1 with index 0 left at zero as padding; cntGraphPoint must not exceed
         ' the length of VGraphData.
@@ -2132,7 +2140,7 @@ EXITAN:
         DrawCursor.전압효율 = getCurvePt(pX, TempCMM, TempMMAQ_EFF)
         DrawCursor.정압효율 = getCurvePt(pX, TempCMM, TempESP_EFF)
         DrawCursor.축동력 = getCurvePt(pX, TempCMM, TempBKW)
-        If VISIBLE = False Then Exit Function
+        If VISIBLE = False Then GoTo EXIT_HAN
 
         pX = CInt(120 - OrgX + (pX) * ScaleX)
 
@@ -2151,6 +2159,8 @@ EXITAN:
 
         End If
 EXIT_HAN:
+        If Graphic IsNot Nothing Then Graphic.Dispose()
+        If myPen IsNot Nothing Then myPen.Dispose()
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbNewLine &
             "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.OkOnly)
