@@ -288,7 +288,7 @@ Module Mod_Common
             ElseIf ORG_UNIT = "KPA" Then
                 VALUE = Val(VALUE) * 101.9716
             ElseIf ORG_UNIT = "MPA" Then
-                VALUE = Val(VALUE) * 10.19716
+                VALUE = Val(VALUE) * 101971.6
             ElseIf ORG_UNIT = "PA" Then
                 VALUE = Val(VALUE) * 0.1019716
             ElseIf ORG_UNIT = "MBAR" Then
@@ -336,9 +336,9 @@ Module Mod_Common
                 End If
             ElseIf REPLACE_UNIT = "MPA" Then
                 If ROUND_NONE = True Then
-                    RSLT = Val(VALUE) / 10.19716
+                    RSLT = Val(VALUE) / 101971.6
                 Else
-                    RSLT = Val(Format(Val(VALUE) / 10.19716, "0.###"))
+                    RSLT = Val(Format(Val(VALUE) / 101971.6, "0.###"))
                 End If
             ElseIf REPLACE_UNIT = "PA" Then
                 If ROUND_NONE = True Then

@@ -54,6 +54,12 @@ Public Class MainFormTests
         ' TF-500 runs at 800 rpm on 4.5 kW: picking it takes the 7.5 kW motor.
         F.MODEL_SELECT(1)
         Assert.Equal({"1", "800", "7.5"}, {CStr(SelectedModelIndex), CStr(SearchData(1).회전수), F.MOTOR_KW.Text})
+        ' The same duty with its pressure given in MPa.
+        F.DESIGN_OPER_AIR_PRESS_UNIT.Text = "MPA"
+        F.DESIGN_OPER_AIR_PRESS_INPUT.Text = "0.0008826"
+        F.BT_SEARCH.PerformClick()
+        Assert.Equal(2, F.DGV_RESULT.RowCount)
+        Assert.Equal(90, _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_PRESS_MMAQ, 0)
         Search(F, "2000", "5000")
         Assert.Null(SearchData)
         Assert.Equal(0, F.DGV_RESULT.RowCount)
