@@ -75,6 +75,7 @@ Module Mod_Fan_Design_DbRead
         Exit Sub
 
 ERR_DEF_INIT:
+        If db_rdr IsNot Nothing AndAlso Not db_rdr.IsClosed Then db_rdr.Close()
         MY_MSG_BOX("에러번호:" & Err().Number & vbCrLf & "에러내용:" & Err.Description, "_AHU_DEF_REC_INIT error")
 
     End Sub
@@ -138,6 +139,7 @@ ERR_DEF_INIT:
         Exit Sub
 
 ERR_DEF_INIT:
+        If db_rdr IsNot Nothing AndAlso Not db_rdr.IsClosed Then db_rdr.Close()
         MY_MSG_BOX("에러번호:" & Err().Number & vbCrLf & "에러내용:" & Err.Description, "_AHU_DEF_DESIGN_T_RECORD_INIT error")
 
     End Sub
@@ -208,6 +210,7 @@ ERR_DEF_INIT:
         Exit Sub
 
 ERR_DEF_INIT:
+        If db_rdr IsNot Nothing AndAlso Not db_rdr.IsClosed Then db_rdr.Close()
         MY_MSG_BOX("[에러번호]:[" & Err().Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", "_FAN_INFO_REC_INIT error")
     End Sub
 
@@ -282,6 +285,7 @@ ERR_DEF_INIT:
         Exit Sub
 
 ERR_DEF_INIT:
+        If db_rdr IsNot Nothing AndAlso Not db_rdr.IsClosed Then db_rdr.Close()
         MY_MSG_BOX("[에러번호]:[" & Err().Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", "_FAN_INFO_REC_INIT error")
     End Sub
 
@@ -419,6 +423,7 @@ ERR_DEF_INIT:
         Exit Sub
 
 ERR_DEF_INIT:
+        If db_rdr IsNot Nothing AndAlso Not db_rdr.IsClosed Then db_rdr.Close()
         MY_MSG_BOX("[에러번호]:[" & Err().Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", "_FAN_PRJ_DESIGN_DEFAULT_INIT error")
     End Sub
 
