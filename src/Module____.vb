@@ -43,6 +43,7 @@ Module Module_추세선
         ' A fresh bitmap on every call clears the previous cursor instead of drawing over it.
         Bmp = New Bitmap(Picture.Width, Picture.Height)
         newG = Graphics.FromImage(Bmp)
+        If Picture.Image IsNot Nothing Then Picture.Image.Dispose()
         Picture.Image = Bmp
 
         For i = 0 To cntGraphPoint - 1
@@ -93,5 +94,7 @@ L0:
         If Err.Number Then
             Main_Function.MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
         End If
+        If newG IsNot Nothing Then newG.Dispose()
+        If cursorPen IsNot Nothing Then cursorPen.Dispose()
     End Function
 End Module
