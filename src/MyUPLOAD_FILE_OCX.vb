@@ -330,6 +330,7 @@ Public Class MyUPLOAD_FILE_OCX
         Dim SQL As String
         Dim SQL_ADD As String
         Dim LOCAL_FILE_NAME As String = ""
+        Dim TX As System.Data.OleDb.OleDbTransaction = Nothing
 
         Cursor.Current = Cursors.WaitCursor
 
@@ -345,8 +346,10 @@ Public Class MyUPLOAD_FILE_OCX
         My.Computer.FileSystem.CreateDirectory(App_Path & "\DOC\UPLOAD")
         My.Computer.FileSystem.CreateDirectory(Me._UPLOAD_REC.첨부화일_PATH)
 
+        TX = SQL_CON.BeginTransaction()
         SQL_ADD = "DELETE FROM " & TABLE_SYSTEM_UPLOAD_FILE_T & " WHERE FILE_TYPE = ? and [FILE_NO] = ? AND [REVISION] = ? "
         cmd = New System.Data.OleDb.OleDbCommand(SQL_ADD, SQL_CON)
+        cmd.Transaction = TX
         cmd.Parameters.AddWithValue("@FILE_TYPE", If(Me._UPLOAD_REC.FILE_TYPE, ""))
         cmd.Parameters.AddWithValue("@FILE_NO", If(Me._UPLOAD_REC.FILE_NO, ""))
         cmd.Parameters.AddWithValue("@REVISION", If(Me._UPLOAD_REC.REVISION, ""))
@@ -385,6 +388,7 @@ Public Class MyUPLOAD_FILE_OCX
             End If
             SQL_ADD = SQL_ADD & " ? ) "
             cmd = New System.Data.OleDb.OleDbCommand(SQL_ADD, SQL_CON)
+            cmd.Transaction = TX
             cmd.Parameters.AddWithValue("@FILE_TYPE", If(Me._UPLOAD_REC.FILE_TYPE, ""))
             cmd.Parameters.AddWithValue("@FILE_NO", If(Me._UPLOAD_REC.FILE_NO, ""))
             cmd.Parameters.AddWithValue("@REVISION", If(Me._UPLOAD_REC.REVISION, ""))
@@ -393,6 +397,9 @@ Public Class MyUPLOAD_FILE_OCX
 
         Next
 
+
+        TX.Commit()
+        TX = Nothing
 
         ' Reloading replaces the "New File" entries with the stored names and clears the pending
         ' arrays.
@@ -405,6 +412,7 @@ Public Class MyUPLOAD_FILE_OCX
 ERROR_:
         Cursor.Current = OLD_CURSOR
         If Err.Number Then
+            If TX IsNot Nothing Then TX.Rollback()
             MY_MSG_BOX("첨부화일 등록 오류")
         End If
 
@@ -531,7 +539,6 @@ ERROR_:
         ' Unsaved items are not on the server yet.
         If FILE_NAME.Contains("New File =>") Then Exit Sub
 
-        ' Val("") is 0, so with no revision this runs once.
         For T_INT = 0 To Val(Me._UPLOAD_REC.REVISION)
 
             Call GET_첨부화일_PATH(Format(T_INT, "00"))
@@ -553,6 +560,8 @@ ERROR_:
                     Call System.Diagnostics.Process.Start(Me._UPLOAD_REC.첨부화일_FILE_NAME)
                 End If
             End If
+            ' The path does not depend on the revision, so one pass covers every revision.
+            Exit For
         Next
 
     End Sub
@@ -617,6 +626,7 @@ ERROR_:
     Handles LB_첨부화일.DragDrop
 
         Dim file As String() = e.Data.GetData(DataFormats.FileDrop, True)
+        If file Is Nothing Then Exit Sub
         Dim INT As Integer
         Dim PREV_CNT As Integer
         Dim file_name() As String
@@ -632,7 +642,7 @@ ERROR_:
         ' Folders are skipped. SAVE_FILE is sized to the whole drop and only its first ACNT
         ' entries are used.
         For INT_ = 0 To file.GetUpperBound(0)
-            If My.Computer.FileSystem.GetFileInfo(file(INT_)).Attributes = IO.FileAttributes.Directory Then
+            If (My.Computer.FileSystem.GetFileInfo(file(INT_)).Attributes And IO.FileAttributes.Directory) = IO.FileAttributes.Directory Then
             Else
                 SAVE_FILE(ACNT) = file(INT_)
                 ACNT = ACNT + 1

@@ -15,6 +15,7 @@ Namespace Global.System.Data.OleDb
         Private Params As New OleDbParameterCollection
         Private Con As OleDbConnection
         Private Text As String
+        Private Trans As OleDbTransaction
 
         Public Sub New()
         End Sub
@@ -65,10 +66,10 @@ Namespace Global.System.Data.OleDb
 
         Protected Overrides Property DbTransaction As DbTransaction
             Get
-                Return Cmd.Transaction
+                Return Trans
             End Get
             Set(ByVal value As DbTransaction)
-                Cmd.Transaction = value
+                Trans = value
             End Set
         End Property
 
@@ -97,6 +98,7 @@ Namespace Global.System.Data.OleDb
         Private Function Ready() As SqliteCommand
             If Con Is Nothing OrElse Con.State <> ConnectionState.Open Then Throw New InvalidOperationException("The connection is not open.")
             Cmd.Connection = Con.Sqlite
+            Cmd.Transaction = If(Trans Is Nothing, Nothing, Trans.Sqlite)
             Cmd.CommandText = Rewrite(Text)
             Cmd.Parameters.Clear()
             For Each p As OleDbParameter In Params

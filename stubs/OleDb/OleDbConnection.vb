@@ -84,7 +84,7 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Protected Overrides Function BeginDbTransaction(ByVal isolationLevel As IsolationLevel) As DbTransaction
-            Return Sqlite.BeginTransaction(isolationLevel)
+            Return New OleDbTransaction(Me, isolationLevel)
         End Function
 
         Protected Overrides Function CreateDbCommand() As DbCommand
