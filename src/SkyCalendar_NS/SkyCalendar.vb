@@ -99,6 +99,9 @@ Public Class SkyCalendar
     '--------------------------------------------------------------
     Public Sub New(ByVal Base_CONT As Control, Optional ByVal Sch_MAX As Integer = 3)
         Schedule_MAX = Sch_MAX
+        Panel1 = New Panel
+        Base_Control = Base_CONT
+        Base_Control.Controls.Add(Panel1)
         Initial_Form()
     End Sub
     Public Sub New(ByVal Base_CONT As Control, ByVal LEFT As Integer, ByVal TOP As Integer, Optional ByVal Sch_MAX As Integer = 3)
@@ -107,6 +110,7 @@ Public Class SkyCalendar
         Base_Control = Base_CONT
         CELL_POSITION = New Size(LEFT, TOP)
         Panel1.Location = New Point(LEFT, TOP)
+        Base_Control.Controls.Add(Panel1)
         Initial_Form()
     End Sub
     Public Sub New(ByVal Base_CONT As Control, ByVal LEFT As Integer, ByVal TOP As Integer, ByVal Width As Integer, ByVal height As Integer, Optional ByVal Sch_MAX As Integer = 3, Optional ByVal Head_H As Integer = 50)
@@ -367,15 +371,15 @@ Public Class SkyCalendar
 
         Date4 = CDate(First_Date)
         Date5 = CDate(Last_Date)
-        ' A date not in the grid returns 41, the last cell.
-        GetDateCellNo = 41
+        ' A date not in the grid returns -1.
+        GetDateCellNo = -1
 
         For I = 0 To 41
             If Date4.Year = Date2.Year And Date4.Month = Date2.Month And Date4.Day = Date2.Day Then
                 GetDateCellNo = I
                 Exit For
             End If
-            If Date5.Year = Date2.Year And Date5.Month = Date2.Month And Date5.Day = Date2.Day Then
+            If Date4 = Date5 And Date5.Year = Date2.Year And Date5.Month = Date2.Month And Date5.Day = Date2.Day Then
                 GetDateCellNo = I
                 Exit For
             End If
@@ -418,7 +422,7 @@ L0:
         ' "A", a line break, then "B".
         For I = 0 To ScheduleTextMAX
             If ScheduleText(No, I) = "" Then Exit For
-            If I > 0 And I < ScheduleTextMAX Then Schedule_Sum(No) &= vbCrLf
+            If I > 0 Then Schedule_Sum(No) &= vbCrLf
             Schedule_Sum(No) &= ScheduleText(No, I)
         Next
 
