@@ -34,6 +34,7 @@ Module _FAN_Database_Design
 
 GET_TABLE_SEQ_NO_Error:
         If Err.Number <> 0 Then
+            Err.Raise(Err.Number, Err.Source, Err.Description)
         End If
         Return MAX_NO
 
@@ -44,7 +45,7 @@ GET_TABLE_SEQ_NO_Error:
         Dim MCOM As OleDbCommand
 
         Dim DS_GET() As String
-        DS_GET = {TABLE_FAN_DESIGN_T, TABLE_FAN_PRJ_SEARCH_DATA_T, TABLE_FAN_PRJ_SEARCH_DATA_CURVE_T}
+        DS_GET = {TABLE_FAN_PRJ_SEARCH_DATA_T, TABLE_FAN_PRJ_SEARCH_DATA_CURVE_T, TABLE_FAN_DESIGN_T}
 
         Dim I As Integer
 
@@ -54,7 +55,11 @@ GET_TABLE_SEQ_NO_Error:
             sqlstr = "DELETE FROM " & DS_GET(I) & " WHERE PRJ_NO = ?"
 
             If USER_REC.USER_GUBUN <> _사용자구분.태일 Then
-                sqlstr = sqlstr & " AND  USER_ID = ?"
+                If DS_GET(I) = TABLE_FAN_DESIGN_T Then
+                    sqlstr = sqlstr & " AND  USER_ID = ?"
+                Else
+                    sqlstr = "DELETE FROM " & DS_GET(I) & " WHERE PRJ_NO IN (SELECT PRJ_NO FROM " & TABLE_FAN_DESIGN_T & " WHERE PRJ_NO = ? AND  USER_ID = ?)"
+                End If
             End If
 
             MCOM = New OleDbCommand(sqlstr, PJ_Cconnection())
@@ -1046,6 +1051,8 @@ SAVE_SUB_VIVLATION_Error:
 
         Dim I As Integer
 
+        If SearchData Is Nothing Then Exit Sub
+
         For I = 0 To SearchData.GetUpperBound(0)
 
             필드명 = ""
@@ -1109,6 +1116,8 @@ SAVE_FAN_PRJ_SEARCH_DATA_T_Error:
         Dim MCOM As OleDbCommand
         Dim 필드명 As String = ""
         Dim K As Integer
+
+        If SearchData(SEQ_NO).VSplineData Is Nothing Then Exit Sub
 
         For K = 0 To SearchData(SEQ_NO).VSplineData.GetUpperBound(0)
 

@@ -117,6 +117,13 @@ Public Class MainFormTests
         F.PROJECT_DELETE()
         Assert.Equal(0L, Sql("SELECT COUNT(*) FROM FAN_PRJ_DESIGN_T WHERE PRJ_NO = ?", PRJ))
         Assert.Equal("", F.PRJ_NO.Text)
+        ' An outside user's project, in the local project file, goes with its search rows.
+        USER_REC.USER_GUBUN = _사용자구분.일반사용자
+        Save(F)
+        F.PROJECT_DELETE()
+        Dim CMD As Object = PJ_CON.CreateCommand()
+        CMD.CommandText = "SELECT (SELECT COUNT(*) FROM FAN_PRJ_DESIGN_T) + (SELECT COUNT(*) FROM FAN_PRJ_SEARCH_DATA_T)"
+        Assert.Equal(0L, CMD.ExecuteScalar())
         F.Close()
     End Sub
 
