@@ -576,6 +576,8 @@ SUB_ERR:
         Dim cnt As Integer = 0
         Dim jj As Integer = 0
 
+        AMCA_SEARCH = Nothing
+
         If FULL_CURVE Then
             SELT_Q = "SELECT COUNT(*) FROM " & TABLE_AMCA_CURVE_T & " WHERE AMCA_NO = ? "
         Else
@@ -982,8 +984,10 @@ errEndSub:
             ' A1 > A means the fan pressure at Z1 is still above the system curve, so the crossing
             ' lies at a higher flow.
             If A1 > A Then
+                If Z1 >= Purse Then Exit Do
                 Z1 = Z1 + DIV_Q
             Else
+                If Z1 - DIV_Q = Z1 Then Exit Do
                 Z1 = Z1 - DIV_Q
                 DIV_Q = DIV_Q / 2
             End If

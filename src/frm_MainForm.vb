@@ -440,7 +440,7 @@ ERR_SEARCH:
 
         If AMCA_성능_M.AMCA_NO = "" Then
             A = TempData.정압지정 / TempData.풍량지정 ^ 2
-            ' GET_CURVE_POINT only ends when the parabola crosses the curve inside its range.
+            ' GET_CURVE_POINT finds a crossing only inside the curve's range.
             If SplineData(0).정압 / SplineData(0).풍량 ^ 2 > A And SplineData(N).정압 / SplineData(N).풍량 ^ 2 < A Then
                 GET_CURVE_POINT(SplineData, A, MATCH_PT)
                 RPM = REC.SEARCHRPM * TempData.풍량지정 / MATCH_PT(0)
