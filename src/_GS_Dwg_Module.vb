@@ -104,8 +104,7 @@ ERR_OPEN:
                 Dim ASD = UCase(AutoCADObject.Documents.Item(i).FullName)
                 If ASD = UCase(ORG_DWG) Then
                     AutoCADObject.Documents.Item(i).Close(False)
-                    AutoCADObject.Documents.Open(ORG_DWG)
-                    AcadDoc_BLOCK = AutoCADObject.Documents.Item(i)
+                    AcadDoc_BLOCK = AutoCADObject.Documents.Open(ORG_DWG)
                     Exit For
                 ElseIf i = AutoCADObject.Documents.Count - 1 Then
                     AutoCADObject.Documents.Open(ORG_DWG)
@@ -164,8 +163,7 @@ ERR_OPEN:
                     AutoCADObject.Documents.Item(i).Close(False)
                     FileIO.FileSystem.DeleteFile(TARGET_DWG)
                     FileIO.FileSystem.CopyFile(ORG_DWG, TARGET_DWG, True)
-                    AutoCADObject.Documents.Open(TARGET_DWG)
-                    AcadDoc_BLOCK = AutoCADObject.Documents.Item(i)
+                    AcadDoc_BLOCK = AutoCADObject.Documents.Open(TARGET_DWG)
                     Exit For
                 ElseIf i = AutoCADObject.Documents.Count - 1 Then
                     ' Reached only after checking the last open document. A drawing file that
@@ -268,7 +266,7 @@ EXIT_:  GetCustomByKey = sCustomValue
         ' Degrees to radians: 90 gives PI / 2.
         RADIAN = 2 * Graph_Calulation.PI * RAD / 360
 
-        NOW_BLOCK.Rotation = RADIAN
+        AcadBlockReference.Rotation = RADIAN
     End Sub
     Public Function _BALLOON_BLOCK_YES_NO(ByVal BLOCK_NAME As String, ByRef VALUE() As String) As Boolean
         On Error GoTo ERR_
@@ -549,6 +547,7 @@ err_:
         ' The text height is always 15, whatever Height the caller passes.
         Height = 15
         oText = DWG_TEXT_WRITE_(TEXT, POINT, TEXT_HEIGHT, CENTER_ALIGN, STYLENAME, Height, UP_DOWN)
+        If oText Is Nothing Then GoTo err_
         CHANGE_COLOR(COLOR_)
 
         DWG_TEXT_WRITE = oText
@@ -723,7 +722,7 @@ err_:
         ' upper-cased before the lookup, so a marker in STD_DWG_CHANGE_TEXT containing lower case
         ' never matches. The first matching marker wins, and its NEW_DATA at the same index
         ' replaces the text.
-        For i = MODELSPACE.Count - 1 To 1 Step -1
+        For i = MODELSPACE.Count - 1 To 0 Step -1
             DWG_LAYER = UCase(MODELSPACE.Item(i).Layer)
             If DWG_LAYER = "내용변경" Then
                 COUNTTEXTNAME = MODELSPACE.Item(i).EntityName

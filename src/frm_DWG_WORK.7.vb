@@ -116,7 +116,7 @@ Partial Public Class frm_DWG_WORK
         Dim Docu_a As Object = App_a.ActiveDocument '도면설정
         Dim ms As Object = Docu_a.ModelSpace '현재 도면공간을 설정
         App_a.Visible = True
-        For i = ms.Count - 1 To 1 Step -1
+        For i = ms.Count - 1 To 0 Step -1
             ' Only plain text on layer DATA whose whole string is a placeholder letter is
             ' replaced. Case is ignored.
             If UCase(ms.Item(i).Layer) = "DATA" Then
