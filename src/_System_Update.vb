@@ -160,6 +160,7 @@ Err_:
         If Err().Number Then
             MY_MSG_BOX("Error Modul Name" & vbCrLf & MODULE_NAME & vbCrLf & DEST_FULL_NAME & vbCrLf & Err.Description)
         End If
+        If dr_ IsNot Nothing AndAlso Not dr_.IsClosed Then dr_.Close()
 
     End Sub
 
@@ -315,6 +316,7 @@ Err_:
         If Err().Number Then
             MY_MSG_BOX("Error Modul Name" & vbCrLf & MODULE_NAME & vbCrLf & DEST_FULL_NAME & vbCrLf & Err.Description)
         End If
+        If dr_ IsNot Nothing AndAlso Not dr_.IsClosed Then dr_.Close()
 
     End Sub
 
@@ -440,6 +442,7 @@ Err_:
         If Err().Number Then
             MY_MSG_BOX("Error Modul Name" & vbCrLf & MODULE_NAME & vbCrLf & DEST_FULL_NAME & vbCrLf & Err.Description)
         End If
+        If dr_ IsNot Nothing AndAlso Not dr_.IsClosed Then dr_.Close()
 
     End Sub
 
