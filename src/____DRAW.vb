@@ -20,6 +20,7 @@ Public Class 추세선_DRAW
     Sub New(ByVal GRAPH As Graphics)
 
         Me.GRAPH = GRAPH
+        CreateFactorialTable()
 
     End Sub
     Sub New(ByVal GRAPH As Graphics, ByVal PT() As PointF, ByVal PEN As Pen)
@@ -186,7 +187,7 @@ Public Class 추세선_DRAW
                     DraWINGPRO(0) = CSng(RTVILL(aa - 2))
                     DraWINGPRO(1) = CSng(RTVILL(aa - 1))
                 End If
-                If DraWINGPRO(0) <> "" Then DraWINGPRO(0) += "," : DraWINGPRO(1) += ","
+                If DraWINGPRO(0) <> "" Then DraWINGPRO(0) += ";" : DraWINGPRO(1) += ";"
 
                 DraWINGPRO(0) &= CSng(RTVILL(aa))
                 DraWINGPRO(1) &= CSng(RTVILL(aa + 1))
@@ -198,15 +199,15 @@ Public Class 추세선_DRAW
         ' segment closes the gap.
         GRAPH.DrawLine(newpx, PT(PT.GetUpperBound(0)).X, PT(PT.GetUpperBound(0)).Y, CSng(RTVILL(aa - 2)), CSng(RTVILL(aa - 1)))
         If 카다로그_DWG_ = True Then
-            If DraWINGPRO(0) <> "" Then DraWINGPRO(0) += "," : DraWINGPRO(1) += ","
+            If DraWINGPRO(0) <> "" Then DraWINGPRO(0) += ";" : DraWINGPRO(1) += ";"
             DraWINGPRO(0) &= PT(PT.GetUpperBound(0)).X
             DraWINGPRO(1) &= PT(PT.GetUpperBound(0)).Y
         End If
         If 카다로그_DWG_ = True Then
             ' Splits the joined strings back into points for the drawing file; the first entry is
             ' the curve start and the last is the final control point.
-            PTX = DraWINGPRO(0).Split(",")
-            PTY = DraWINGPRO(1).Split(",")
+            PTX = DraWINGPRO(0).Split(";")
+            PTY = DraWINGPRO(1).Split(";")
             ReDim DWPT(PTX.GetUpperBound(0))
             For aa = 0 To DWPT.GetUpperBound(0)
                 DWPT(aa).X = PTX(aa)
