@@ -295,7 +295,7 @@ ERROR_PROC:
         On Error GoTo ERROR_PROC
         Dim MSG1 As MsgBoxResult
         Dim objcmd As OleDbCommand
-        If QA_FEG_T.RowCount < 0 Then Exit Sub
+        If QA_FEG_T.RowCount <= 0 Then Exit Sub
         MSG1 = MsgBox("선택한 자료를 삭제하시겠습니까?", MsgBoxStyle.YesNo, "삭제")
         If MSG1 = MsgBoxResult.No Then Exit Sub
 

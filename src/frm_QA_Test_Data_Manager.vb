@@ -182,7 +182,7 @@ ERR_I:
 
     Private Sub BTN_DELETE_Click(sender As System.Object, e As System.EventArgs) Handles BTN_DELETE.Click
         On Error GoTo ERR_I
-        If DataGridView.RowCount < 0 Then
+        If DataGridView.RowCount <= 0 Then
             Exit Sub
         End If
         If MsgBox("선택한 자료를 삭제하시겠습니까?", MsgBoxStyle.YesNo, "삭제") = MsgBoxResult.No Then Exit Sub
