@@ -22,6 +22,7 @@ Partial Public Class frm_CurveManager
         Do While rd.Read()
             cboFan.Items.Add(rd.GetValue(0))
         Loop
+        rd.Close()
         ' Selecting the first fan fires cboFan_SelectedIndexChanged, which fills the detail list
         ' and the standard grid. FANInfo must return at least one row.
         cboFan.SelectedIndex = 0
@@ -64,6 +65,7 @@ Partial Public Class frm_CurveManager
             FanDNo(i) = rd.GetValue(1)
             i = i + 1
         Loop
+        rd.Close()
         '--------------------------------------------------------------------------------------
         Select Case cboFan.Text
             Case FAN_TYPE_STRING(0), FAN_TYPE_STRING(1)
