@@ -102,6 +102,7 @@ Partial Public Class frm_CurveManager
                     _CURVE_MANAGER_REC(M).CURVE(J).정압 = _CURVE_MANAGER_REC(M).CURVE(J).정압 * PM
                     _CURVE_MANAGER_REC(M).CURVE(J).전압 = _CURVE_MANAGER_REC(M).CURVE(J).전압 * PM
                     _CURVE_MANAGER_REC(M).CURVE(J).축동력 = _CURVE_MANAGER_REC(M).CURVE(J).축동력 * PWM
+                    _CURVE_MANAGER_REC(M).CURVE(J).동압 = _CURVE_MANAGER_REC(M).CURVE(J).동압 * PM
 
                     ' Air power is Q·P/6120 in kW for airflow per minute and pressure in mmAq
                     ' (6120 = 60 × 102). Shaft power must be nonzero. Example: 300 × 50 / 6120 ≈
@@ -255,12 +256,14 @@ Partial Public Class frm_CurveManager
         Dim Br As Brush = New SolidBrush(COLOR)
         Dim Fn As New Font("바탕", 9)
 
-        If Print_Mode Then COLOR = Color.Black : Br = Brushes.Black
+        If Print_Mode Then COLOR = Color.Black : Br.Dispose() : Br = Brushes.Black
 
         Dim P As New Pen(COLOR)
 
         ' Screen Y grows downward, so Point.Y is subtracted to plot upward.
         graphic.DrawString(STR, Fn, Br, (X_SHIFT + GX + (Point.X)), (Y_SHIFT + GY - (Point.Y)))
+        Fn.Dispose() : P.Dispose()
+        If Not Print_Mode Then Br.Dispose()
     End Sub
 
     ''' <summary>
