@@ -92,10 +92,12 @@ Public Class frm_Curve_Manager
         GRID = CurveDataGrid
         Dim I As Integer
         Dim J As Integer
+        Dim SWAP_ROW As _FAN__Record_Define.베지어스플라인정보
         ' Clears every point from a previous run and restores the 51 slots. The tuning button may
         ' have resized the array.
         Erase SplineData
         ReDim SplineData(50)
+        MAX_PT = 0
         For I = 0 To GRID.RowCount - 1
             ' Reading stops at the first row with a DBNull in any of the three columns.
             If TypeOf GRID.Item(0, I).Value Is System.DBNull Or TypeOf GRID.Item(1, I).Value Is System.DBNull Or TypeOf GRID.Item(2, I).Value Is System.DBNull Then Exit For
@@ -116,16 +118,16 @@ Public Class frm_Curve_Manager
         For I = 0 To MAX_PT - 2
             For J = I + 1 To MAX_PT - 1
                 If SplineData(I).풍량 > SplineData(J).풍량 Then
-                    ' Slot 30 serves as the temporary holder while two rows are swapped.
-                    SplineData(30).풍량 = SplineData(I).풍량
-                    SplineData(30).정압 = SplineData(I).정압
-                    SplineData(30).축동력 = SplineData(I).축동력
+                    ' SWAP_ROW serves as the temporary holder while two rows are swapped.
+                    SWAP_ROW.풍량 = SplineData(I).풍량
+                    SWAP_ROW.정압 = SplineData(I).정압
+                    SWAP_ROW.축동력 = SplineData(I).축동력
                     SplineData(I).풍량 = SplineData(J).풍량
                     SplineData(I).정압 = SplineData(J).정압
                     SplineData(I).축동력 = SplineData(J).축동력
-                    SplineData(J).풍량 = SplineData(30).풍량
-                    SplineData(J).정압 = SplineData(30).정압
-                    SplineData(J).축동력 = SplineData(30).축동력
+                    SplineData(J).풍량 = SWAP_ROW.풍량
+                    SplineData(J).정압 = SWAP_ROW.정압
+                    SplineData(J).축동력 = SWAP_ROW.축동력
                 End If
             Next
         Next

@@ -71,6 +71,17 @@ Public Class CurveTests
                 ' Shaft power comes from the drawn shaft curve at the same flow.
                 Assert.Equal(8, CDbl(F.CurveDataGrid.Item(2, 1).Value), 1)
             End Using
+            ' 35 points pasted from the highest flow down are drawn in flow order, none lost.
+            Using F As New frm_Curve_Manager
+                F.Show()
+                Dim ROWS(34, 2) As Double
+                For R As Integer = 0 To 34
+                    ROWS(R, 0) = 350 - 10 * R : ROWS(R, 1) = 50 + R : ROWS(R, 2) = 5
+                Next
+                Copy(ROWS)
+                F.붙여넣기ToolStripMenuItem.PerformClick()
+                Assert.Equal(Enumerable.Range(1, 35).Select(Function(R) 10.0 * R), Points(F).Select(Function(P) CDbl(P.LogicalPT.X)))
+            End Using
                   End Sub)
     End Sub
 
