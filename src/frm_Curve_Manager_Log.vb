@@ -118,9 +118,10 @@ Public Class frm_Curve_Manager_Log
     On Error GoTo L0
 
     With CurveDataGrid
-      ' Slot 30 is the swap scratch for the sort below, so data rows must stay below 30 to leave
-      ' it free.
-      ReDim SplineData(30)
+      ' The last slot is the swap scratch for the sort below; the array is sized so that slot
+      ' stays past every data row.
+      ReDim SplineData(Math.Max(30, .RowCount))
+      MAX_PT = 0
       For R = 0 To .RowCount - 1
         ' Reading stops at the first blank or non-numeric row, and MAX_PT is the number of rows
         ' read.
@@ -139,12 +140,12 @@ Public Class frm_Curve_Manager_Log
       For R = 0 To MAX_PT - 2
         For K = R + 1 To MAX_PT - 1
           If SplineData(R).풍량 > SplineData(K).풍량 Then
-            SplineData(30).풍량 = SplineData(R).풍량
-            SplineData(30).정압 = SplineData(R).정압
+            SplineData(UBound(SplineData)).풍량 = SplineData(R).풍량
+            SplineData(UBound(SplineData)).정압 = SplineData(R).정압
             SplineData(R).풍량 = SplineData(K).풍량
             SplineData(R).정압 = SplineData(K).정압
-            SplineData(K).풍량 = SplineData(30).풍량
-            SplineData(K).정압 = SplineData(30).정압
+            SplineData(K).풍량 = SplineData(UBound(SplineData)).풍량
+            SplineData(K).정압 = SplineData(UBound(SplineData)).정압
           End If
         Next
       Next
@@ -475,9 +476,11 @@ L0:
     For R = 0 To _SupportPoints.Count - 1
       ROW = d_table.NewRow
       d_table.Rows.Add(ROW)
-      For C = 0 To CurveDataGrid.Columns.Count - 1
-        CurveDataGrid.Item(C, R).Value = PRE_DATA(R, C)
-      Next
+      If R <= PRE_DATA.GetUpperBound(0) Then
+        For C = 0 To CurveDataGrid.Columns.Count - 1
+          CurveDataGrid.Item(C, R).Value = PRE_DATA(R, C)
+        Next
+      End If
     Next
     CurveDataGrid.Update()
   End Sub
@@ -505,8 +508,8 @@ L0:
 
       MAX_PT = _SupportPoints.Count
       CurveDataGrid.AllowUserToAddRows = False
-      ' LINE_INSERT adds one row per support point, filled from PRE_DATA row R, so the number of
-      ' points cannot exceed the rows of PRE_DATA.
+      ' LINE_INSERT adds one row per support point, filled from PRE_DATA row R where that row
+      ' exists; rows past the end of PRE_DATA are left blank.
       LINE_INSERT()
       For R = 0 To MAX_PT - 1
         ' Same transform as POINT_DISP, so a point written back holds the value the pointer

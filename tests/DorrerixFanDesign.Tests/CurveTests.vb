@@ -115,6 +115,20 @@ Public Class CurveTests
                 Assert.Equal(Math.Round(CMH / 60 * PA * 0.101972 / 6120 * 100 / 70, 3), CDbl(F.CurveDataGrid.Item(2, 0).Value), 3)
                 Assert.InRange(CDbl(F.CurveDataGrid.Item(3, 1).Value), 60, 70)
             End Using
+            ' 35 pasted points are all drawn and all taken back by 미세조정.
+            Using F As New frm_Curve_Manager_Log
+                F.Show()
+                Dim ROWS(34, 3) As Double
+                For R As Integer = 0 To 34
+                    ROWS(R, 0) = 1000 + 100 * R : ROWS(R, 1) = 500 - 4 * R
+                Next
+                Copy(ROWS)
+                F.붙여넣기ToolStripMenuItem.PerformClick()
+                F.BT_GRAPH.PerformClick()
+                Assert.Equal(35, Points(F).Count)
+                F.BT_미세조정.PerformClick()
+                Assert.Equal(35, F.CurveDataGrid.RowCount - 1)
+            End Using
                   End Sub)
     End Sub
 
