@@ -8,8 +8,9 @@ Partial Public Class frm_DWG_WORK
     Public Sub DATA_DISP_(Optional ByVal ROW As Integer = -1)
         ' DB_LOAD stays False while the controls are filled and turns True only after the status
         ' label is done. An exception in between leaves it False.
+        If ROW = -1 AndAlso DataGridView.CurrentRow Is Nothing Then Exit Sub
         DB_LOAD = False
-        ' CurrentRow is Nothing when the grid has no current row, and this line then throws.
+        ' CurrentRow is Nothing when the grid has no current row; that case returns above.
         If ROW = -1 Then ROW = DataGridView.CurrentRow.Index
         Grid_Data(TB도면번호, DataGridView, "도면번호", ROW)
         Grid_Data(TBREVISION, DataGridView, "REV", ROW)
@@ -142,10 +143,10 @@ Partial Public Class frm_DWG_WORK
             Process.Start(OPEN_FILENAME)
         Else
             If MsgBox("도면이 없습니다." & vbCrLf & OPEN_FILENAME & vbCrLf & "기존에 작업하신 도면을 등록하시겠습니까?", vbYesNo) <> vbYes Then Exit Sub
+            FILE_CHK = False
             도면선택()
 
-            ' 도면선택 never sets FILE_CHK False, so a cancelled dialog leaves an earlier selection in
-            ' force.
+            ' 도면선택 never sets FILE_CHK False, so it is cleared above before the dialog opens.
             If FILE_CHK Then
                 SAVE_FILENAME = App_Path & "\DOC\DWG\" & DWG_NAME()
                 My.Computer.FileSystem.CreateDirectory(App_Path & "\DOC\DWG")
@@ -154,6 +155,8 @@ Partial Public Class frm_DWG_WORK
                 My.Computer.FileSystem.CreateDirectory(App_Path & "\DOC\DWG\" & Mid(TB도면번호.Text, 1, 4))
                 ' The target was just found missing. Any copy error is not caught here.
                 My.Computer.FileSystem.CopyFile(TB도면.Text, SAVE_FILENAME)
+                TB도면.Text = ""
+                FILE_CHK = False
                 MsgBox("정상등록 되었습니다.")
             End If
         End If
