@@ -84,23 +84,28 @@ Partial Public Class frm_DWG_WORK
         ' the same value, so this update never changes the revision itself.
         cmd.Parameters.AddWithValue("@REVISION_SET", revision)
         cmd.Parameters.AddWithValue("@REVISION_WHERE", revision)
-        cmd.ExecuteNonQuery()
+        If cmd.ExecuteNonQuery() = 0 Then
+            MsgBox("수정할 도면이 없습니다.")
+            Exit Sub
+        End If
         ' The file copy runs only after the UPDATE has succeeded; if copying fails, the record
         ' stays updated and L0 reports the error.
         If Me.TB도면.Text <> "" Then
             SAVE_FILENAME = App_Path & "\DOC\DWG\" & DWG_NAME()
-            ' The old file is deleted first because FileSystem.CopyFile without overwrite
-            ' fails when the target exists.
+            ' The new file is copied beside the old one first, so the old file is deleted
+            ' only once that copy has succeeded.
             If FileIO.FileSystem.GetFileInfo(SAVE_FILENAME).Exists = True Then
+                FileIO.FileSystem.CopyFile(Me.TB도면.Text, SAVE_FILENAME & ".tmp", True)
                 FileIO.FileSystem.DeleteFile(SAVE_FILENAME)
+                FileIO.FileSystem.MoveFile(SAVE_FILENAME & ".tmp", SAVE_FILENAME)
             Else
                 ' Folders are created only when no file was there yet; CreateDirectory does
                 ' nothing for a folder that exists. The subfolder is the first four characters
                 ' of the drawing number, or the whole number if it is shorter.
                 FileIO.FileSystem.CreateDirectory(App_Path & "\DOC\DWG")
                 FileIO.FileSystem.CreateDirectory(App_Path & "\DOC\DWG\" & Mid(Me.TB도면번호.Text, 1, 4))
+                FileIO.FileSystem.CopyFile(Me.TB도면.Text, SAVE_FILENAME)
             End If
-            FileIO.FileSystem.CopyFile(Me.TB도면.Text, SAVE_FILENAME)
         End If
         MsgBox("정상등록 되었습니다.")
         Call REDISP_GRID(False)
@@ -431,5 +436,6 @@ L0:
         dirForm.FAN_Direct_No = dirNo
         dirForm.ShowDialog()
         Me.TB방향.Text = dirForm.FAN_Direct_No
+        dirForm.Dispose()
     End Sub
 End Class

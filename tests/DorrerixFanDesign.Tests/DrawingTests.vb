@@ -209,6 +209,10 @@ Public Class DrawingTests
             Assert.Equal("3", FORM.TB방향.Text)
             Answering(Sub() FORM.BT수정등록.PerformClick())
             Assert.Equal("수정 3", TestDb.Sql("SELECT 비고1 || ' ' || 방향 FROM DWG_WORK_T WHERE REVISION = 1"))
+            ' A change whose new drawing cannot be copied keeps the stored one.
+            FORM.TB도면.Text = Path.Combine(TempDir(), "gone.dwg")
+            Answering(Sub() FORM.BT수정등록.PerformClick())
+            Assert.True(File.Exists(Path.Combine(App_Path, "DOC/DWG", NO, NO & "0001-R01.DWG")))
 
             FORM.TB도면선등록.Text = "2"
             Answering(Sub() FORM.도면선등록.PerformClick())
