@@ -185,7 +185,7 @@ L0:
 
         ' The copy source is the row above the current one, so the first row has nothing to copy
         ' from.
-        If DataGridView.CurrentRow.Index < 1 Then Exit Sub
+        If DataGridView.CurrentRow Is Nothing OrElse DataGridView.CurrentRow.Index < 1 Then Exit Sub
 
         DB_LOAD = False
 
