@@ -96,6 +96,9 @@ Partial Public Class frm_DWG_WORK
 
         strSQL = strSQL & " ) "
 
+        ' The source drawing must exist before any row is written.
+        If Not FileIO.FileSystem.FileExists(TB도면.Text) Then Err.Raise(53)
+
         ' The row is inserted before the file is copied. A later failure jumps to errRtn with the
         ' row already saved.
         Dim CMD As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand(strSQL, SQL_CON())
