@@ -11,6 +11,7 @@ Public Class frm_DWG_WORKING
 
     Dim OPEN_FILENAME, SAVE_FILENAME, OPEN_DIR As String
     Dim OPEN_NAME As String
+    Dim DWG_REGISTERED As Boolean
 
     Dim SQL As String
     Dim SSQL As String
@@ -229,6 +230,7 @@ Public Class frm_DWG_WORKING
 
     Sub DATA_DISP_(Optional ByVal ROW As Integer = -1)
 
+        If ROW = -1 AndAlso Me.DataGridView.CurrentRow Is Nothing Then Exit Sub
         If ROW = -1 Then ROW = Me.DataGridView.CurrentRow.Index
 
         Grid_Data(Me.DWG_NO, Me.DataGridView, "DWG_NO", ROW)
@@ -278,7 +280,7 @@ Public Class frm_DWG_WORKING
         Else
             If MsgBox("도면이 없습니다." & vbCrLf & OPEN_FILENAME & vbCrLf & "기존에 작업하신 도면을 등록하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 도면선택()
-                MsgBox("정상등록 되었습니다.")
+                If DWG_REGISTERED Then MsgBox("정상등록 되었습니다.")
             End If
         End If
 
@@ -413,7 +415,10 @@ Public Class frm_DWG_WORKING
 
         Dim CMD_SQL As New OleDbCommand(SQL, SQL_CON)
         CMD_SQL.Parameters.AddWithValue("?", Me.DWG_NO.Text)
-        CMD_SQL.ExecuteNonQuery()
+        If CMD_SQL.ExecuteNonQuery() = 0 Then
+            MsgBox("수정할 도면이 없습니다.")
+            Exit Sub
+        End If
         MsgBox("정상등록 되었습니다.")
         Call USER_LOGIN_HST("도면대장관리", "DB수정")
         Call REDISP_GRID()
@@ -500,6 +505,7 @@ ERR_PROC:
     End Sub
 
     Sub 도면선택()
+        DWG_REGISTERED = False
         On Error GoTo ERR_PROC
         OpenFileDialog1.Multiselect = False
         OpenFileDialog1.DefaultExt = "*.dwg"
@@ -529,6 +535,7 @@ ERR_PROC:
                 Call Grid_Set_Data(Me.DWG_NO.Text & ".DWG", Me.DataGridView, "DWG_FILE_NAME", -1)
                 Call Grid_Data(Me.DWG_FILE_NAME.Text, Me.DataGridView, "DWG_FILE_NAME", -1)
                 Call USER_LOGIN_HST("도면대장관리", "도면등록")
+                DWG_REGISTERED = True
             End If
         End If
         Exit Sub
