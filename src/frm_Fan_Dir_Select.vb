@@ -29,7 +29,7 @@ Public Class frm_Fan_Dir_Select
 
         ' Only top-level controls are recoloured, unlike the recursive handler setup.
         For Each Ctl In Me.Controls
-            If Val(Ctl.Tag) = FAN_Direct_No Then
+            If Val(Ctl.Tag) = FAN_Direct_No AndAlso Val(Ctl.Tag) > 0 Then
                 Ctl.BackColor = Color.Red
             Else
                 Ctl.BackColor = Control.DefaultBackColor
