@@ -27,6 +27,7 @@ Partial Public Class frm_Fan_Perfomance_Curve
 
         Dim i As Integer
         Dim DOC_NAME As String
+        Dim bookOpened As Boolean = False
 
         ' CreateDirectory does nothing when the folder already exists, so repeated runs on the
         ' same day are harmless.
@@ -67,6 +68,7 @@ Partial Public Class frm_Fan_Perfomance_Curve
         ExcelApp.visible = True
 
         ExcelApp.Workbooks.Open(SAVE_화일명칭)
+        bookOpened = True
 
 
         xlBook = ExcelApp.Workbooks
@@ -340,7 +342,7 @@ Partial Public Class frm_Fan_Perfomance_Curve
 
         Dim pageBreakCreate As Boolean
 
-        pageBreakCreate = False
+        pageBreakCreate = True
 
 
         If SearchData(SelectedModelIndex).LWA Is Nothing = False Then
@@ -463,6 +465,9 @@ PRINT_EXCELL_err:
                 ' The trailing space is part of the value tested before the database update, so it
                 ' must stay.
                 _ESTIMATE_AUTO_SEARCH_REC(NOW_NO_SEARCH_REC).RESULT = "데이타시트 작성실패 "
+                If bookOpened = True Then
+                    ExcelApp.ActiveWorkbook.Close(False)
+                End If
             Else
 
                 ' In interactive mode, error 1004 is reported as a Protected View problem, and the

@@ -133,6 +133,11 @@ Namespace Excel
             End Get
         End Property
 
+        ' Closes the workbook; what was not saved is lost.
+        Public Sub Close(Optional SaveChanges As Object = Nothing)
+            App.Workbooks.Remove(Me)
+        End Sub
+
         Public ReadOnly Property Sheets(Index As Object) As Worksheet
             Get
                 If TypeOf Index Is String Then
