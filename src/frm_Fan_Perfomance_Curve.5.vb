@@ -9,11 +9,17 @@ Imports _Dorrerix_Fan_Design._FAN__Record_Define
 Partial Public Class frm_Fan_Perfomance_Curve
     Inherits System.Windows.Forms.Form
 
+    Private PrintPageIndex As Integer = 0
+
+    Private Sub pdoc_BeginPrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        PrintPageIndex = 0
+    End Sub
+
     Private Sub pdoc_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        ' Static, so the page index survives between PrintPage calls of this form instance. It
-        ' changes only at the end of this handler, which makes page one and page two alternate. A
-        ' job that stops after page one leaves it at 1, and the next job then starts on page two.
-        Static PAGE_IDX As Integer = 0
+        ' The page index is kept in PrintPageIndex between PrintPage calls of this form instance. It
+        ' changes only at the end of this handler, which makes page one and page two alternate.
+        ' BeginPrint sets it back to 0, so every job starts on page one.
+        Dim PAGE_IDX As Integer = PrintPageIndex
         Dim SF As StringFormat
         With e.Graphics
             Dim PS As System.Drawing.Printing.PageSettings = PrintDocument1.DefaultPageSettings
@@ -597,7 +603,7 @@ Partial Public Class frm_Fan_Perfomance_Curve
                 My_DrawString("Rated Output", pfont, DSIZE, InitCol + ITEM_LOC(0), e.Graphics)
                 My_DrawString(StrConvert(_Main_Form_TABLE_T_REC.MOTOR_KW & " kW", ITEM_LOC(2) - ITEM_LOC(1), True), pfont, DSIZE, InitCol + ITEM_LOC(1), e.Graphics)
                 My_DrawString("Pole", pfont, DSIZE, InitCol + ITEM_LOC(2), e.Graphics)
-                My_DrawString(StrConvert(_Main_Form_TABLE_T_REC.MOTOR_POLE, ITEM_LOC(2) - ITEM_LOC(1), True), pfont, DSIZE, InitCol + ITEM_LOC(3), e.Graphics)
+                My_DrawString(StrConvert(_Main_Form_TABLE_T_REC.MOTOR_POLE, ITEM_LOC(4) - ITEM_LOC(3), True), pfont, DSIZE, InitCol + ITEM_LOC(3), e.Graphics)
                 My_DrawString(" Phase", pfont, DSIZE, InitCol + ITEM_LOC(4), e.Graphics)
                 My_DrawString(StrConvert(_Main_Form_TABLE_T_REC.MOTOR_PHASE, ITEM_LOC(6) - ITEM_LOC(5), True), pfont, DSIZE, InitCol + ITEM_LOC(5), e.Graphics)
                 My_DrawString("Frequency", pfont, DSIZE, InitCol + ITEM_LOC(6), e.Graphics, ssfont)
@@ -756,8 +762,11 @@ Partial Public Class frm_Fan_Perfomance_Curve
                     NOTE_STARTPOS = DSIZE * SIZE.Height * LINE_HEIGHT_SCALE
 
                     For I As Integer = 0 To NOTE_SPLIT.GetUpperBound(0)
-                        My_DrawString(NOTE_SPLIT(0), pfont, DSIZE + I, InitCol + ITEM_LOC(6), e.Graphics)
-                        .DrawString(NOTE_SPLIT(0), pfont, Brushes.Black, SIZE.Width, NOTE_STARTPOS + (SIZE.Height * I))
+                        NOTE_SPLIT(I) = LTrim(NOTE_SPLIT(I))
+                        NOTE_SPLIT(I) = NOTE_SPLIT(I).Replace(vbCr, "") '캐리지리턴을 HEX값으로 인식못함
+                        NOTE_SPLIT(I) = NOTE_SPLIT(I).Replace(vbLf, "")
+                        My_DrawString(NOTE_SPLIT(I), pfont, DSIZE + I, InitCol + ITEM_LOC(6), e.Graphics)
+                        .DrawString(NOTE_SPLIT(I), pfont, Brushes.Black, SIZE.Width, NOTE_STARTPOS + (SIZE.Height * I))
                     Next
                 End If
 
@@ -879,6 +888,8 @@ Partial Public Class frm_Fan_Perfomance_Curve
                 e.HasMorePages = False
             End If
             PAGE_IDX = (PAGE_IDX + 1) Mod 2
+            PrintPageIndex = PAGE_IDX
+            SF.Dispose()
 
         End With
     End Sub
