@@ -321,11 +321,11 @@ ERROR_:
         선택_유무 = False
 
         If _AMCA_CAT_T_REC.TB_G_LIST_RPM <> "" Then
-            Dim ARRAY() As String = _AMCA_CAT_T_REC.TB_G_LIST_RPM.Split(",")
+            Dim ARRAY() As String = _AMCA_CAT_T_REC.TB_G_LIST_RPM.TrimEnd(","c).Split(",")
             ' The last entry of the comma-separated RPM list is taken as the highest catalogued
             ' speed. For "900,1200,1500" and a selected speed of 1600, the operating point is not
-            ' drawn. Val of an empty last entry is 0, so a trailing comma makes any positive speed
-            ' count as above it.
+            ' drawn. Trailing commas are trimmed first, so an empty entry is not taken as the
+            ' last speed.
             If SearchData(SelectedModelIndex).회전수 > Val(ARRAY(ARRAY.GetUpperBound(0))) Then
                 점_유무 = False
             End If
@@ -369,7 +369,7 @@ ERROR_:
                              _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_CMM_UNIT, False)
         End If
         If _AMCA_CAT_T_REC.TB_G_LIST_RPM <> "" Then
-            Dim ARRAY() As String = _AMCA_CAT_T_REC.TB_G_LIST_RPM.Split(",")
+            Dim ARRAY() As String = _AMCA_CAT_T_REC.TB_G_LIST_RPM.TrimEnd(","c).Split(",")
             ' This repeats the speed test from before drawing. MSG is shown exactly when the
             ' operating point was suppressed for overspeed.
             If SearchData(SelectedModelIndex).회전수 > Val(ARRAY(ARRAY.GetUpperBound(0))) Then

@@ -71,6 +71,8 @@ Public Class PerformanceCurveTests
         Dim AXES As MIN_MAX_AMCA_STRUCT = GetType(frm_Fan_Perfomance_Curve).GetField("MIN_MAX_AMCA_REC", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(C)
         Assert.Equal({8, 8, 4, 50}, {AXES.G_LIST_CMM.Length - 1, AXES.G_LIST_MMAQ.Length - 1, AXES.G_LIST_KW.Length - 1, CInt(AXES.GX)})
         Catalogue()
+        ' Its RPM list as typed, with a trailing comma.
+        Sql("UPDATE AMCA_CATALOG_T_NONE SET G_LIST_RPM = '800,1000,1200,'")
         ' The design screen's flow unit (CMM) labels the flow scales without an error box.
         DrawsOperatingPoint(C, F)
     End Sub
