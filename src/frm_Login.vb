@@ -28,7 +28,7 @@ Public Class frm_Login
     End Sub
 
     Private Sub tb_UserID_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles tb_UserID.LostFocus
-        If Me.tb_UserName.Text = "" Then
+        If Me.tb_UserID.Text = "" Then
             Me.tb_UserName.Focus()
         Else
             Call USER_ID_INPUT()
@@ -108,6 +108,8 @@ Public Class frm_Login
         Else
             If UCase(Me.tb_PWD.Text) = UCase(USER_REC.PASSWORD) Then
                 If MY_MSG_BOX("암호를 변경하시겠습니까?", vbYesNo) = vbYes Then Call USER_PASSWORD_CHANGE()
+            Else
+                MY_MSG_BOX("암호를 다시 입력하세요.") : Me.tb_PWD.Focus()
             End If
         End If
     End Sub

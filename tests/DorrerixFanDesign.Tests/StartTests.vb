@@ -67,6 +67,12 @@ Public Class StartTests
             F.Show()
             Assert.Equal("TESTER", Box(F, "tb_UserID").Text)
             Assert.Equal(USER_REC.USER_NAME, Box(F, "tb_UserName").Text)
+            ' An id typed while no name is shown is looked up when the box is left.
+            TestDb.Sql("INSERT INTO SYSTEM_USER_T (USER_ID, PASSWORD, USER_NAME, USE_FLAG) VALUES ('kim', 'pw', '김설계', 1)")
+            Box(F, "tb_UserName").Text = ""
+            Box(F, "tb_UserID").Text = "kim"
+            GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box(F, "tb_UserID"), {EventArgs.Empty})
+            Assert.Equal("김설계", Box(F, "tb_UserName").Text)
         End Using
     End Sub
 
