@@ -88,9 +88,9 @@ Partial Public Class frm_MA_방진계산서
         lbl_TOWT.Text = Format(Weight2 * 1.5, "0.00")
 
         lbl_n.Text = _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.ISOL_QTY
-        ' This divides by the ISOL_QTY text box, floored at 4. The selection and results below
-        ' divide by the record's ISOL_QTY instead.
-        lbl_EAWT.Text = Format((Weight2 * 1.5) / IIf(Val(ISOL_QTY.Text) < 4, 4, Val(ISOL_QTY.Text)), "0.00")
+        ' This divides by the record's ISOL_QTY, floored at 4, as the selection and results
+        ' below do.
+        lbl_EAWT.Text = Format((Weight2 * 1.5) / IIf(Val(_MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.ISOL_QTY) < 4, 4, Val(_MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.ISOL_QTY)), "0.00")
         Weight = Weight2 * 1.5
 
         RPM = GET_MOTORRPM(SearchData(SelectedModelIndex).모터KW, _
@@ -124,11 +124,13 @@ Partial Public Class frm_MA_방진계산서
         RS_ISOL = SQL_COMMAND.ExecuteReader
         Index = 0
 
-        ' Holds indices 0 to 20, so more than 21 returned rows make the read loop throw.
+        ' Starts with indices 0 to 20 and grows while more rows are read.
         ReDim IsoData(20) 'IsoData(0 To 20)
 
+        Try
         With RS_ISOL
             While .Read
+                If Index >= UBound(IsoData) Then ReDim Preserve IsoData(Index + 20)
                 IsoData(Index).Model = CBO_MODEL.Text
                 IsoData(Index).Model = .GetValue(.GetOrdinal("Model"))
                 IsoData(Index).ModelResult = .GetValue(.GetOrdinal("MODEL2"))
@@ -145,7 +147,9 @@ Partial Public Class frm_MA_방진계산서
                 Index = Index + 1
             End While
         End With
-        RS_ISOL.Close()
+        Finally
+            RS_ISOL.Close()
+        End Try
 
         CODEF_CODEM = False
         CODEF_CODEM_GO = False
@@ -279,6 +283,8 @@ Partial Public Class frm_MA_방진계산서
         While RS_Model.Read
             CBO_DELTA1.Items.Add(RS_Model.GetValue(0))
         End While
+
+        RS_Model.Close()
 
         If CBO_DELTA1.Items.Count > 0 Then CBO_DELTA1.SelectedIndex = 0
 

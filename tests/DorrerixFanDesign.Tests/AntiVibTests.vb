@@ -43,6 +43,19 @@ Public Class AntiVibTests
     End Sub
 
     <Fact>
+    Public Sub Sheet_reopens_with_more_than_21_mounts_of_its_height_group()
+        Dim F As frm_MA_방진계산서 = OpenSheet()
+        F.Close()
+        For I As Integer = 1 To 21
+            Sql("INSERT INTO FAN_ISOLATION_T (업체명, CODE, 방진형식, 변위량, MODEL, MODEL2, HEIGHTTYPE, 사용하중, 스프링정수, 높이그룹) VALUES ('ACME', '1', '스프링마운트', 25, 'SM', ?, 1, ?, 1, 1)", "SL-" & I, I)
+        Next
+        F = New frm_MA_방진계산서
+        F.Show()
+        Assert.Equal({"2", "SM - SM-300 (2 EA)"}, {F.tbFanKgQty.Text, F.lbl_MDL_F.Text})
+        F.Close()
+    End Sub
+
+    <Fact>
     Public Sub Weight_edit_goes_back_to_the_design_screen_and_recomputes()
         Dim F As frm_MA_방진계산서 = OpenSheet()
         F.Edit_Fan_Weight.Text = "500"
