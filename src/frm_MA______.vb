@@ -64,6 +64,7 @@ Partial Public Class frm_MA_방진계산서
         Else
             ' The first model must be selected before the deflection lookup, which reads
             ' CBO_MODEL.Text.
+            If CBO_MAKER.Items.Count > 0 Then CBO_MAKER.SelectedIndex = 0
             CBO_MODEL.SelectedIndex = 0
             Load변위량(CBO_MAKER.Text, CBO_MODEL.Text)
             ' 변위량 is passed only after Load변위량 has run for the same maker and model.
@@ -95,7 +96,7 @@ Partial Public Class frm_MA_방진계산서
                         ' the fan. For example, 6 isolators give 4 under the fan, and 3 isolators
                         ' are raised to 4, giving 2.
                         tbMotorKgqty.Text = 2
-                        tbFanKgQty.Text = IIf(_MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.ISOL_QTY < 4, 4, _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.ISOL_QTY) - 2
+                        tbFanKgQty.Text = IIf(Val(_MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.ISOL_QTY) < 4, 4, Val(_MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.ISOL_QTY)) - 2
                     End If
                 Else
                     ' With no saved weights, the computed model results for the motor and fan rows
@@ -103,13 +104,13 @@ Partial Public Class frm_MA_방진계산서
                     tbMotorKg.Text = IsoData(MOTORNO).ModelResult
                     tbFanKg.Text = IsoData(FAN_NO).ModelResult
                     tbMotorKgqty.Text = 2
-                    tbFanKgQty.Text = IIf(_MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.ISOL_QTY < 4, 4, _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.ISOL_QTY) - 2
+                    tbFanKgQty.Text = IIf(Val(_MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.ISOL_QTY) < 4, 4, Val(_MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.ISOL_QTY)) - 2
                 End If
             End If
         Else
             ' Each list is selected only when it has items, so an empty list does not throw.
             If CBO_MAKER.Items.Count > 0 Then CBO_MAKER.SelectedIndex = 0
-            If CBO_MODEL.Items.Count > 0 Then CBO_MODEL.SelectedIndex = 0
+            CBO_MODEL.SelectedIndex = 0
             If CBO_DELTA1.Items.Count > 0 Then CBO_DELTA1.SelectedIndex = 0
             If CBO_DELTA2.Items.Count > 0 Then CBO_DELTA2.SelectedIndex = 0
         End If
