@@ -152,7 +152,7 @@ Public Class frm_MainProject
             SendKeys.Send("{Tab}")
 
             ' Enter in one of these named controls runs the search as well as moving focus.
-            If sender.name = "SEARCH_PRJ_CUST" Or sender.name = "SEARCH_PRJ_EQUIP_NAME" Or sender.name = "PRJ_CUST_PROJECT_NAME" Or sender.name = "PRJ_EQUIP_USAGE" Or sender.name = "PRJ_EQUIP_LOCATION" Then
+            If sender.name = "SEARCH_PRJ_CUST" Or sender.name = "SEARCH_PRJ_EQUIP_NAME" Or sender.name = "SEARCH_PRJ_CUST_PROJECT_NAME" Or sender.name = "SEARCH_PRJ_CUSTOMER" Or sender.name = "PRJ_EQUIP_USAGE" Or sender.name = "PRJ_EQUIP_LOCATION" Then
                 Call BT_SEARCH_Click(Nothing, Nothing)
             End If
         ElseIf e.KeyCode = Keys.Escape Then
@@ -292,13 +292,13 @@ Public Class frm_MainProject
             ' The project number is read again from the grid's current row just before deleting.
             Call Grid_Data(PRJ_NO.Text, DataGridView, "PRJ_NO", -1)
             DELETE_DESIGN_DB(PRJ_NO.Text)
-            Call BT_SEARCH_Click(Nothing, Nothing)
-            ' The history entry is written only after the delete and the grid refresh.
+            ' The history entry is written after the delete and before the grid refresh.
             USER_LOGIN_HST("프로젝트 SAVE",
                            "PRJ_OWNER:" & PRJ_OWNER.Text &
                            ",PRJ_CUSTOMER:" & PRJ_CUSTOMER.Text &
                            ",PRJ_PROJECT_NAME:" & PRJ_PROJECT_NAME.Text &
                            ",PRJ_EQUIP_NAME:" & PRJ_EQUIP_NAME.Text)
+            Call BT_SEARCH_Click(Nothing, Nothing)
         End If
     End Sub
 
