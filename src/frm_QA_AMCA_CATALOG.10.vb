@@ -64,9 +64,10 @@ Partial Public Class frm_QA_AMCA_CATALOG
         Next I
         Dim TICK_DB As Double = 2
 
-        ' Level spacing is a tenth of the spread, rounded down. For 62 to 95 the tick is 3, the
+        ' Level spacing is a tenth of the spread, rounded down, or 2 when that gives zero. For 62 to 95 the tick is 3, the
         ' bounds snap to 63 and 93, and there are 11 levels.
         TICK_DB = MY_ROUND_DOWN(((MIN_MAX_DBA(1) - MIN_MAX_DBA(0)) / 10), 0)
+        If TICK_DB < 1 Then TICK_DB = 2
         MIN_MAX_DBA(0) = MY_ROUND_UP((MIN_MAX_DBA(0) / TICK_DB), 0) * TICK_DB
         MIN_MAX_DBA(1) = MY_ROUND_DOWN((MIN_MAX_DBA(1) / TICK_DB), 0) * TICK_DB
         MAIN_ARRAY_COUNT = (MIN_MAX_DBA(1) - MIN_MAX_DBA(0)) / TICK_DB
@@ -207,9 +208,9 @@ Partial Public Class frm_QA_AMCA_CATALOG
             For J = 0 To TT_DB.GetUpperBound(0) - 1 Step 1
                 For K = J + 1 To TT_DB.GetUpperBound(0) Step 1
                     If Val(TT_DB(J)) > Val(TT_DB(K)) Then
-                        I = TT_DB(J)
+                        Dim TT_SWAP As String = TT_DB(J)
                         TT_DB(J) = TT_DB(K)
-                        TT_DB(K) = I
+                        TT_DB(K) = TT_SWAP
                     End If
                 Next K
             Next J
@@ -218,6 +219,7 @@ Partial Public Class frm_QA_AMCA_CATALOG
                     If DB_CURVE(J).DBA = Val(TT_DB(K)) Then
                         ' J2 is the position of the first point taken at the top speed. Points up
                         ' to it form one curve, and the rest form a second curve with SEQ_NO 1.
+                        J2 = 0
                         For I = 0 To DB_CURVE(J).DB_DATA.GetUpperBound(0) - 1 Step 1
                             If DB_CURVE(J).DB_DATA(I).RPM = MIN_MAX_AMCA_REC.LIST_RPM(MIN_MAX_AMCA_REC.LIST_RPM.GetUpperBound(0)) Then
                                 J2 = I
