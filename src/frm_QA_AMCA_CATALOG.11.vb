@@ -13,6 +13,7 @@ Partial Public Class frm_QA_AMCA_CATALOG
         If INPUT_CHEK("DrawGraph_GRAPH") = False Then Exit Sub
 
         If MIN_MAX_CALCULATION(False) = False Then Exit Sub
+        Me.Enabled = False
 
         Dim old_back_color As Color
         old_back_color = LBL_MESSAGE.BackColor
@@ -97,10 +98,10 @@ Partial Public Class frm_QA_AMCA_CATALOG
             Next
         Next
         MIN_MAX_DBA_INTERVAL = 2
-        ' The step is a tenth of the span, rounded down. Example: span 57..83 gives 26 / 10
+        ' The step is a tenth of the span, rounded down, or stays 2 when that gives zero. Example: span 57..83 gives 26 / 10
         ' and a step of 2. Lines below snap the ends inward to 58 and 82, giving 12 steps, so
         ' 13 curves at 58, 60, ..., 82.
-        MIN_MAX_DBA_INTERVAL = MY_ROUND_DOWN((MIN_MAX_DBA(1) - MIN_MAX_DBA(0)) / 10, 0)
+        If MY_ROUND_DOWN((MIN_MAX_DBA(1) - MIN_MAX_DBA(0)) / 10, 0) > 0 Then MIN_MAX_DBA_INTERVAL = MY_ROUND_DOWN((MIN_MAX_DBA(1) - MIN_MAX_DBA(0)) / 10, 0)
         MIN_MAX_DBA(0) = MY_ROUND_UP(MIN_MAX_DBA(0) / MIN_MAX_DBA_INTERVAL, 0) * MIN_MAX_DBA_INTERVAL
         MIN_MAX_DBA(1) = MY_ROUND_DOWN(MIN_MAX_DBA(1) / MIN_MAX_DBA_INTERVAL, 0) * MIN_MAX_DBA_INTERVAL
         DBA_ITEM_COUNT = ((MIN_MAX_DBA(1) - MIN_MAX_DBA(0)) / MIN_MAX_DBA_INTERVAL)
@@ -126,8 +127,8 @@ Partial Public Class frm_QA_AMCA_CATALOG
         ' each target dBA is met.
         For PT_I = 0 To _AMCA_CURVE_ARRAY.GetUpperBound(0)
             LBL_MESSAGE.Text = "1. DATA 기초작업중 " & PT_I & "/" & _AMCA_CURVE_ARRAY.GetUpperBound(0)
-            ' DoEvents lets the label repaint during the long sweep. It also runs any other
-            ' queued input meanwhile.
+            ' DoEvents lets the label repaint during the long sweep. The form is disabled
+            ' meanwhile, so other input is not acted on.
             System.Windows.Forms.Application.DoEvents()
             For PT_J = 0 To ADD_RPM_ARRAY(2)
                 current_RPM = PT_J + ADD_RPM_ARRAY(0)
@@ -188,9 +189,9 @@ Partial Public Class frm_QA_AMCA_CATALOG
             For PT_I = 0 To _AMCA_CURVE_ARRAY.GetUpperBound(0) - 1
                 For PT_I2 = 0 To DB_CURVE.GetUpperBound(0)
 
-                    ' Unlike the RPM sweep, an exact hit at either end of the pair also passes
-                    ' this test.
-                    If (DB_CURVE(PT_I2).DBA - 소음decibel_dbaX(PT_I + 1)) * (DB_CURVE(PT_I2).DBA - 소음decibel_dbaX(PT_I + 2)) <= 0 Then
+                    ' An exact hit passes at the start of the pair, and at its end only for the
+                    ' last pair.
+                    If DB_CURVE(PT_I2).DBA = 소음decibel_dbaX(PT_I + 1) Or (DB_CURVE(PT_I2).DBA - 소음decibel_dbaX(PT_I + 1)) * (DB_CURVE(PT_I2).DBA - 소음decibel_dbaX(PT_I + 2)) < 0 Or (PT_I = _AMCA_CURVE_ARRAY.GetUpperBound(0) - 1 And DB_CURVE(PT_I2).DBA = 소음decibel_dbaX(PT_I + 2)) Then
                         PT_CMM = GET_GUGAN_CMM(성능CMM, 소음decibel_dbaX, 성능CMM(PT_I + 1), 성능CMM(PT_I + 2), DB_CURVE(PT_I2).DBA, 소음decibel_dbaX(PT_I + 1), 소음decibel_dbaX(PT_I + 2))
                         If PT_CMM >= 0 Then
                             PT_SP_GU = getCurvePt(PT_CMM, 성능CMM, 성능mmAq_t)
@@ -239,7 +240,7 @@ Partial Public Class frm_QA_AMCA_CATALOG
                                             ADD_DB_CURVE_PT(DB_CURVE(PT_I2), current_RPM, PT_CMM, PT_SP_GU, SP_CUM_Plus, PT_DBA, PT_I, True, 소음decibel_dbaX_CURRENT_DATA(1, 1) + 1)
                                         ElseIf DB_CURVE(PT_I2).DB_DATA(소음decibel_dbaX_CURRENT_DATA(1, 1) - 1).RPM > DB_CURVE(PT_I2).DB_DATA(소음decibel_dbaX_CURRENT_DATA(1, 1)).RPM And DB_CURVE(PT_I2).DB_DATA(소음decibel_dbaX_CURRENT_DATA(1, 1)).RPM > current_RPM Then
                                             ADD_DB_CURVE_PT(DB_CURVE(PT_I2), current_RPM, PT_CMM, PT_SP_GU, SP_CUM_Plus, PT_DBA, PT_I, True, 소음decibel_dbaX_CURRENT_DATA(1, 1) + 1)
-                                        ElseIf current_RPM < DB_CURVE(PT_I2).DB_DATA(소음decibel_dbaX_CURRENT_DATA(1, 1)).RPM And (DB_CURVE(PT_I2).DB_DATA(소음decibel_dbaX_CURRENT_DATA(1, 1)).RPM + DB_CURVE(PT_I2).DB_DATA(소음decibel_dbaX_CURRENT_DATA(1, 1) + 1).RPM) Then
+                                        ElseIf current_RPM < DB_CURVE(PT_I2).DB_DATA(소음decibel_dbaX_CURRENT_DATA(1, 1)).RPM And (DB_CURVE(PT_I2).DB_DATA(소음decibel_dbaX_CURRENT_DATA(1, 1)).RPM < DB_CURVE(PT_I2).DB_DATA(소음decibel_dbaX_CURRENT_DATA(1, 1) + 1).RPM) Then
                                             ADD_DB_CURVE_PT(DB_CURVE(PT_I2), current_RPM, PT_CMM, PT_SP_GU, SP_CUM_Plus, PT_DBA, PT_I, True, 소음decibel_dbaX_CURRENT_DATA(1, 1))
                                         End If
                                     Else
@@ -287,6 +288,7 @@ Partial Public Class frm_QA_AMCA_CATALOG
 ERROR_M:
         MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.OkOnly, "BT_SOUND_CAL_Click  Error")
 ERROR_EXIT:
+        Me.Enabled = True
     End Sub
     Private Sub BT_SOUND_CAL_SAVE_ALL_Click(sender As Object, e As EventArgs) Handles BT_SOUND_CAL_SAVE_ALL.Click
         SOUND_BATCH_CALCULATION(True)

@@ -247,6 +247,11 @@ Public Class QaTests
             F.BT_GRAPH.PerformClick()
             F.BT_SAVE_UPDATE.PerformClick()
             Assert.True(Scalar("SELECT COUNT(DISTINCT DBA) FROM AMCA_CATALOG_LWA_CURVE_T") > 2)
+            ' Speeds whose sound levels span less than 10 dB still give level curves, without a box.
+            F.TB_G_LIST_RPM.Text = "1000,1010"
+            Assert.Equal(0, Answering(Sub() F.BT_SOUND_CAL.PerformClick()))
+            F.BT_SAVE_UPDATE.PerformClick()
+            Assert.True(Scalar("SELECT COUNT(*) FROM AMCA_CATALOG_LWA_CURVE_T") > 0)
             F.BT_SAVE_DELETE.PerformClick()
             Assert.Equal(0.0, Scalar("SELECT COUNT(*) FROM AMCA_CATALOG_T"))
             Assert.Equal(0.0, Scalar("SELECT COUNT(*) FROM AMCA_CATALOG_CHART_T"))
