@@ -87,6 +87,7 @@ Partial Public Class frm_QA_AMCA_CATALOG
 
         I = 0
         Do While DR.Read
+            If I > TB_AMCA_NO.GetUpperBound(0) Then ReDim Preserve TB성능자료_NAME(I), TB_AMCA_NO(I)
             TB성능자료_NAME(I) = DR("FAN모델")
             TB_AMCA_NO(I) = DR("AMCA_NO")
 
@@ -453,8 +454,8 @@ DataSetError:
             Call Grid_Data(CMM, CurveDataGrid, "풍량", I)
             Call Grid_Data(ETAT, CurveDataGrid, "ETAT", I)
 
-            ' Efficiency is scaled to percent, and Point keeps integers, so 0.724 becomes 72.
-            pt_PT(I) = New Point(CMM, ETAT * 100)
+            ' Efficiency is scaled to percent.
+            pt_PT(I) = New PointF(CMM, ETAT * 100)
 
         Next
 

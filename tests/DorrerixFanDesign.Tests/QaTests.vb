@@ -227,6 +227,14 @@ Public Class QaTests
             AUTODWG = False
             Assert.Equal(2, Answering(Sub() F.BT_SAVE_INSERT.PerformClick()))
         End Using
+        ' More than 201 tests are all listed when the screen opens.
+        For I As Integer = 1 To 201
+            TestDb.Sql("INSERT INTO AMCA_TEST_MASTER_T (AMCA_NO, FAN모델) VALUES (?, 'M')", "T" & I)
+        Next
+        Using F As New frm_QA_AMCA_CATALOG
+            F.Show()
+            Assert.Equal(202, F.TB_AMCA_CURVE.Items.Count)
+        End Using
     End Sub
 
     <Fact>
