@@ -237,6 +237,8 @@ ERROR_Renamed:
             kW_ = "BHP" & I
             DataGrid_SHEET_T.Columns(DataGrid_SHEET_T.Columns(kW_).Index).HeaderText = "BkW"
             DataGrid_SHEET_T.Columns(kW_).Visible = True
+            DataGrid_SHEET_T.Columns("PWL" & I).Visible = True
+            DataGrid_SHEET_T.Columns("SPL" & I).Visible = True
         Next
 
         Dim 차이 As Double
@@ -275,6 +277,8 @@ ERROR_Renamed:
             COL_NAME = COL_NAME.Replace("BHP", "")
             COL_NAME = COL_NAME.Replace("RPM", "")
             COL_NAME = COL_NAME.Replace("DIFF", "")
+            COL_NAME = COL_NAME.Replace("PWL", "")
+            COL_NAME = COL_NAME.Replace("SPL", "")
 
             If Val(COL_NAME) > LIST_MMAQ.GetUpperBound(0) Then
                 DataGrid_SHEET_T.Columns(I).Visible = False
