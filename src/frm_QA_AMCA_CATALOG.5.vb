@@ -16,12 +16,12 @@ Partial Public Class frm_QA_AMCA_CATALOG
             If CATGRID_T.CurrentRow Is Nothing Then Exit Sub
             ROW_NO = CATGRID_T.CurrentRow.Index
         End If
-        ' Write-back direction. FANSIZE is only read into its box in the other branch; this branch
-        ' leaves that column as it is.
+        ' Write-back direction. FANSIZE is written back from its box like the other columns.
         If GRID_SET Then
             DataBase_Control.Grid_Set_Data(TB_CAT_NO.Text, CATGRID_T, "CAT_NO", ROW_NO)
             DataBase_Control.Grid_Set_Data(TB_FANTYPE.Text, CATGRID_T, "FANTYPE", ROW_NO)
             DataBase_Control.Grid_Set_Data(TB_FAN_TYPE_DETAIL.Text, CATGRID_T, "FAN_TYPE_DETAIL", ROW_NO)
+            DataBase_Control.Grid_Set_Data(TB_FANSIZE.Text, CATGRID_T, "FANSIZE", ROW_NO)
             DataBase_Control.Grid_Set_Data(TB_FAN_ANGLE.Text, CATGRID_T, "FAN_ANGLE", ROW_NO)
             DataBase_Control.Grid_Set_Data(TB_FANMODEL.Text, CATGRID_T, "FANMODEL", ROW_NO)
             DataBase_Control.Grid_Set_Data(TB_FANSERIES.Text, CATGRID_T, "FANSERIES", ROW_NO)
@@ -211,7 +211,10 @@ Partial Public Class frm_QA_AMCA_CATALOG
             Dim My_Draw As Graphics = Graphics.FromImage(MY_BITMAP)
             MY_BITMAP.SetResolution(pbGraph_VIEW.Height, pbGraph_VIEW.Width)
             My_Draw.Clear(MY_COLOR)
+            My_Draw.Dispose()
+            Dim OLD_IMAGE As Image = pbGraph_VIEW.BackgroundImage
             pbGraph_VIEW.BackgroundImage = MY_BITMAP
+            If OLD_IMAGE IsNot Nothing Then OLD_IMAGE.Dispose()
             pbGraph_VIEW.Refresh()
         End If
     End Sub
