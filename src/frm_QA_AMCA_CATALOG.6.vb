@@ -11,6 +11,8 @@ Partial Public Class frm_QA_AMCA_CATALOG
 
     Inherits System.Windows.Forms.Form
 
+    Private DBA_SAVE_FAILED As Boolean
+
     Public Sub SAVE_CATALOG_DATA(Optional ByVal INSERT As Boolean = False, Optional MSGBOX_VIEW As Boolean = True)
 
         On Error GoTo L20
@@ -208,6 +210,7 @@ Partial Public Class frm_QA_AMCA_CATALOG
         CMD.ExecuteNonQuery()
 
         DBA_SAVE_TABLE()
+        If DBA_SAVE_FAILED Then Exit Sub
         If MSGBOX_VIEW = True Then
             MY_MSG_BOX("저장이 완료되었습니다.")
         End If
@@ -236,6 +239,7 @@ L20:
         Dim CMD As System.Data.OleDb.OleDbCommand
 
 
+        DBA_SAVE_FAILED = False
         SRC = "DELETE FROM  " & TABLE_AMCA_CATALOG_LWA_CURVE_T & "  WHERE CAT_NO = ?"
 
         CMD = New System.Data.OleDb.OleDbCommand(SRC, SQL_CON())
@@ -270,6 +274,7 @@ L20:
 L20:
         If Err.Number <> 0 Then
             MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
+            DBA_SAVE_FAILED = True
             Exit Sub
         End If
 
@@ -344,7 +349,7 @@ L10:
         Me.Cursor = Cursors.WaitCursor
 
         If CB_PRINT_OPTION.SelectedIndex = 0 Then
-            Call EXCELL_FILE_SUB()
+            If Not EXCELL_FILE_SUB() Then GoTo L20
         End If
 
         If CB_PRINT_SELECT_ALL.Text = "현재만출력" Then
