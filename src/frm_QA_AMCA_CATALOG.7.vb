@@ -4,6 +4,7 @@ Partial Public Class frm_QA_AMCA_CATALOG
 
 #Region " 카다로그_출력 "
     Sub 카다로그_출력()
+        Dim DWG_OPENED As Boolean = False
         On Error GoTo ET
         Me.Cursor = Cursors.WaitCursor
 
@@ -19,6 +20,7 @@ Partial Public Class frm_QA_AMCA_CATALOG
             End If
 
             AUTOCAD_OPEN(카다로그_ORG_DWG, 카다로그_WORK_DWG)
+            DWG_OPENED = True
         End If
 
         ' These are set before DrawGraph_GRAPH so the graph is drawn at print size.
@@ -34,6 +36,7 @@ Partial Public Class frm_QA_AMCA_CATALOG
         pbGraph_PRINT.Visible = False
         PRINT_NOW = False
 
+        DWG_OPENED = False
         ACAD_Close(AcadDoc_Sheet)
 
 ' Both normal completion and any error reach this label, so the flag and cursor are always reset.
@@ -42,6 +45,12 @@ ET:     카다로그_DWG_ = False
         Me.Cursor = Cursors.Default
         If Err.Number <> 0 Then
             MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbNewLine & "[에러내용]:[" & Err.Description & "]")
+            pbGraph_PRINT.Visible = False
+            PRINT_NOW = False
+            If DWG_OPENED Then
+                DWG_OPENED = False
+                ACAD_Close(AcadDoc_Sheet)
+            End If
         End If
     End Sub
 #End Region
