@@ -35,7 +35,7 @@ Partial Public Class frm_QA_AMCA_CATALOG
                 LBL_MESSAGE.Text = "소음 시작은 0보다 크게 입력하세요."
                 Exit Function
             End If
-            If Val(TB_G_DBA_END.Text) <= 0 And Val(TB_G_DBA_START.Text) <= Val(TB_G_DBA_END.Text) Then
+            If Val(TB_G_DBA_END.Text) <= 0 Or Val(TB_G_DBA_START.Text) >= Val(TB_G_DBA_END.Text) Then
                 LBL_MESSAGE.BackColor = Color.Yellow
                 LBL_MESSAGE.Text = "소음 종료는 0 이상, 소음 시작보다 크게 입력하세요."
                 Exit Function
@@ -45,7 +45,7 @@ Partial Public Class frm_QA_AMCA_CATALOG
                 LBL_MESSAGE.Text = "CMM X 축 시작은 0 이상을 입력하세요."
                 Exit Function
             End If
-            If Val(TB_G_CMM_E.Text) <= 0 And Val(TB_G_CMM_S.Text) <= Val(TB_G_CMM_E.Text) Then
+            If Val(TB_G_CMM_E.Text) <= 0 Or Val(TB_G_CMM_S.Text) >= Val(TB_G_CMM_E.Text) Then
                 LBL_MESSAGE.BackColor = Color.Yellow
                 LBL_MESSAGE.Text = "CMM X 축 종료는 0 이상, 시작풍량보다 크게 입력하세요."
                 Exit Function
@@ -55,7 +55,7 @@ Partial Public Class frm_QA_AMCA_CATALOG
                 LBL_MESSAGE.Text = "mmAq X 축 시작은 0 이상을 입력하세요."
                 Exit Function
             End If
-            If Val(TB_G_MMAQ_E.Text) <= 0 And Val(TB_G_MMAQ_S.Text) <= Val(TB_G_MMAQ_E.Text) Then
+            If Val(TB_G_MMAQ_E.Text) <= 0 Or Val(TB_G_MMAQ_S.Text) >= Val(TB_G_MMAQ_E.Text) Then
                 LBL_MESSAGE.BackColor = Color.Yellow
                 LBL_MESSAGE.Text = "mmAq X 축 종료는 0 이상, 시작mmAq보다 크게 입력하세요."
                 Exit Function
