@@ -600,9 +600,12 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
             MyBitmap.SetResolution(pbGraph_VIEW.Height, pbGraph_VIEW.Width)
 
             myGraphics.Clear(myColor)
+            myGraphics.Dispose()
             ' The white bitmap replaces the previous background image, so an entry without curve
             ' rows shows an empty chart rather than the last one drawn.
+            Dim oldImage As Image = Me.pbGraph_VIEW.BackgroundImage
             Me.pbGraph_VIEW.BackgroundImage = MyBitmap
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             pbGraph_VIEW.Refresh()
         End If
 
