@@ -140,13 +140,17 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
         If Not INSERT Then MyCommand.Parameters.AddWithValue("@CAT_NO", TB_CAT_NO.Text)
         MyCommand.ExecuteNonQuery()
         DBA_SAVE_TABLE()
+        If DBA_SAVE_FAILED Then Exit Sub
         If MSGBOX_VIEW Then MY_MSG_BOX("저장이 완료되었습니다.")
         If INSERT Then DATA_DISP(TB_CAT_NO.Text) Else Call CATALOG_DISP(-1, True)
 ERR_Renamed:
         If Err.Number Then MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
     End Sub
+    Private DBA_SAVE_FAILED As Boolean
+
     Sub DBA_SAVE_TABLE()
         On Error GoTo ERR_Renamed
+        DBA_SAVE_FAILED = False
         Dim STR As String
         Dim STR2 As String
         STR = "DELETE FROM  " & TABLE_AMCA_CATALOG_LWA_CURVE_T_NONE & "" & "  WHERE CAT_NO = ?"
@@ -180,7 +184,7 @@ ERR_Renamed:
         Next Ix
 
 ERR_Renamed:
-        If Err.Number Then MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
+        If Err.Number Then MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]") : DBA_SAVE_FAILED = True
     End Sub
     Function ACAD_PDF_MAKE(ByVal AcadDoc_Project) As Boolean
 
@@ -240,7 +244,7 @@ ERR_Renamed:
 
         Me.Cursor = Windows.Forms.Cursors.WaitCursor
         If CB_PRINT_OPTION.Text.Contains("전체") Or CB_PRINT_OPTION.Text.Contains("도표") Then
-            Call EXCELL_FILE_SUB()
+            If Not EXCELL_FILE_SUB() Then GoTo ERR_Renamed
         End If
         If CB_PRINT_SELECT_ALL.Text = "현재만출력" Then
             Call 카다로그_출력()
@@ -315,9 +319,14 @@ ERR_Renamed:
         ACAD_Close(AcadDoc_Sheet)
 
 ERR_Renamed:
+        If Err.Number Then
+            MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
+            pbGraph_PRINT.Visible = False
+            PRINT_NOW = False
+            ACAD_Close(AcadDoc_Sheet)
+        End If
         카다로그_DWG_ = False
         Me.Cursor = Cursors.Default
-        If Err.Number Then MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
     End Sub
 
 
