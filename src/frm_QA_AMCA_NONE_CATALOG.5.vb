@@ -140,7 +140,7 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
                 ' blank for every point at this speed.
                 If xls_lws(1) > 0 Then
                     RPM = getCurvePt(sc, xls_ys, xls_lws)
-                    ABS_NC = RPM + 50 * Math.Log((sv / _FAN__Record_Define.FAN_DEFINE_REC.SEARCHRPM)) / Math.Log(10)
+                    ABS_NC = RPM
                 Else
                     RPM = 0
                     ABS_NC = 0
