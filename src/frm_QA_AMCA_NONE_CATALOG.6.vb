@@ -19,7 +19,7 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
             End If
 
 
-            If Val(TB_G_CMM_E.Text) <= 0 And Val(TB_G_CMM_S.Text) <= Val(TB_G_CMM_E.Text) Then
+            If Val(TB_G_CMM_E.Text) <= 0 Or Val(TB_G_CMM_S.Text) >= Val(TB_G_CMM_E.Text) Then
                 LBL_MESSAGE.BackColor = Color.Yellow
                 LBL_MESSAGE.Text = "CMM X 축 종료는 0 이상, 시작풍량보다 크게 입력하세요."
                 Exit Function
@@ -32,7 +32,7 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
             End If
 
 
-            If Val(TB_G_MMAQ_E.Text) <= 0 And Val(TB_G_MMAQ_S.Text) <= Val(TB_G_MMAQ_E.Text) Then
+            If Val(TB_G_MMAQ_E.Text) <= 0 Or Val(TB_G_MMAQ_S.Text) >= Val(TB_G_MMAQ_E.Text) Then
                 LBL_MESSAGE.BackColor = Color.Yellow
                 LBL_MESSAGE.Text = "mmAq X 축 종료는 0 이상, 시작mmAq보다 크게 입력하세요."
                 Exit Function
