@@ -86,7 +86,7 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
             ' Efficiency in % is air power over shaft power. Air power in kW is m³/min × mmAq /
             ' 6120. Example: 100 × 61.2 / 6120 = 1 kW; with BKW 2 this gives 50.
             EFF_T = (CMM * MMAQ) / 6120 / BKW * 100
-            EFF_DATA(I) = New Point(CMM, EFF_T)
+            EFF_DATA(I) = New PointF(CMM, EFF_T)
         Next
         Dim CurvePen2 As New Pen(Color.White)
         _BezierSpline = New Mod_Spline
@@ -111,6 +111,7 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
         On Error GoTo ERR_PART
         If INPUT_CHEK("DrawGraph_GRAPH") = False Then Exit Sub
         If MIN_MAX_CALCULATION(False, False) = False Then Exit Sub
+        Me.Enabled = False
         ' The label turns yellow while the calculation runs, and its colour is restored at the end
         ' of the normal path.
         Dim LBL_MESSAGE_COLOR As Color = LBL_MESSAGE.BackColor
@@ -170,7 +171,7 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
                 DBA_T(I + 1) = dbA
                 ' A negative noise value abandons the whole calculation. No message is shown and
                 ' the label keeps its yellow colour.
-                If dbA < 0 Then Exit Sub
+                If dbA < 0 Then GoTo ERR_PART
             Next
             CMM_LIST(0) = SplineData(0).풍량 * (SEARCHRPM / FAN_DEFINE_REC.SEARCHRPM)
             CMM_LIST(1) = SplineData(SplineData.GetUpperBound(0)).풍량 * (SEARCHRPM / FAN_DEFINE_REC.SEARCHRPM)
@@ -196,7 +197,9 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
         ' The level step is a tenth of the noise span, rounded down, and both ends snap inward to
         ' multiples of it. Example: 60..95 gives a step of 3, ends 60 and 93, and DBA_CNT = 11, so
         ' 12 curves.
-        DBA_GUNGAN = MY_ROUND_DOWN((DBA_LIST(1) - DBA_LIST(0)) / 10, 0)
+        If MY_ROUND_DOWN((DBA_LIST(1) - DBA_LIST(0)) / 10, 0) > 0 Then
+            DBA_GUNGAN = MY_ROUND_DOWN((DBA_LIST(1) - DBA_LIST(0)) / 10, 0)
+        End If
         DBA_LIST(0) = MY_ROUND_UP((DBA_LIST(0)) / DBA_GUNGAN, 0) * DBA_GUNGAN
         DBA_LIST(1) = MY_ROUND_DOWN((DBA_LIST(1)) / DBA_GUNGAN, 0) * DBA_GUNGAN
         Dim DBA_CNT As Integer = (DBA_LIST(1) - DBA_LIST(0)) / DBA_GUNGAN
@@ -259,8 +262,8 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
         Next
 
 
-        ' Second pass runs along the lowest and highest speed curves themselves. It uses <= so
-        ' that a level equal to an end value also yields a point.
+        ' Second pass runs along the lowest and highest speed curves themselves. A level equal to
+        ' a point's value passes at the start of a pair, and at its end only for the last pair.
         ReDim CMM_T(SplineData.GetUpperBound(0) + 1)
         ReDim MMAQ_T(SplineData.GetUpperBound(0) + 1)
         ReDim BKW_T(SplineData.GetUpperBound(0) + 1)
@@ -293,7 +296,7 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
             Next
             For I = 0 To SplineData.GetUpperBound(0) - 1
                 For DB_LI = 0 To DB_CURVE.GetUpperBound(0)
-                    If ((DB_CURVE(DB_LI).DBA - DBA_T(I + 1)) * (DB_CURVE(DB_LI).DBA - DBA_T(I + 2))) <= 0 Then
+                    If DB_CURVE(DB_LI).DBA = DBA_T(I + 1) Or ((DB_CURVE(DB_LI).DBA - DBA_T(I + 1)) * (DB_CURVE(DB_LI).DBA - DBA_T(I + 2))) < 0 Or (I = SplineData.GetUpperBound(0) - 1 And DB_CURVE(DB_LI).DBA = DBA_T(I + 2)) Then
                         SE_CMM = GET_GUGAN_CMM(CMM_T, DBA_T, CMM_T(I + 1), CMM_T(I + 2), DB_CURVE(DB_LI).DBA, DBA_T(I + 1), DBA_T(I + 2))
                         If SE_CMM < 0 Then Continue For
                         dbACC = getCurvePt(SE_CMM, CMM_T, MMAQ_T)
@@ -346,7 +349,7 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
                                     ElseIf (DB_CURVE(DB_LI).DB_DATA(TMP_CMM(1, 1) - 1).RPM > DB_CURVE(DB_LI).DB_DATA(TMP_CMM(1, 1)).RPM _
                                         And DB_CURVE(DB_LI).DB_DATA(TMP_CMM(1, 1)).RPM > SEARCHRPM) Then
                                         ADD_DB_CURVE_PT(DB_CURVE(DB_LI), SEARCHRPM, SE_CMM, dbACC, sepr_TT, dbA, I, True, TMP_CMM(1, 1) + 1)
-                                    ElseIf (SEARCHRPM < DB_CURVE(DB_LI).DB_DATA(TMP_CMM(1, 1)).RPM) And CLng(DB_CURVE(DB_LI).DB_DATA(TMP_CMM(1, 1)).RPM + DB_CURVE(DB_LI).DB_DATA(TMP_CMM(1, 1) + 1).RPM) Then
+                                    ElseIf (SEARCHRPM < DB_CURVE(DB_LI).DB_DATA(TMP_CMM(1, 1)).RPM) And DB_CURVE(DB_LI).DB_DATA(TMP_CMM(1, 1)).RPM < DB_CURVE(DB_LI).DB_DATA(TMP_CMM(1, 1) + 1).RPM Then
                                         ADD_DB_CURVE_PT(DB_CURVE(DB_LI), SEARCHRPM, SE_CMM, dbACC, sepr_TT, dbA, I, True, TMP_CMM(1, 1))
                                     End If
 
@@ -388,6 +391,7 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
 ' The normal path also reaches this label. Err.Number is 0 then, so a message only appears after a
 ' runtime error.
 ERR_PART:
+        Me.Enabled = True
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbNewLine & "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.OkOnly, "BT_SOUND_CAL_Click  Error")
     End Sub
 

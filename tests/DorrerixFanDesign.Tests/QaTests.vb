@@ -305,6 +305,11 @@ Public Class QaTests
             F.BT_SEARCH.PerformClick()
             F.BT_SOUND_CAL_SAVE_ALL.PerformClick()
             Assert.True(Scalar("SELECT COUNT(DISTINCT DBA) FROM AMCA_CATALOG_LWA_CURVE_T_NONE") > 2)
+            ' Speeds whose sound levels span less than 10 dB still give level curves, without a box.
+            F.TB_G_LIST_RPM.Text = "1000,1100"
+            Assert.Equal(0, Answering(Sub() F.BT_SOUND_CAL.PerformClick()))
+            F.BT_SAVE_UPDATE.PerformClick()
+            Assert.True(Scalar("SELECT COUNT(*) FROM AMCA_CATALOG_LWA_CURVE_T_NONE") > 0)
             AUTODWG = False
             Assert.Equal(0, Answering(Sub() F.Close()))
         End Using
