@@ -4,13 +4,14 @@ Partial Public Class frm_QA_AMCA_TEST_Data
 
 #Region "버 튼 클 릭 이 벤 트"
     ''' <summary>
-    ''' The master row, performance rows and sound rows are written by separate commands. An error
-    ''' jumps to ERROR_, and any statements that already ran stay applied.
+    ''' The master row, performance rows and sound rows are written by separate commands in one
+    ''' transaction. An error jumps to ERROR_, and the statements that already ran are rolled back.
     ''' </summary>
     Public Sub DATA_SAVE(ByVal INSERT_BOOL As Boolean)
         On Error GoTo ERROR_
         Call DrawGraph_ALL(False)
         Dim i%, qrySQL$, R%, STR_$
+        Dim TRAN_ As OleDb.OleDbTransaction = Nothing
         Dim PARAM_ As New List(Of String)
         If INSERT_BOOL Then '신규추가등록인 경우
 #If EXPORTED = 0 Then
@@ -57,18 +58,19 @@ Partial Public Class frm_QA_AMCA_TEST_Data
                 AMCA_TEST_MASTER_T.Item(AMCA_TEST_MASTER_T.Columns.Item(Trim(tbBOX_NAME(i))).Index, (AMCA_TEST_MASTER_T.CurrentRow.Index)).Value = tbBOX_(i).Text
             Next
         End If
-        Dim CMD_ As New OleDb.OleDbCommand(SQL, SQL_CON)
+        TRAN_ = SQL_CON.BeginTransaction()
+        Dim CMD_ As New OleDb.OleDbCommand(SQL, SQL_CON, TRAN_)
         Call ADD_PARAMS(CMD_, PARAM_)
         CMD_.ExecuteNonQuery()
 
         ' The child rows are replaced entirely: every existing row for this number is deleted,
         ' then the grid rows are inserted again.
         SQL = "DELETE FROM " & TABLE_AMCA_TEST_PERFORMANCE_T & " WHERE AMCA_NO = '" & AMCA_NO & "' "
-        CMD_ = New OleDb.OleDbCommand(SQL, SQL_CON)
+        CMD_ = New OleDb.OleDbCommand(SQL, SQL_CON, TRAN_)
         CMD_.ExecuteNonQuery()
 
         SQL = "DELETE FROM " & TABLE_AMCA_TEST_SOUND_T & " WHERE AMCA_NO = '" & AMCA_NO & "' "
-        CMD_ = New OleDb.OleDbCommand(SQL, SQL_CON)
+        CMD_ = New OleDb.OleDbCommand(SQL, SQL_CON, TRAN_)
         CMD_.ExecuteNonQuery()
 
         SQL = "INSERT INTO " & TABLE_AMCA_TEST_PERFORMANCE_T & " ( "
@@ -98,7 +100,7 @@ Partial Public Class frm_QA_AMCA_TEST_Data
             Next
             qrySQL = qrySQL + " '" & AMCA_NO & "') "
             qrySQL = SQL & qrySQL
-            CMD_ = New OleDb.OleDbCommand(qrySQL, SQL_CON)
+            CMD_ = New OleDb.OleDbCommand(qrySQL, SQL_CON, TRAN_)
             Call ADD_PARAMS(CMD_, PARAM_)
             CMD_.ExecuteNonQuery()
         Next
@@ -126,10 +128,12 @@ Partial Public Class frm_QA_AMCA_TEST_Data
             Next
             qrySQL = qrySQL + " '" & AMCA_NO & "') "
             qrySQL = SQL & qrySQL
-            CMD_ = New OleDb.OleDbCommand(qrySQL, SQL_CON)
+            CMD_ = New OleDb.OleDbCommand(qrySQL, SQL_CON, TRAN_)
             Call ADD_PARAMS(CMD_, PARAM_)
             CMD_.ExecuteNonQuery()
         Next
+        TRAN_.Commit()
+        TRAN_ = Nothing
         '########################생성 ##########################
         Call INSEART_CATALOG_CURVE()
         Call INSEART_CATALOG_SEARCH()
@@ -145,6 +149,7 @@ ERROR_:
         ' Normal completion also falls through to this label. Err.Number is 0 then, so no message
         ' appears.
         If Err.Number <> 0 Then
+            If Not TRAN_ Is Nothing Then TRAN_.Rollback()
             Dim Error_Description$ = "[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]"
             Call MY_MSG_BOX(Error_Description)
         End If

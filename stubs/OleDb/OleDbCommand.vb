@@ -25,6 +25,11 @@ Namespace Global.System.Data.OleDb
             Con = connection
         End Sub
 
+        Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection, ByVal transaction As OleDbTransaction)
+            Me.New(cmdText, connection)
+            Trans = transaction
+        End Sub
+
         Public Overrides Property CommandText As String
             Get
                 Return Text
