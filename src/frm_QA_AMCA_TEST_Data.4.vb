@@ -151,7 +151,7 @@ Partial Public Class frm_QA_AMCA_TEST_Data
         TB최고효율.Text = Format(Ret(0), "#0.##")
         ' Builds five flows: start, start–peak midpoint, peak, peak–end midpoint, end. For
         ' example, 100, 300 and 500 give "100,200,300,400,500".
-        TB효율표시포인트.Text = MY_ROUND(TB풍량사용구간시작.Text, 1) & "," & MY_ROUND((Val(TB풍량사용구간시작.Text) + Ret(1)) / 2, 1) & "," & MY_ROUND(Ret(1), 1) & "," & MY_ROUND((Val(TB풍량사용구간종료.Text) + Ret(1)) / 2, 1) & "," & MY_ROUND(Val(TB풍량사용구간종료.Text), 1)
+        TB효율표시포인트.Text = MY_ROUND(TB풍량사용구간시작.Text, 1) & "," & MY_ROUND((Val(TB풍량사용구간시작.Text.Replace(",", "")) + Ret(1)) / 2, 1) & "," & MY_ROUND(Ret(1), 1) & "," & MY_ROUND((Val(TB풍량사용구간종료.Text.Replace(",", "")) + Ret(1)) / 2, 1) & "," & MY_ROUND(Val(TB풍량사용구간종료.Text.Replace(",", "")), 1)
     End Sub
 
 #Region "그래프"
@@ -225,8 +225,8 @@ Partial Public Class frm_QA_AMCA_TEST_Data
         Next
         Call 커브생성(ptSEARCH, _SEARCHSupportPoints, GVar.정압배율, Color.Yellow, CURVE_SEARCH, False)
 
-        TB풍량시작_PT.Text = SEARCH_PT_NO(Val(TB풍량사용구간시작.Text))
-        TB풍량종료_PT.Text = SEARCH_PT_NO(Val(TB풍량사용구간종료.Text))
+        TB풍량시작_PT.Text = SEARCH_PT_NO(Val(TB풍량사용구간시작.Text.Replace(",", "")))
+        TB풍량종료_PT.Text = SEARCH_PT_NO(Val(TB풍량사용구간종료.Text.Replace(",", "")))
         TB풍량시작_CMS.Text = MY_ROUND(ptSEARCH(Val(TB풍량시작_PT.Text)).X * AMCA_CONVERSION_UNIT.풍량_변환, 5)
         TB풍량종료_CMS.Text = MY_ROUND(ptSEARCH(Val(TB풍량종료_PT.Text)).X * AMCA_CONVERSION_UNIT.풍량_변환, 5)
         Dim EFF_PT As String = ""
@@ -317,25 +317,41 @@ PROC_ERR:
 
 
         정압 = GetPointOnCurve(CURVE_전압(0), LOCATION.X)
-        정압 = pbGraph.Height - 40 - 정압
-        정압 = 정압 / (GVar.정압배율)
-        LB전압.Text = Format(정압, "#0.0#")
+        If 정압 <> -1 Then
+            정압 = pbGraph.Height - 40 - 정압
+            정압 = 정압 / (GVar.정압배율)
+            LB전압.Text = Format(정압, "#0.0#")
+        Else
+            LB전압.Text = ""
+        End If
 
 
         정압 = GetPointOnCurve(CURVE_축동력(0), LOCATION.X)
-        정압 = pbGraph.Height - 40 - 정압
-        정압 = 정압 / (GVar.축동력배율)
-        LB축동력.Text = Format(정압, "#0.0#")
+        If 정압 <> -1 Then
+            정압 = pbGraph.Height - 40 - 정압
+            정압 = 정압 / (GVar.축동력배율)
+            LB축동력.Text = Format(정압, "#0.0#")
+        Else
+            LB축동력.Text = ""
+        End If
 
         정압 = GetPointOnCurve(CURVE_정압효율(0), LOCATION.X)
-        정압 = pbGraph.Height - 40 - 정압
-        정압 = 정압 / (Scale효율)
-        LB정압효율.Text = Format(정압, "#0.0#")
+        If 정압 <> -1 Then
+            정압 = pbGraph.Height - 40 - 정압
+            정압 = 정압 / (Scale효율)
+            LB정압효율.Text = Format(정압, "#0.0#")
+        Else
+            LB정압효율.Text = ""
+        End If
 
         정압 = GetPointOnCurve(CURVE_전압효율(0), LOCATION.X)
-        정압 = pbGraph.Height - 40 - 정압
-        정압 = 정압 / Scale효율
-        LB전압효율.Text = Format(정압, "#0.0#")
+        If 정압 <> -1 Then
+            정압 = pbGraph.Height - 40 - 정압
+            정압 = 정압 / Scale효율
+            LB전압효율.Text = Format(정압, "#0.0#")
+        Else
+            LB전압효율.Text = ""
+        End If
 
         정압 = GetPointOnCurve(CURVE_정압(0), LOCATION.X)
 
