@@ -441,7 +441,7 @@ ERROR_PROC:
         MsgBox("삭제되었습니다.")
         ' The row is removed from the local table rather than requerying, so the current search
         ' results stay in place.
-        DATA_table.Rows(DataGridView.CurrentRow.Index).Delete()
+        CType(DataGridView.CurrentRow.DataBoundItem, DataRowView).Delete()
         DataGridView.DataSource = DATA_table
 
         USER_LOGIN_HST("입찰및현설 일정관리", "일정삭제")

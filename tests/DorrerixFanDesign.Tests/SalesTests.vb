@@ -365,6 +365,10 @@ Public Class SalesTests
         Answering(Sub() F.BTN_DELETE.PerformClick())
         Assert.Equal({YMD & "004", YMD & "002", YMD & "001"}, Column(F.DataGridView, "등록번호"))
         Assert.Equal(0L, TestDb.Sql("SELECT COUNT(*) FROM SALE_BIDDING_T WHERE 등록번호 = ?", YMD & "003"))
+        ' A second delete takes the row now shown there, not the table's deleted row.
+        F.DataGridView.CurrentCell = F.DataGridView(0, 1)
+        Answering(Sub() F.BTN_DELETE.PerformClick())
+        Assert.Equal({YMD & "004", YMD & "001"}, Column(F.DataGridView, "등록번호"))
         Assert.True(F.CHANGE_DATA)
         F.Close()
     End Sub
