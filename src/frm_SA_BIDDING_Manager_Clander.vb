@@ -125,18 +125,18 @@ Public Class frm_SA_BIDDING_Manager_Clander
 
                 ' Entries whose work type contains "입찰" use FORE_COLOR(0), red, and all others use
                 ' FORE_COLOR(1), blue. These match the legend labels.
-                If CStr(DataGridView.Item(DataGridView.Columns("업무구분").Index, i).Value).Contains("입찰") = True Then
+                If Convert.ToString(DataGridView.Item(DataGridView.Columns("업무구분").Index, i).Value).Contains("입찰") = True Then
                     MyCalendar.DATA_Schedule(CStr(DataGridView.Item(DataGridView.Columns("날짜").Index, i).Value), _
                                                  CStr(DataGridView.Item(DataGridView.Columns("담당자").Index, i).Value & " - " _
                                                       & DataGridView.Item(DataGridView.Columns("시간").Index, i).Value & "시" & vbCrLf _
                                                       & DataGridView.Item(DataGridView.Columns("거래처").Index, i).Value & vbCrLf _
                                                       & DataGridView.Item(DataGridView.Columns("현장명").Index, i).Value & vbCrLf _
                                                       & DataGridView.Item(DataGridView.Columns("거래처담당자").Index, i).Value & vbCrLf _
-                                                      & DataGridView.Item(DataGridView.Columns("입찰결과").Index, i).Value _
-                                                      & DataGridView.Item(DataGridView.Columns("필요서류").Index, i).Value _
+                                                      & DataGridView.Item(DataGridView.Columns("입찰결과").Index, i).Value & vbCrLf _
+                                                      & DataGridView.Item(DataGridView.Columns("필요서류").Index, i).Value & vbCrLf _
                                                       & DataGridView.Item(DataGridView.Columns("업무내용").Index, i).Value), _
                                                  FORE_COLOR(0).ToArgb, _
-                                                 CStr(DataGridView.Item(DataGridView.Columns("업무구분").Index, i).Value & "을 확인하세요")) = CStr(DataGridView.Item(DataGridView.Columns("거래처").Index, i).Value)
+                                                 CStr(DataGridView.Item(DataGridView.Columns("업무구분").Index, i).Value & "을 확인하세요")) = Convert.ToString(DataGridView.Item(DataGridView.Columns("거래처").Index, i).Value)
                 Else
                     MyCalendar.DATA_Schedule(CStr(DataGridView.Item(DataGridView.Columns("날짜").Index, i).Value), _
                                                  CStr(DataGridView.Item(DataGridView.Columns("담당자").Index, i).Value & " - " _
@@ -147,7 +147,7 @@ Public Class frm_SA_BIDDING_Manager_Clander
                                                       & DataGridView.Item(DataGridView.Columns("필요서류").Index, i).Value & vbCrLf _
                                                       & DataGridView.Item(DataGridView.Columns("업무내용").Index, i).Value), _
                                                  FORE_COLOR(1).ToArgb, _
-                                                 CStr(DataGridView.Item(DataGridView.Columns("업무구분").Index, i).Value & "을 확인하세요")) = CStr(DataGridView.Item(DataGridView.Columns("거래처").Index, i).Value)
+                                                 CStr(DataGridView.Item(DataGridView.Columns("업무구분").Index, i).Value & "을 확인하세요")) = Convert.ToString(DataGridView.Item(DataGridView.Columns("거래처").Index, i).Value)
                 End If
 
             Next
@@ -164,7 +164,7 @@ Public Class frm_SA_BIDDING_Manager_Clander
 
         Dim 등록번호 As String
 
-        If DataGridView.CurrentRow.Index < 0 Then Exit Sub
+        If e.RowIndex < 0 OrElse DataGridView.CurrentRow Is Nothing Then Exit Sub
         등록번호 = CStr(DataGridView.Item(DataGridView.Columns("등록번호").Index, DataGridView.CurrentRow.Index).Value)
 
         ' The form opens modelessly, so the calendar is not reloaded after an edit made here.

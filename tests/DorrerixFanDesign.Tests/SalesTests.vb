@@ -274,12 +274,14 @@ Public Class SalesTests
     <Fact>
     Public Sub BidCalendar_ShowsBidsRedBriefingsBlueAndTheClickedDay()
         Dim YMD As String = Bids()
+        ' An entry on the 20th with no work type.
+        TestDb.Sql("INSERT INTO SALE_BIDDING_T (등록번호, 날짜, 시간, 담당자, 거래처) VALUES (?, ?, '9', '시험자', '새한공조')", YMD & "003", YMD & "20")
         Dim F As New frm_SA_BIDDING_Manager_Clander
-        F.Show()
+        Assert.Equal(0, TestDb.Answering(Sub() F.Show()))
         Dim CAL As SkyCalendar_NS.SkyCalendar = Field(F, "MyCalendar")
         Dim SCH As Label(,) = Field(CAL, "Schedule")
         Dim C1 As Integer = CAL.GetDateCellNo(YMD & "03"), C2 As Integer = CAL.GetDateCellNo(YMD & "10")
-        Assert.Equal({"한빛건설", "두리건설"}, {SCH(C1, 0).Text, SCH(C2, 0).Text})
+        Assert.Equal({"한빛건설", "두리건설", "새한공조"}, {SCH(C1, 0).Text, SCH(C2, 0).Text, SCH(CAL.GetDateCellNo(YMD & "20"), 0).Text})
         Assert.Equal({Color.Red.ToArgb, Color.Blue.ToArgb}, {SCH(C1, 0).ForeColor.ToArgb, SCH(C2, 0).ForeColor.ToArgb})
         CAL.Label_Day_Click(CAL.Label_Day(C2), EventArgs.Empty)
         Assert.Equal({YMD & "002"}, Column(Ctl(F, "DataGridView"), "등록번호"))
