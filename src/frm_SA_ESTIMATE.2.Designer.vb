@@ -1037,7 +1037,7 @@ Partial Class frm_SA_ESTIMATE
         '
         Me.EST_DELIVERY_TYPE.FormattingEnabled = True
         Me.EST_DELIVERY_TYPE.ImeMode = System.Windows.Forms.ImeMode.Hangul
-        Me.EST_DELIVERY_TYPE.Items.AddRange(New Object() {"상차(현불)", "상차(현불)", "지정장소", "설치", "택배(현불)", "택배(착불)"})
+        Me.EST_DELIVERY_TYPE.Items.AddRange(New Object() {"상차(현불)", "상차(착불)", "지정장소", "설치", "택배(현불)", "택배(착불)"})
         Me.EST_DELIVERY_TYPE.Location = New System.Drawing.Point(997, 98)
         Me.EST_DELIVERY_TYPE.Name = "EST_DELIVERY_TYPE"
         Me.EST_DELIVERY_TYPE.Size = New System.Drawing.Size(219, 20)
