@@ -190,10 +190,10 @@ Partial Public Class frm_SA_ESTIMATE
                 견적서_FILE_ = App_Path & "\DOC\견적서\" & Mid(견적서번호, 1, 4) & "\" & 견적서번호 & "-" & Val(REVISION) & ".xlsx"
             End If
         End If
-' Errors are swallowed here. The result is whatever was assigned before the failure.
+' Errors are passed on to the caller.
 L0:
         If Err.Number Then
-
+            Err.Raise(Err.Number, Err.Source, Err.Description)
         End If
 
     End Function
@@ -330,8 +330,8 @@ L0:
         r = 1
         GET_견적서_REV번호 = "01"
         ' Every row is scanned and the largest stored revision plus one is kept, so row order
-        ' does not matter. Example: stored 00, 01 and 02 give "03". With no rows, or on an
-        ' error, the result stays "01".
+        ' does not matter. Example: stored 00, 01 and 02 give "03". With no rows, the result
+        ' stays "01"; an error is passed on to the caller.
         While Data_read.Read()
             DATA_READ_DB(Data_read, "EST_REV_NO", no)
             no += 1
@@ -343,7 +343,7 @@ L0:
         Data_read.Close()
 L0:
         If Err.Number Then
-
+            Err.Raise(Err.Number, Err.Source, Err.Description)
         End If
     End Function
 
@@ -354,8 +354,8 @@ L0:
         Dim cmd As OleDb.OleDbCommand
         Dim SelectMake As String
         Dim last_eno As String
-        ' This default has no dash. It is returned only if the query fails; the Else branch
-        ' returns "yyMM-001".
+        ' This default has no dash. A failed query passes its error on to the caller; the Else
+        ' branch returns "yyMM-001".
         GET_견적서번호 = Format(Today.Year Mod 100, "00") & Format(Today.Month, "00") & "001"
 
         On Error GoTo L0
@@ -383,7 +383,7 @@ L0:
 
 L0:
         If Err.Number Then
-
+            Err.Raise(Err.Number, Err.Source, Err.Description)
         End If
     End Function
 

@@ -11,6 +11,7 @@ Partial Public Class frm_SA_ESTIMATE
         Dim EST_NO_1 As String, EST_REV_NO_1 As String
 
 
+        On Error GoTo EXIT_FUNC
         EST_PROJECT_NAME.Text = EST_PROJECT_NAME.Text.Replace(vbCrLf, "") '엔터값은 제거
         EST_PROJECT_NAME.Text = EST_PROJECT_NAME.Text.Replace(vbCr, "")
         EST_PROJECT_NAME.Text = EST_PROJECT_NAME.Text.Replace(vbLf, "")
@@ -32,7 +33,6 @@ Partial Public Class frm_SA_ESTIMATE
         End If
         EST_FILE_NAME.Text = 견적서_FILE_(EST_NO.Text, EST_REV_NO.Text)
 
-        On Error GoTo EXIT_FUNC
         EST_DATE = Format(DATE_TIME_C.Year, "0000") & Format(DATE_TIME_C.Month, "00") & Format(DATE_TIME_C.Day, "00")
 
         EST_DATE_UPDATE.Text = Format(Today.Year, "0000") & Format(Today.Month, "00") & Format(Today.Day, "00") '현재일자
