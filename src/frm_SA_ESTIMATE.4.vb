@@ -288,7 +288,7 @@ ERROR_:
         ' The grid row is removed only after both deletes succeed, so on error the grid still
         ' shows the row.
         현장명_검색중 = True
-        Data_table.Rows(DataGridView.CurrentRow.Index).Delete()
+        CType(DataGridView.CurrentRow.DataBoundItem, System.Data.DataRowView).Row.Delete()
         현장명_검색중 = False
         DataGridView.DataSource = Data_table
         DataGridView_SelectionChanged(Nothing, Nothing)
