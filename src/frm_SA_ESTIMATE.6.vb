@@ -9,6 +9,7 @@ Partial Public Class frm_SA_ESTIMATE
         Dim 원본화일명 As String = ""
         Dim DATE_TIME_C As Date
         Dim EST_NO_1 As String, EST_REV_NO_1 As String
+        Dim COMMAND As OleDb.OleDbCommand = Nothing
 
 
         On Error GoTo EXIT_FUNC
@@ -88,7 +89,7 @@ Partial Public Class frm_SA_ESTIMATE
 
         INSERT_MAKE(INSERT_FIELD, INSERT_QUERY, "EST_REMARK_1", EST_REMARK_1.Text, True)
         INSERT_QUERY = INSERT_FIELD & INSERT_QUERY
-        Dim COMMAND As New OleDb.OleDbCommand(INSERT_QUERY, SQL_CON())
+        COMMAND = New OleDb.OleDbCommand(INSERT_QUERY, SQL_CON())
         COMMAND.ExecuteNonQuery()
 
 
@@ -119,6 +120,7 @@ EXIT_FUNC:
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
         End If
+        If COMMAND IsNot Nothing Then COMMAND.Dispose()
     End Sub
 #End Region
 #Region "견적서 엑셀로 OPEN"
