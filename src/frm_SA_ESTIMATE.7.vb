@@ -26,6 +26,7 @@ Partial Public Class frm_SA_ESTIMATE
         Dim i, COULUMN As Integer
         Dim KEY_DATA As String = ""
         Dim MotorData As String = ""
+        Dim readerA As OleDbDataReader = Nothing
 
         ' The quotation workbook must be open in Excel. The user may open it here, and declining
         ' stops the run.
@@ -62,7 +63,7 @@ Partial Public Class frm_SA_ESTIMATE
                               & " where  EST_NO = ?" _
                               & " AND EST_REV_NO = ?"
 
-            Dim Select_cmd = New OleDbCommand(SSQL, SQL_CON) : Dim readerA As OleDbDataReader
+            Dim Select_cmd = New OleDbCommand(SSQL, SQL_CON)
             Select_cmd.Parameters.AddWithValue("@EST_NO", Me.EST_NO.Text)
             Select_cmd.Parameters.AddWithValue("@EST_REV_NO", Me.EST_REV_NO.Text)
             readerA = Select_cmd.ExecuteReader()
@@ -146,14 +147,15 @@ Partial Public Class frm_SA_ESTIMATE
                     ' The project number given by the design save links this quotation line to the
                     ' saved design.
                     _ESTIMATE_AUTO_SEARCH_REC(IDX).PRJ_NO = _MAIN_FORM_TABLE_T_REC.PRJ_NO
-                    ' If the link can't be saved, all designs and links for this quotation
-                    ' revision are removed again. The loop then goes on with the next line.
+                    ' If the link can't be saved, this line's design and all designs and links for this
+                    ' quotation revision are removed again. The loop then goes on with the next line
+                    ' without saving.
                     If SAVE__ESTIMATE_AUTO_SEARCH_REC(IDX) = False Then
                         Dim SSQL As String = "SELECT  EST_NO, EST_REV_NO, PRJ_NO FROM " & TABLE_SALE_ESTIMATE_AUTO_T _
 & " where  EST_NO = ?" _
 & " AND EST_REV_NO = ?"
 
-                        Dim Select_cmd = New OleDbCommand(SSQL, SQL_CON) : Dim readerA As OleDbDataReader
+                        Dim Select_cmd = New OleDbCommand(SSQL, SQL_CON)
                         Select_cmd.Parameters.AddWithValue("@EST_NO", Me.EST_NO.Text)
                         Select_cmd.Parameters.AddWithValue("@EST_REV_NO", Me.EST_REV_NO.Text)
                         readerA = Select_cmd.ExecuteReader()
@@ -168,6 +170,8 @@ Partial Public Class frm_SA_ESTIMATE
                         delete_cmd.Parameters.AddWithValue("@EST_NO", Me.EST_NO.Text)
                         delete_cmd.Parameters.AddWithValue("@EST_REV_NO", Me.EST_REV_NO.Text)
                         delete_cmd.ExecuteNonQuery()
+                        Call DELETE_DESIGN_DB(_ESTIMATE_AUTO_SEARCH_REC(IDX).PRJ_NO)
+                        SAVE_YES = False
                     End If
                 End If
 
@@ -189,6 +193,9 @@ ERROR_RTN:
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf &
                    "[에러내용]:[" & Err.Description & "]")
+        End If
+        If readerA IsNot Nothing AndAlso Not readerA.IsClosed Then
+            readerA.Close()
         End If
 
     End Sub
