@@ -142,6 +142,8 @@ Partial Public Class frm_SA_ESTIMATE
             _ESTIMATE_AUTO_SEARCH_REC_TMP.MOTOR_POLE = ""
             _ESTIMATE_AUTO_SEARCH_REC_TMP.MOTOR_PHASE = ""
             _ESTIMATE_AUTO_SEARCH_REC_TMP.MOTOR_VOLT = ""
+            _ESTIMATE_AUTO_SEARCH_REC_TMP.MOTOR_MAKER = ""
+            _ESTIMATE_AUTO_SEARCH_REC_TMP.MOTOR_PROTECTION = ""
 
             ' Spaces are stripped so "3.7 KW" parses like "3.7KW".
             _ESTIMATE_AUTO_SEARCH_REC_TMP.규격_모터 = _ESTIMATE_AUTO_SEARCH_REC_TMP.규격_모터.Replace(" ", "")
@@ -163,9 +165,9 @@ Partial Public Class frm_SA_ESTIMATE
                     _ESTIMATE_AUTO_SEARCH_REC_TMP.MOTOR_KW = Val(TMP_STR)
                 End If
 
-                ' Only the one digit directly before the first P is read: "4POLE" gives pole 4.
+                ' Only the one digit directly before the first POLE is read: "4POLE" gives pole 4.
                 If UCase(_ESTIMATE_AUTO_SEARCH_REC_TMP.규격_모터).Contains("POLE") Then
-                    ARR_TMP = UCase(_ESTIMATE_AUTO_SEARCH_REC_TMP.규격_모터).Split("P")
+                    ARR_TMP = UCase(_ESTIMATE_AUTO_SEARCH_REC_TMP.규격_모터).Split(New String() {"POLE"}, StringSplitOptions.None)
                     TMP_STR = ""
                     For INDEX = Len(ARR_TMP(0)) To 1 Step -1
                         If IsNumeric(ARR_TMP(0).Substring(INDEX - 1, 1)) Then
@@ -177,11 +179,11 @@ Partial Public Class frm_SA_ESTIMATE
                     Next INDEX
                 End If
 
-                ' Only the digit directly before the first P is read: "3PHASE" gives 3. Phase 1
+                ' Only the digit directly before the first PHASE is read: "3PHASE" gives 3. Phase 1
                 ' takes the single-phase maker, voltage and protection controls; any other digit
                 ' takes the three-phase ones.
                 If UCase(_ESTIMATE_AUTO_SEARCH_REC_TMP.규격_모터).Contains("PHASE") Then
-                    ARR_TMP = UCase(_ESTIMATE_AUTO_SEARCH_REC_TMP.규격_모터).Split("P")
+                    ARR_TMP = UCase(_ESTIMATE_AUTO_SEARCH_REC_TMP.규격_모터).Split(New String() {"PHASE"}, StringSplitOptions.None)
                     TMP_STR = ""
                     For INDEX = Len(ARR_TMP(0)) To 1 Step -1
                         If IsNumeric(ARR_TMP(0).Substring(INDEX - 1, 1)) Then
@@ -251,9 +253,9 @@ Partial Public Class frm_SA_ESTIMATE
                 End If
 
                 ' A frequency in the spec overrides the form default set above. Only the digits
-                ' directly before the first H are used.
+                ' directly before the first HZ are used.
                 If UCase(_ESTIMATE_AUTO_SEARCH_REC_TMP.규격_모터).Contains("HZ") Then
-                    ARR_TMP = UCase(_ESTIMATE_AUTO_SEARCH_REC_TMP.규격_모터).Split("H")
+                    ARR_TMP = UCase(_ESTIMATE_AUTO_SEARCH_REC_TMP.규격_모터).Split(New String() {"HZ"}, StringSplitOptions.None)
                     TMP_STR = ""
                     For INDEX = Len(ARR_TMP(0)) To 1 Step -1
                         If IsNumeric(ARR_TMP(0).Substring(INDEX - 1, 1)) Then
@@ -336,7 +338,7 @@ Partial Public Class frm_SA_ESTIMATE
                     If UCase(_ESTIMATE_AUTO_SEARCH_REC_TMP.품명).Contains(UCase(_FAN_INFO_REC(PIND).FanName)) Then
                         _ESTIMATE_AUTO_SEARCH_REC_TMP.FANINITIAL = _FAN_INFO_REC(PIND).FanInitial
                         _ESTIMATE_AUTO_SEARCH_REC_TMP.FAN_TYPE = _FAN_INFO_REC(PIND).FanName
-                    ElseIf _ESTIMATE_AUTO_SEARCH_REC_TMP.FAN_TYPE <> "" Then
+                    ElseIf _ESTIMATE_AUTO_SEARCH_REC_TMP.FANINITIAL <> "" Then
                         Exit For
                     End If
                 Next PIND
@@ -409,9 +411,9 @@ Partial Public Class frm_SA_ESTIMATE
                                     _ESTIMATE_AUTO_SEARCH_REC_TMP.FAN_MOTOR_DIR = ARR_TMP(1)
                                 End If
                             ElseIf _ESTIMATE_AUTO_SEARCH_REC_TMP.추가정보_DATA(INDEX_1).Contains("모터") Then
-                                _ESTIMATE_AUTO_SEARCH_REC_TMP.FAN_DIRECTION = _ESTIMATE_AUTO_SEARCH_REC_TMP.추가정보_DATA(INDEX_1)
-                            ElseIf _ESTIMATE_AUTO_SEARCH_REC_TMP.추가정보_DATA(INDEX_1).Contains("송풍") Then
                                 _ESTIMATE_AUTO_SEARCH_REC_TMP.FAN_MOTOR_DIR = _ESTIMATE_AUTO_SEARCH_REC_TMP.추가정보_DATA(INDEX_1)
+                            ElseIf _ESTIMATE_AUTO_SEARCH_REC_TMP.추가정보_DATA(INDEX_1).Contains("송풍") Then
+                                _ESTIMATE_AUTO_SEARCH_REC_TMP.FAN_DIRECTION = _ESTIMATE_AUTO_SEARCH_REC_TMP.추가정보_DATA(INDEX_1)
                             End If
                         End If
                     Next INDEX_1
