@@ -244,7 +244,7 @@ ERROR_:
                 End If
             Next
             For i = 0 To 총계금액.GetUpperBound(0)
-                If 총계금액(i) <= 0 And 총계금액(i) <= 0 Then
+                If 총계금액(i) <= 0 And 총계수량(i) <= 0 Then
                     ' Clears the text and tooltip so totals from the previous range do not stay on
                     ' an empty day.
                     MyCalendar.DAY_COMMENT_SET(i) = ""
