@@ -86,7 +86,7 @@ Public Class frm_ScheduleManager
             ' OleDb binds ? placeholders by position, not by name, so the values are added in the
             ' same order as they appear: first, last, first, last.
             SQL_Statement = SQL_Statement &
-                      vbCrLf & " WHERE   (( ? <= S_DATE AND  E_DATE <= ? ) " &
+                      vbCrLf & " WHERE   (( ? <= S_DATE AND  S_DATE <= ? ) " &
                       vbCrLf & "        OR( ? <= E_DATE AND  E_DATE <= ? )) "
             조건값.Add(BACK_FIRST_DATE)
             조건값.Add(BACK_LAST_DATE)
@@ -207,6 +207,7 @@ LOOP_NEXT:
         SUB_SCHEDUL_MANAGER_P.SCHEDUL_NO_SEARCH = SCHEDUL_NO
         SUB_SCHEDUL_MANAGER_P.ShowDialog()
         If SUB_SCHEDUL_MANAGER_P.CHANGE_DATA Then
+            MyCalendar.DATA_Schedule_Clear()
             DataGridView_DISP()
         End If
     End Sub
@@ -222,6 +223,7 @@ LOOP_NEXT:
         SUB_SCHEDUL_MANAGER_P.E_DATE.Text = MyCalendar.SELECT_CLICK_DAY
         SUB_SCHEDUL_MANAGER_P.ShowDialog()
         If SUB_SCHEDUL_MANAGER_P.CHANGE_DATA Then
+            MyCalendar.DATA_Schedule_Clear()
             DataGridView_DISP()
         End If
 

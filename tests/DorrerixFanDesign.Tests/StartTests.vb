@@ -142,6 +142,8 @@ Public Class StartTests
         Dim INS As String = "INSERT INTO MANAGER_SCHEDULE_T (SCHEDUL_NO, JOB_GUBUN, S_DATE, E_DATE, USER_NAME, CUSTOMER, PROJECT_NAME, CONTENTS) VALUES (?, ?, ?, ?, '시험자', '갑', ?, '')"
         TestDb.Sql(INS, YM & "0001", "기술", YM & "10", YM & "12", "설치")
         TestDb.Sql(INS, YM & "0002", "영업", YM & "11", YM & "11", "견적")
+        ' One that runs on past the shown weeks.
+        TestDb.Sql(INS, YM & "0003", "기술", YM & "28", Format(Now.AddMonths(2), "yyyyMM") & "05", "정비")
         Using F As New frm_ScheduleManager
             F.Show()
             Dim CAL As SkyCalendar_NS.SkyCalendar = GetType(frm_ScheduleManager).GetField("MyCalendar", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F)
@@ -149,6 +151,7 @@ Public Class StartTests
             Assert.Equal(3, Shown("기술-갑-설치").Count)
             Assert.Equal(Color.Red.ToArgb(), Shown("기술-갑-설치")(0).ForeColor.ToArgb())
             Assert.Equal(Color.Blue.ToArgb(), Shown("영업-갑-견적").Single().ForeColor.ToArgb())
+            Assert.NotEmpty(Shown("기술-갑-정비"))
 
             F.JOB_GUBUN.Text = "영업"
             Assert.Empty(Shown("기술-갑-설치"))
