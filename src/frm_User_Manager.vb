@@ -5,6 +5,7 @@ Public Class frm_User_Manager
     Dim SQL As String
     Dim qry As OleDbCommand
     Dim DLG_TITLE As String = "사용자등록"
+    Dim 등록실패 As Boolean = False
     Sub DATA_DISP()
         Dim DA As OleDbDataAdapter
         Dim i As Integer = 0
@@ -75,12 +76,19 @@ Public Class frm_User_Manager
         qry.Parameters.AddWithValue("@USER_ID", USER_ID.Text)
         qry.ExecuteNonQuery()
         DB_등록()
+        If 등록실패 Then
+            qry = New OleDbCommand("DELETE FROM " & TABLE_SYSTEM_USER_T & "  WHERE USER_ID = ?", SQL_CON)
+            qry.Parameters.AddWithValue("@USER_ID", USER_ID.Text)
+            qry.ExecuteNonQuery()
+            Exit Sub
+        End If
         DATA_DISP()
         USER_LOGIN_HST("사용자관리", "신규등록")  '사용자 이력 등록
     End Sub
 
     Sub DB_등록()
         On Error GoTo ERR_점검
+        등록실패 = False
         Dim Qry As OleDbCommand
         Dim SQL As String = "UPDATE " & TABLE_SYSTEM_USER_T & "  SET "
         SQL = SQL & vbCrLf & " COMPANY = ?"
@@ -110,6 +118,7 @@ Public Class frm_User_Manager
         MY_MSG_BOX("사용자를 저장하였습니다.")
 ERR_점검:
         If Err.Number <> 0 Then
+            등록실패 = True
             MY_MSG_BOX("사용자 저장에 실패하였습니다." & vbCrLf & _
                        "다시 입력하신후 재시도 하세요", DLG_TITLE)
         End If
@@ -121,6 +130,7 @@ ERR_점검:
         If MY_MSG_BOX("수정 등록 하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         SEQ선택된행 = DataGridView.CurrentRow.Index
         DB_등록()
+        If 등록실패 Then Exit Sub
         DataGridView.Item(DataGridView.Columns("COMPANY").Index, SEQ선택된행).Value = COMPANY.Text
         DataGridView.Item(DataGridView.Columns("USER_ID").Index, SEQ선택된행).Value = USER_ID.Text
         DataGridView.Item(DataGridView.Columns("USER_NAME").Index, SEQ선택된행).Value = USER_NAME.Text
@@ -162,10 +172,12 @@ ERR_점검:
               "  WHERE USER_ID = ?"
         qry = New OleDbCommand(SQL, SQL_CON)
         qry.Parameters.AddWithValue("@USER_ID", USER_ID.Text)
+        On Error GoTo ERR_점검
         qry.ExecuteNonQuery()
         MY_MSG_BOX("삭제되었습니다.")
         USER_LOGIN_HST("사용자관리", "삭제")  '사용자 이력 등록
         DATA_DISP()
+ERR_점검:
         If Err.Number <> 0 Then
             MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
             "[에러내용]:[" & Err.Description & "]")
