@@ -9,8 +9,10 @@ Partial Public Class frm_SA_ESTIMATE
         Dim 원본화일명 As String = ""
         Dim DATE_TIME_C As Date
         Dim EST_NO_1 As String, EST_REV_NO_1 As String
+        Dim COMMAND As OleDb.OleDbCommand = Nothing
 
 
+        On Error GoTo EXIT_FUNC
         EST_PROJECT_NAME.Text = EST_PROJECT_NAME.Text.Replace(vbCrLf, "") '엔터값은 제거
         EST_PROJECT_NAME.Text = EST_PROJECT_NAME.Text.Replace(vbCr, "")
         EST_PROJECT_NAME.Text = EST_PROJECT_NAME.Text.Replace(vbLf, "")
@@ -32,7 +34,6 @@ Partial Public Class frm_SA_ESTIMATE
         End If
         EST_FILE_NAME.Text = 견적서_FILE_(EST_NO.Text, EST_REV_NO.Text)
 
-        On Error GoTo EXIT_FUNC
         EST_DATE = Format(DATE_TIME_C.Year, "0000") & Format(DATE_TIME_C.Month, "00") & Format(DATE_TIME_C.Day, "00")
 
         EST_DATE_UPDATE.Text = Format(Today.Year, "0000") & Format(Today.Month, "00") & Format(Today.Day, "00") '현재일자
@@ -88,7 +89,7 @@ Partial Public Class frm_SA_ESTIMATE
 
         INSERT_MAKE(INSERT_FIELD, INSERT_QUERY, "EST_REMARK_1", EST_REMARK_1.Text, True)
         INSERT_QUERY = INSERT_FIELD & INSERT_QUERY
-        Dim COMMAND As New OleDb.OleDbCommand(INSERT_QUERY, SQL_CON())
+        COMMAND = New OleDb.OleDbCommand(INSERT_QUERY, SQL_CON())
         COMMAND.ExecuteNonQuery()
 
 
@@ -119,6 +120,7 @@ EXIT_FUNC:
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
         End If
+        If COMMAND IsNot Nothing Then COMMAND.Dispose()
     End Sub
 #End Region
 #Region "견적서 엑셀로 OPEN"

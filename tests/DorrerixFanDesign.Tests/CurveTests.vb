@@ -71,6 +71,17 @@ Public Class CurveTests
                 ' Shaft power comes from the drawn shaft curve at the same flow.
                 Assert.Equal(8, CDbl(F.CurveDataGrid.Item(2, 1).Value), 1)
             End Using
+            ' 35 points pasted from the highest flow down are drawn in flow order, none lost.
+            Using F As New frm_Curve_Manager
+                F.Show()
+                Dim ROWS(34, 2) As Double
+                For R As Integer = 0 To 34
+                    ROWS(R, 0) = 350 - 10 * R : ROWS(R, 1) = 50 + R : ROWS(R, 2) = 5
+                Next
+                Copy(ROWS)
+                F.붙여넣기ToolStripMenuItem.PerformClick()
+                Assert.Equal(Enumerable.Range(1, 35).Select(Function(R) 10.0 * R), Points(F).Select(Function(P) CDbl(P.LogicalPT.X)))
+            End Using
                   End Sub)
     End Sub
 
@@ -103,6 +114,20 @@ Public Class CurveTests
                 Dim CMH As Double = CDbl(F.CurveDataGrid.Item(0, 0).Value), PA As Double = CDbl(F.CurveDataGrid.Item(1, 0).Value)
                 Assert.Equal(Math.Round(CMH / 60 * PA * 0.101972 / 6120 * 100 / 70, 3), CDbl(F.CurveDataGrid.Item(2, 0).Value), 3)
                 Assert.InRange(CDbl(F.CurveDataGrid.Item(3, 1).Value), 60, 70)
+            End Using
+            ' 35 pasted points are all drawn and all taken back by 미세조정.
+            Using F As New frm_Curve_Manager_Log
+                F.Show()
+                Dim ROWS(34, 3) As Double
+                For R As Integer = 0 To 34
+                    ROWS(R, 0) = 1000 + 100 * R : ROWS(R, 1) = 500 - 4 * R
+                Next
+                Copy(ROWS)
+                F.붙여넣기ToolStripMenuItem.PerformClick()
+                F.BT_GRAPH.PerformClick()
+                Assert.Equal(35, Points(F).Count)
+                F.BT_미세조정.PerformClick()
+                Assert.Equal(35, F.CurveDataGrid.RowCount - 1)
             End Using
                   End Sub)
     End Sub

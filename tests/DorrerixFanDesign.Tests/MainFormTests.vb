@@ -54,6 +54,12 @@ Public Class MainFormTests
         ' TF-500 runs at 800 rpm on 4.5 kW: picking it takes the 7.5 kW motor.
         F.MODEL_SELECT(1)
         Assert.Equal({"1", "800", "7.5"}, {CStr(SelectedModelIndex), CStr(SearchData(1).회전수), F.MOTOR_KW.Text})
+        ' The same duty with its pressure given in MPa.
+        F.DESIGN_OPER_AIR_PRESS_UNIT.Text = "MPA"
+        F.DESIGN_OPER_AIR_PRESS_INPUT.Text = "0.0008826"
+        F.BT_SEARCH.PerformClick()
+        Assert.Equal(2, F.DGV_RESULT.RowCount)
+        Assert.Equal(90, _MAIN_FORM_TABLE_T_REC.DESIGN_OPER_AIR_PRESS_MMAQ, 0)
         Search(F, "2000", "5000")
         Assert.Null(SearchData)
         Assert.Equal(0, F.DGV_RESULT.RowCount)
@@ -111,6 +117,13 @@ Public Class MainFormTests
         F.PROJECT_DELETE()
         Assert.Equal(0L, Sql("SELECT COUNT(*) FROM FAN_PRJ_DESIGN_T WHERE PRJ_NO = ?", PRJ))
         Assert.Equal("", F.PRJ_NO.Text)
+        ' An outside user's project, in the local project file, goes with its search rows.
+        USER_REC.USER_GUBUN = _사용자구분.일반사용자
+        Save(F)
+        F.PROJECT_DELETE()
+        Dim CMD As Object = PJ_CON.CreateCommand()
+        CMD.CommandText = "SELECT (SELECT COUNT(*) FROM FAN_PRJ_DESIGN_T) + (SELECT COUNT(*) FROM FAN_PRJ_SEARCH_DATA_T)"
+        Assert.Equal(0L, CMD.ExecuteScalar())
         F.Close()
     End Sub
 

@@ -155,6 +155,10 @@ Public Class QaTests
             Assert.InRange(Val(EFF(2)), 360, 420)
             Assert.Equal("100", F.TB풍량단위.Text)
             Assert.Equal("20", F.TB정압단위.Text)
+            ' A paste into the filled grid writes its rows from the first column too.
+            Clipboard.SetText(Sheet({{1, 122, 1, 121, 100, 4, 1, 49, 49}, {2, 119, 3, 116, 200, 5.5, 1, 70, 68}}))
+            F.ToolStripMenuItem2.PerformClick()
+            Assert.Equal({"122", "119"}, {CStr(F.AMCA_TEST_PERFORMANCE_T.Item(1, 0).Value), CStr(F.AMCA_TEST_PERFORMANCE_T.Item(1, 1).Value)})
         End Using
     End Sub
 
@@ -223,6 +227,14 @@ Public Class QaTests
             AUTODWG = False
             Assert.Equal(2, Answering(Sub() F.BT_SAVE_INSERT.PerformClick()))
         End Using
+        ' More than 201 tests are all listed when the screen opens.
+        For I As Integer = 1 To 201
+            TestDb.Sql("INSERT INTO AMCA_TEST_MASTER_T (AMCA_NO, FAN모델) VALUES (?, 'M')", "T" & I)
+        Next
+        Using F As New frm_QA_AMCA_CATALOG
+            F.Show()
+            Assert.Equal(202, F.TB_AMCA_CURVE.Items.Count)
+        End Using
     End Sub
 
     <Fact>
@@ -243,6 +255,11 @@ Public Class QaTests
             F.BT_GRAPH.PerformClick()
             F.BT_SAVE_UPDATE.PerformClick()
             Assert.True(Scalar("SELECT COUNT(DISTINCT DBA) FROM AMCA_CATALOG_LWA_CURVE_T") > 2)
+            ' Speeds whose sound levels span less than 10 dB still give level curves, without a box.
+            F.TB_G_LIST_RPM.Text = "1000,1010"
+            Assert.Equal(0, Answering(Sub() F.BT_SOUND_CAL.PerformClick()))
+            F.BT_SAVE_UPDATE.PerformClick()
+            Assert.True(Scalar("SELECT COUNT(*) FROM AMCA_CATALOG_LWA_CURVE_T") > 0)
             F.BT_SAVE_DELETE.PerformClick()
             Assert.Equal(0.0, Scalar("SELECT COUNT(*) FROM AMCA_CATALOG_T"))
             Assert.Equal(0.0, Scalar("SELECT COUNT(*) FROM AMCA_CATALOG_CHART_T"))
@@ -288,6 +305,11 @@ Public Class QaTests
             F.BT_SEARCH.PerformClick()
             F.BT_SOUND_CAL_SAVE_ALL.PerformClick()
             Assert.True(Scalar("SELECT COUNT(DISTINCT DBA) FROM AMCA_CATALOG_LWA_CURVE_T_NONE") > 2)
+            ' Speeds whose sound levels span less than 10 dB still give level curves, without a box.
+            F.TB_G_LIST_RPM.Text = "1000,1100"
+            Assert.Equal(0, Answering(Sub() F.BT_SOUND_CAL.PerformClick()))
+            F.BT_SAVE_UPDATE.PerformClick()
+            Assert.True(Scalar("SELECT COUNT(*) FROM AMCA_CATALOG_LWA_CURVE_T_NONE") > 0)
             AUTODWG = False
             Assert.Equal(0, Answering(Sub() F.Close()))
         End Using
