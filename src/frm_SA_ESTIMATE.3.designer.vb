@@ -1,4 +1,0 @@
-Partial Class frm_SA_ESTIMATE
-    Inherits System.Windows.Forms.Form
-
-End Class
