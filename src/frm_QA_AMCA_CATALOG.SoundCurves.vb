@@ -98,10 +98,11 @@ Partial Public Class frm_QA_AMCA_CATALOG
             Next
         Next
         MIN_MAX_DBA_INTERVAL = 2
-        ' The step is a tenth of the span, rounded down, or stays 2 when that gives zero. Example: span 57..83 gives 26 / 10
+        ' The step is a tenth of the span, rounded down, or 2 when that gives zero. Example: span 57..83 gives 26 / 10
         ' and a step of 2. Lines below snap the ends inward to 58 and 82, giving 12 steps, so
         ' 13 curves at 58, 60, ..., 82.
-        If MY_ROUND_DOWN((MIN_MAX_DBA(1) - MIN_MAX_DBA(0)) / 10, 0) > 0 Then MIN_MAX_DBA_INTERVAL = MY_ROUND_DOWN((MIN_MAX_DBA(1) - MIN_MAX_DBA(0)) / 10, 0)
+        MIN_MAX_DBA_INTERVAL = MY_ROUND_DOWN((MIN_MAX_DBA(1) - MIN_MAX_DBA(0)) / 10, 0)
+        If MIN_MAX_DBA_INTERVAL < 1 Then MIN_MAX_DBA_INTERVAL = 2
         MIN_MAX_DBA(0) = MY_ROUND_UP(MIN_MAX_DBA(0) / MIN_MAX_DBA_INTERVAL, 0) * MIN_MAX_DBA_INTERVAL
         MIN_MAX_DBA(1) = MY_ROUND_DOWN(MIN_MAX_DBA(1) / MIN_MAX_DBA_INTERVAL, 0) * MIN_MAX_DBA_INTERVAL
         DBA_ITEM_COUNT = ((MIN_MAX_DBA(1) - MIN_MAX_DBA(0)) / MIN_MAX_DBA_INTERVAL)

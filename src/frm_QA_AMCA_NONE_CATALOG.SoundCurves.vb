@@ -197,9 +197,8 @@ Partial Public Class frm_QA_AMCA_NONE_CATALOG
         ' The level step is a tenth of the noise span, rounded down, and both ends snap inward to
         ' multiples of it. Example: 60..95 gives a step of 3, ends 60 and 93, and DBA_CNT = 11, so
         ' 12 curves.
-        If MY_ROUND_DOWN((DBA_LIST(1) - DBA_LIST(0)) / 10, 0) > 0 Then
-            DBA_GUNGAN = MY_ROUND_DOWN((DBA_LIST(1) - DBA_LIST(0)) / 10, 0)
-        End If
+        DBA_GUNGAN = MY_ROUND_DOWN((DBA_LIST(1) - DBA_LIST(0)) / 10, 0)
+        If DBA_GUNGAN < 1 Then DBA_GUNGAN = 2
         DBA_LIST(0) = MY_ROUND_UP((DBA_LIST(0)) / DBA_GUNGAN, 0) * DBA_GUNGAN
         DBA_LIST(1) = MY_ROUND_DOWN((DBA_LIST(1)) / DBA_GUNGAN, 0) * DBA_GUNGAN
         Dim DBA_CNT As Integer = (DBA_LIST(1) - DBA_LIST(0)) / DBA_GUNGAN
