@@ -346,7 +346,7 @@ Public Class SkyCalendar
         End If
 
         Dim Date2, DATA_D As Date
-        Dim Date4, Date5 As Date
+        Dim Date4 As Date
         If Len(NDate) < 10 Then
             Date2 = CDate(Mid(NDate, 1, 4) & "-" & Mid(NDate, 5, 2) & "-01")
             Date2 = Date2.AddMonths(1)
@@ -370,16 +370,11 @@ Public Class SkyCalendar
         End If
 
         Date4 = CDate(First_Date)
-        Date5 = CDate(Last_Date)
         ' A date not in the grid returns -1.
         GetDateCellNo = -1
 
         For I = 0 To 41
             If Date4.Year = Date2.Year And Date4.Month = Date2.Month And Date4.Day = Date2.Day Then
-                GetDateCellNo = I
-                Exit For
-            End If
-            If Date4 = Date5 And Date5.Year = Date2.Year And Date5.Month = Date2.Month And Date5.Day = Date2.Day Then
                 GetDateCellNo = I
                 Exit For
             End If
