@@ -47,10 +47,7 @@ ET:     카다로그_DWG_ = False
             MY_MSG_BOX("[에러번호]:[" & Err.Number & "]" & vbNewLine & "[에러내용]:[" & Err.Description & "]")
             pbGraph_PRINT.Visible = False
             PRINT_NOW = False
-            If DWG_OPENED Then
-                DWG_OPENED = False
-                ACAD_Close(AcadDoc_Sheet)
-            End If
+            If DWG_OPENED Then ACAD_Close(AcadDoc_Sheet)
         End If
     End Sub
 #End Region
