@@ -117,10 +117,10 @@ Public Class frm_Curve_Manager_Log
   Public Sub Data_Make()
     On Error GoTo L0
 
+    Dim SWAP_ROW As 베지어스플라인정보
     With CurveDataGrid
-      ' The last slot is the swap scratch for the sort below; the array is sized so that slot
-      ' stays past every data row.
-      ReDim SplineData(Math.Max(30, .RowCount))
+      ' At least 31 slots, and one for every grid row.
+      ReDim SplineData(Math.Max(30, .RowCount - 1))
       MAX_PT = 0
       For R = 0 To .RowCount - 1
         ' Reading stops at the first blank or non-numeric row, and MAX_PT is the number of rows
@@ -140,12 +140,13 @@ Public Class frm_Curve_Manager_Log
       For R = 0 To MAX_PT - 2
         For K = R + 1 To MAX_PT - 1
           If SplineData(R).풍량 > SplineData(K).풍량 Then
-            SplineData(UBound(SplineData)).풍량 = SplineData(R).풍량
-            SplineData(UBound(SplineData)).정압 = SplineData(R).정압
+            ' SWAP_ROW serves as the temporary holder while two rows are swapped.
+            SWAP_ROW.풍량 = SplineData(R).풍량
+            SWAP_ROW.정압 = SplineData(R).정압
             SplineData(R).풍량 = SplineData(K).풍량
             SplineData(R).정압 = SplineData(K).정압
-            SplineData(K).풍량 = SplineData(UBound(SplineData)).풍량
-            SplineData(K).정압 = SplineData(UBound(SplineData)).정압
+            SplineData(K).풍량 = SWAP_ROW.풍량
+            SplineData(K).정압 = SWAP_ROW.정압
           End If
         Next
       Next
