@@ -748,7 +748,7 @@ SUB_ERR_:
         End Function
 
         Public Function KPC() As Double
-            KPC = NEW_DATA.KP
+            KPC = NEW_DATA.KPC
         End Function
 
         Public Function ETAT() As Double
@@ -2083,6 +2083,7 @@ SUB_ERR_:
             If COMBO IsNot Nothing Then COMBO.Items.Add(_WINDOWS_COLOR_(I).COLOR_NAME)
             I += 1
         End While
+        DR.Close()
 
 
 SUB_ERR_:

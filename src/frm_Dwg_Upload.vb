@@ -309,7 +309,7 @@ BT_STD_DWG_DOWNLOAD_Click_Err:
             ' The target folder is built from parts of the file name, so the name needs at least 8
             ' characters or Substring throws. The error handler then skips the remaining files,
             ' even though this file is already uploaded and registered.
-            STD_DWG_NAME_Cop_To = App_Path_STD_DWG & "\" & STD_DWG_NAME.Substring(1, 4) & "\" & STD_DWG_NAME.Substring(4, 4) & "\" & STD_DWG_NAME
+            STD_DWG_NAME_Cop_To = App_Path_STD_DWG & "\" & STD_DWG_NAME.Substring(0, 4) & "\" & STD_DWG_NAME.Substring(4, 4) & "\" & STD_DWG_NAME
             ' The copy is skipped when the chosen file already sits at the target path.
             If UCase(STD_DWG_NAME_FULL) <> UCase(STD_DWG_NAME_Cop_To) Then
                 FileIO.FileSystem.CopyFile(STD_DWG_NAME_FULL, STD_DWG_NAME_Cop_To, True)
@@ -617,7 +617,7 @@ BT_DELETE_Click_Err:
             If 송풍기방향 <> ALPHABET(sr) Then
                 Continue For
             End If
-            DIRECTION_FAN.Items.Add(FAN_DIR_STRING(sr) & " - " & ALPHABET(sr))
+            DIRECTION_FAN.Text = FAN_DIR_STRING(sr) & " - " & ALPHABET(sr)
         Next
 
     End Sub

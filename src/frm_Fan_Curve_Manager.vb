@@ -838,7 +838,7 @@ ERR_RTN:
                             SplineData(I).풍량 = SplineData(I).풍량 * (TEMP_TEST_RPM / TEMP_SEARCH_RPM)
                             SplineData(I).정압 = SplineData(I).정압 * ((TEMP_TEST_RPM / TEMP_SEARCH_RPM) ^ 2)
                             SplineData(I).축동력 = SplineData(I).축동력 * ((TEMP_TEST_RPM / TEMP_SEARCH_RPM) ^ 3)
-                            SplineData(I).소음 = SplineData(I).소음 + 50 * Math.Log(TEMP_SEARCH_RPM / TEMP_TEST_RPM) / Math.Log(10)
+                            SplineData(I).소음 = SplineData(I).소음 + 50 * Math.Log(TEMP_TEST_RPM / TEMP_SEARCH_RPM) / Math.Log(10)
                         End If
 
                         MAX_PT = I + 1

@@ -158,8 +158,8 @@ Partial Public Class frm_MA_방진계산서
 
         If _MAIN_SUB_PRJ_SUB_ISOL_T_RECORD.FAN_CODE = "" Then
             ' Picks the first row whose 사용하중 covers the load per mount. For types other than 방진고무,
-            ' its 변위량 must also equal the chosen displacement. If no row qualifies, TEMP_INDEX
-            ' ends at Index, past the last row read.
+            ' its 변위량 must also equal the chosen displacement. If no row qualifies, the last row
+            ' read is taken, as with a stored FAN_CODE below.
             For TEMP_INDEX = 0 To Index - 1
                 If CBO_MODEL.Text = "방진고무" Then
 
@@ -177,6 +177,7 @@ Partial Public Class frm_MA_방진계산서
 
                 End If
             Next
+            If TEMP_INDEX = Index And Index > 0 Then TEMP_INDEX = Index - 1
             FAN_NO = TEMP_INDEX
             MOTORNO = TEMP_INDEX
 

@@ -280,7 +280,7 @@ ERR_LOAD:
             If SearchData IsNot Nothing AndAlso SelectedModelIndex <= SearchData.GetUpperBound(0) Then
                 .WING_CNT = SearchData(SelectedModelIndex).FAN_DEFINE_REC.WING_CNT
                 .STD_DWG_NAME = STD_DWG_NAME_MAKE(SearchData(SelectedModelIndex).FAN_SIZE, .MOTOR_KW)
-                .STD_DWG_FOLDER = App_Path_STD_DWG & "\" & Mid(.STD_DWG_NAME, 2, 4) & "\" & Mid(.STD_DWG_NAME, 5, 4)
+                .STD_DWG_FOLDER = App_Path_STD_DWG & "\" & Mid(.STD_DWG_NAME, 1, 4) & "\" & Mid(.STD_DWG_NAME, 5, 4)
                 .STD_DWG_FULL_NAME = .STD_DWG_FOLDER & "\" & .STD_DWG_NAME & ".DWG"
                 .STD_DWG_EXIST = EXIST_DWG_NAME(.STD_DWG_NAME)
             End If

@@ -135,7 +135,7 @@ ERR1:
         SQL_READ.Close()
 
         '계약 출고.. 매출 정보에서.. 리스트 추가..
-        If (COM_BOX.Items.Count <= 0) Then
+        If (COM_BOX.Items.Count <= IIf(전체추가, 1, 0)) Then
             '계약 출하.. 정보에서.. 
             SQL_STR = "SELECT DISTINCT 영업부담당자 AS 영업부담당자 from " & TABLE_계약_출고_View
             SQL_CMD = New OleDbCommand(SQL_STR, SQL_CON())
@@ -276,9 +276,9 @@ ERR1:
             DATA_READ_DB(SQL_READ, "부서명", 부서명)
             DATA_READ_DB(SQL_READ, "직급", 직급)
             If (HP <> "") Then
-                전화번호 = TEL
-            Else
                 전화번호 = HP
+            Else
+                전화번호 = TEL
             End If
         End If
         SQL_READ.Close()

@@ -730,7 +730,7 @@ L0:
     Public Sub YEAR_CHANGE(ByVal sender As Object, ByVal e As EventArgs)
 
         ' Rebuilds only when the user picked a different year or month and the guard is on.
-        If (YEAR <> CInt(YM_COMBO(0).Text) Or MONTH <> CInt(YM_COMBO(1).Text)) And MonthEditBool Then
+        If MonthEditBool AndAlso (YEAR <> CInt(YM_COMBO(0).Text) Or MONTH <> CInt(YM_COMBO(1).Text)) Then
 
             YEAR = YM_COMBO(0).Text
             MONTH = YM_COMBO(1).Text

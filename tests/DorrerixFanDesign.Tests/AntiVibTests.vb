@@ -64,6 +64,9 @@ Public Class AntiVibTests
         Assert.Equal("700.00", F.lbl_BOWT.Text)
         ' 800 kg × 1.5 / 4 = 300 kg: SM-300 still carries it, at d = 300 / 12.
         Assert.Equal("25.00", F.lbl_d.Text)
+        ' 1300 kg × 1.5 / 4 = 487.5 kg is more than any mount carries: the heaviest, SM-300, is taken.
+        F.Edit_Fan_Weight.Text = "1000"
+        Assert.Equal({"SM - SM-300 (2 EA)", "12"}, {F.lbl_MDL_F.Text, F.lbl_K.Text})
         F.Close()
     End Sub
 

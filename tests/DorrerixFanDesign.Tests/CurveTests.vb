@@ -222,6 +222,8 @@ Public Class CurveTests
                 F.Button2.PerformClick()
                 Assert.Equal(New PointF(200, 320), Points(F)(0).LogicalPT)
                 Assert.Equal(24, Points(F)(0).SHAFT_PT.Y, 3)
+                ' Noise rises by 50·log10 of the speed ratio (the pasted rows carry 0 dB).
+                Assert.Equal(50 * Math.Log10(2), CType(Field(F, "SplineData"), Array).GetValue(0).소음, 3)
 
                 ' A copy with a header line pastes each data line into its own row (BKW 1 without one).
                 Copy({{100, 80}, {200, 85}, {300, 78}, {400, 60}, {500, 35}}, "NO" & vbTab & "CMM" & vbTab & "MMAQ" & vbCrLf)

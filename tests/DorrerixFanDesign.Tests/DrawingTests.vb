@@ -270,9 +270,13 @@ Public Class DrawingTests
             FORM.btnMotorY.PerformClick()
             Assert.Equal("TFAN0450B1M100BY", FORM.TB표준도면코드.Text)
 
+            Dim DIRECTIONS As Integer = FORM.DIRECTION_FAN.Items.Count
             Answering(Sub() FORM.BT_STD_DWG_UPLOAD.PerformClick(), DWG)
+            ' The listed drawing's direction is chosen from the list, which keeps its length.
+            Assert.Equal(DIRECTIONS, FORM.DIRECTION_FAN.Items.Count)
+            Assert.EndsWith(" - B", FORM.DIRECTION_FAN.Text)
             Assert.Equal("standard", File.ReadAllText(ROOT & "/DORRERIX_FAN/STD_DWG/TFAN0450B1M100BY.ZIP"))
-            Assert.Equal("standard", File.ReadAllText(App_Path & "/STD/FAN0/0450/TFAN0450B1M100BY.DWG"))
+            Assert.Equal("standard", File.ReadAllText(App_Path & "/STD/TFAN/0450/TFAN0450B1M100BY.DWG"))
             Assert.Equal("TF 0450 M100 B Y", TestDb.Sql("SELECT FAN_TYPE || ' ' || FAN_SIZE || ' ' || MOTOR_BASE || ' ' || DIRECTION_FAN || ' ' || DIRECTION_MOTOR FROM FAN_STD_DWG_T"))
             ' Opening the folder after the download fails under Mono; the message is answered.
             Answering(Sub() FORM.BT_STD_DWG_DOWNLOAD.PerformClick())

@@ -51,6 +51,8 @@ Public Class MainFormTests
         ' TF-450 at 1000 rpm needs the least power: 4 kW × 125 % margin → the 5.5 kW motor.
         Assert.Equal({"TF-450", "1000", "4"}, {SearchData(SelectedModelIndex).MODEL_NAME, CStr(SearchData(0).회전수), CStr(Math.Round(SearchData(0).축동력, 2))})
         Assert.Equal({"5.5", "TFAN0450B10000AW", "150"}, {F.MOTOR_KW.Text, F.STD_DWG_NAME.Text, F.LOADING_WEIGHT_FAN.Text})
+        ' Its drawing is looked for in the model and size folders the upload fills.
+        Assert.EndsWith("\TFAN\0450", _MAIN_FORM_TABLE_T_REC.STD_DWG_FOLDER)
         ' TF-500 runs at 800 rpm on 4.5 kW: picking it takes the 7.5 kW motor.
         F.MODEL_SELECT(1)
         Assert.Equal({"1", "800", "7.5"}, {CStr(SelectedModelIndex), CStr(SearchData(1).회전수), F.MOTOR_KW.Text})
@@ -162,8 +164,8 @@ Public Class MainFormTests
         App_Path_STD_DWG = DWG & "\STD"
         ' The request turns the motor to Y and the outlet to C: drawing TFAN0450B10000CY.
         Sql("INSERT INTO FAN_DATA_STD_DWG_LIST_T (STD_DWG_NAME) VALUES ('TFAN0450B10000CY.DWG')")
-        IO.Directory.CreateDirectory(DWG & "/STD/FAN0/0450")
-        IO.File.Copy(App_EXE_Path & "/STD_DWG/APPROVAL.DWG", DWG & "/STD/FAN0/0450/TFAN0450B10000CY.DWG", True)
+        IO.Directory.CreateDirectory(DWG & "/STD/TFAN/0450")
+        IO.File.Copy(App_EXE_Path & "/STD_DWG/APPROVAL.DWG", DWG & "/STD/TFAN/0450/TFAN0450B10000CY.DWG", True)
         Sql("INSERT INTO SALE_ESTIMATE_AUTO_T (PRJ_NO, EST_NO, EST_REV_NO, LINE_NO, FAN_DIRECTION, FAN_MOTOR_DIR, AUTO_SHEET, AUTO_DWG) VALUES (?, 'E1', '0', 3, 'C', 'Y', 1, 1)", PRJ)
         F.AUTO_WORK()
         ' The curve form marks the sheet done (2) or failed (3); the drawing is made (2).

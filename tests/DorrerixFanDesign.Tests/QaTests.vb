@@ -399,6 +399,9 @@ Public Class QaTests
         Assert.Equal(2 * A.CMM * (B.KP / B.Kpc) / (A.KP / A.Kpc), B.CMM, 6)
         Assert.Equal(A.etat, B.etat, 2)
         Assert.True(B.dB > A.dB + 10)
+        ' A point converted to another speed hands back the coefficient its efficiency was computed with.
+        Dim C As New AMCA_CONVERSION(New AMCA_Struct With {.DIA = 500, .RPM = 1000, .SHR = 1.4, .PA = 1, .RHO = 1.2, .KP = 0.99, .ETAT = 0.7, .Z = 0.01, .풍량 = 100, .전압 = 200, .축동력 = 30}, 500, 2000)
+        Assert.Equal(C.풍량 * C.전압 * C.KPC / C.축동력, C.ETAT, 6)
 
         ' FEG: the first grade whose line the efficiency reaches at the diameter.
         SeedFeg()

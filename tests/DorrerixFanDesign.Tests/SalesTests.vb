@@ -120,6 +120,10 @@ Public Class SalesTests
         Assert.Equal(New Date(2024, 1, 5), F.TB견적일_C.SelectionStart)
         Assert.EndsWith("\DOC\견적서\2401\2401-007.xlsx", F.EST_FILE_NAME.Text)
         Assert.Equal(Color.Yellow, F.EST_FILE_NAME.BackColor)
+        ' The contact's number is the mobile, or the office phone when there is none.
+        Assert.Equal("010-222", LOAD_고객담당전화번호("한빛건설", "이고객", "", "", "", "", "", ""))
+        TestDb.Sql("UPDATE CUST_MANAGER_T SET HP = ''")
+        Assert.Equal("02-111", LOAD_고객담당전화번호("한빛건설", "이고객", "", "", "", "", "", ""))
         F.Close()
     End Sub
 

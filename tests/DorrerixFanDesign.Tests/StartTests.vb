@@ -210,6 +210,13 @@ Public Class StartTests
             Assert.Equal("2026-03-30", F.S_DATE.Text)
             TestDb.Answering(Sub() F.BTN_DELETE.PerformClick())
             Assert.Equal(1L, TestDb.Sql("SELECT COUNT(*) FROM MANAGER_SCHEDULE_T"))
+
+            ' With no user names to list, the contracts' sales staff are offered after 전체.
+            TestDb.Sql("UPDATE SYSTEM_USER_T SET USER_NAME = ''")
+            TestDb.Sql("INSERT INTO SALE_PROJECT_View (계약번호, 담당자) VALUES ('C-1', '김영업')")
+            TestDb.Sql("INSERT INTO SALE_PROJECT_ITEM_View (계약번호, 제조번호) VALUES ('C-1', 'M-1')")
+            LOAD_COMBO_BOX_TABLE(F.USER_NAME_검색, TABLE_SYSTEM_USER_T, "USER_NAME", True)
+            Assert.Equal({"전체", "김영업"}, F.USER_NAME_검색.Items.Cast(Of String))
         End Using
     End Sub
 
